@@ -224,7 +224,7 @@ Partial Class FrmAccountLedger
         Me.TxtTaxRate.ButtonRequered = False
         Me.TxtTaxRate.ClearOnFormMode = True
         Me.TxtTaxRate.DataField = "TaxRate"
-        Me.TxtTaxRate.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Decimal
+        Me.TxtTaxRate.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Numeric
         Me.TxtTaxRate.DisableOnFormMode = True
         Me.TxtTaxRate.EnterKeyBehaviour = False
         Me.TxtTaxRate.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -314,7 +314,7 @@ Partial Class FrmAccountLedger
         Me.TxtEmail.ButtonRequered = False
         Me.TxtEmail.ClearOnFormMode = True
         Me.TxtEmail.DataField = "Email"
-        Me.TxtEmail.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Text
+        Me.TxtEmail.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtEmail.DisableOnFormMode = True
         Me.TxtEmail.EnterKeyBehaviour = False
         Me.TxtEmail.Font = New System.Drawing.Font("Tahoma", 9.0!)
@@ -343,7 +343,7 @@ Partial Class FrmAccountLedger
         Me.TxtMobile.ButtonRequered = False
         Me.TxtMobile.ClearOnFormMode = True
         Me.TxtMobile.DataField = "Mobile"
-        Me.TxtMobile.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Text
+        Me.TxtMobile.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtMobile.DisableOnFormMode = True
         Me.TxtMobile.EnterKeyBehaviour = False
         Me.TxtMobile.Font = New System.Drawing.Font("Tahoma", 9.0!)
@@ -372,7 +372,7 @@ Partial Class FrmAccountLedger
         Me.TxtPhone.ButtonRequered = False
         Me.TxtPhone.ClearOnFormMode = True
         Me.TxtPhone.DataField = "Phone"
-        Me.TxtPhone.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Text
+        Me.TxtPhone.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtPhone.DisableOnFormMode = True
         Me.TxtPhone.EnterKeyBehaviour = False
         Me.TxtPhone.Font = New System.Drawing.Font("Tahoma", 9.0!)
@@ -412,7 +412,7 @@ Partial Class FrmAccountLedger
         Me.TxtAddress.ButtonRequered = False
         Me.TxtAddress.ClearOnFormMode = True
         Me.TxtAddress.DataField = "Address"
-        Me.TxtAddress.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Text
+        Me.TxtAddress.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtAddress.DisableOnFormMode = True
         Me.TxtAddress.EnterKeyBehaviour = False
         Me.TxtAddress.Font = New System.Drawing.Font("Tahoma", 9.0!)
@@ -441,7 +441,7 @@ Partial Class FrmAccountLedger
         Me.TxtCity.ButtonRequered = False
         Me.TxtCity.ClearOnFormMode = True
         Me.TxtCity.DataField = "City"
-        Me.TxtCity.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Text
+        Me.TxtCity.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtCity.DisableOnFormMode = True
         Me.TxtCity.EnterKeyBehaviour = False
         Me.TxtCity.Font = New System.Drawing.Font("Tahoma", 9.75!)
@@ -599,7 +599,7 @@ Partial Class FrmAccountLedger
         Me.CmbLedgerGroup.Location = New System.Drawing.Point(137, 87)
         Me.CmbLedgerGroup.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
         Me.CmbLedgerGroup.Name = "CmbLedgerGroup"
-        Me.CmbLedgerGroup.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.Txt
+        Me.CmbLedgerGroup.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbLedgerGroup.Size = New System.Drawing.Size(464, 24)
         Me.CmbLedgerGroup.TabIndex = 1
         Me.CmbLedgerGroup.ValueMember = "LedgerGroupID"
@@ -618,7 +618,7 @@ Partial Class FrmAccountLedger
         Me.CmbDrCr.Location = New System.Drawing.Point(444, 159)
         Me.CmbDrCr.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
         Me.CmbDrCr.Name = "CmbDrCr"
-        Me.CmbDrCr.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.Txt
+        Me.CmbDrCr.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbDrCr.Size = New System.Drawing.Size(157, 24)
         Me.CmbDrCr.TabIndex = 4
         Me.CmbDrCr.ValueMember = "ValueField"
@@ -629,7 +629,7 @@ Partial Class FrmAccountLedger
         Me.TxtLedgerName.ButtonRequered = False
         Me.TxtLedgerName.ClearOnFormMode = True
         Me.TxtLedgerName.DataField = "LedgerName"
-        Me.TxtLedgerName.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Text
+        Me.TxtLedgerName.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtLedgerName.DisableOnFormMode = True
         Me.TxtLedgerName.EnterKeyBehaviour = False
         Me.TxtLedgerName.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -658,7 +658,7 @@ Partial Class FrmAccountLedger
         Me.TxtOpBal.ButtonRequered = False
         Me.TxtOpBal.ClearOnFormMode = True
         Me.TxtOpBal.DataField = ""
-        Me.TxtOpBal.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Decimal
+        Me.TxtOpBal.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Numeric
         Me.TxtOpBal.DisableOnFormMode = True
         Me.TxtOpBal.EnterKeyBehaviour = False
         Me.TxtOpBal.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -721,7 +721,7 @@ Partial Class FrmAccountLedger
         Me.CmbSearch.Location = New System.Drawing.Point(114, 25)
         Me.CmbSearch.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
         Me.CmbSearch.Name = "CmbSearch"
-        Me.CmbSearch.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.Txt
+        Me.CmbSearch.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbSearch.Size = New System.Drawing.Size(245, 24)
         Me.CmbSearch.TabIndex = 14
         '
@@ -731,7 +731,7 @@ Partial Class FrmAccountLedger
         Me.TxtSearch.ButtonRequered = False
         Me.TxtSearch.ClearOnFormMode = True
         Me.TxtSearch.DataField = "ModelName"
-        Me.TxtSearch.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Text
+        Me.TxtSearch.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtSearch.DisableOnFormMode = True
         Me.TxtSearch.EnterKeyBehaviour = False
         Me.TxtSearch.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

@@ -121,7 +121,7 @@
         Me.CmbLedgerGroup.Location = New System.Drawing.Point(105, 8)
         Me.CmbLedgerGroup.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
         Me.CmbLedgerGroup.Name = "CmbLedgerGroup"
-        Me.CmbLedgerGroup.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.FOREIGN
+        Me.CmbLedgerGroup.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbLedgerGroup.Size = New System.Drawing.Size(280, 24)
         Me.CmbLedgerGroup.TabIndex = 1
         Me.CmbLedgerGroup.ValueMember = "LedgerGroupID"

@@ -115,7 +115,7 @@ Partial Class FrmDesignation
         Me.TxtDesignation.ButtonRequered = False
         Me.TxtDesignation.ClearOnFormMode = True
         Me.TxtDesignation.DataField = "Designation"
-        Me.TxtDesignation.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.VarChar
+        Me.TxtDesignation.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtDesignation.DisableOnFormMode = True
         Me.TxtDesignation.EnterKeyBehaviour = False
         Me.TxtDesignation.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

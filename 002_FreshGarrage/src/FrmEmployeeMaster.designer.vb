@@ -294,7 +294,7 @@ Partial Class FrmEmployeeMaster
         Me.TxtAddress.ButtonRequered = False
         Me.TxtAddress.ClearOnFormMode = True
         Me.TxtAddress.DataField = "Address"
-        Me.TxtAddress.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Text
+        Me.TxtAddress.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtAddress.DisableOnFormMode = True
         Me.TxtAddress.EnterKeyBehaviour = False
         Me.TxtAddress.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -329,7 +329,7 @@ Partial Class FrmEmployeeMaster
         Me.CmbDesignation.Location = New System.Drawing.Point(17, 48)
         Me.CmbDesignation.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.CmbDesignation.Name = "CmbDesignation"
-        Me.CmbDesignation.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ValueField
+        Me.CmbDesignation.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbDesignation.Size = New System.Drawing.Size(176, 24)
         Me.CmbDesignation.TabIndex = 1
         Me.CmbDesignation.ValueMember = "DesignationID"
@@ -340,7 +340,7 @@ Partial Class FrmEmployeeMaster
         Me.TxtEmployeeName.ButtonRequered = False
         Me.TxtEmployeeName.ClearOnFormMode = True
         Me.TxtEmployeeName.DataField = "EmployeeName"
-        Me.TxtEmployeeName.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Text
+        Me.TxtEmployeeName.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtEmployeeName.DisableOnFormMode = True
         Me.TxtEmployeeName.EnterKeyBehaviour = False
         Me.TxtEmployeeName.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -369,7 +369,7 @@ Partial Class FrmEmployeeMaster
         Me.TxtPANCardNo.ButtonRequered = False
         Me.TxtPANCardNo.ClearOnFormMode = True
         Me.TxtPANCardNo.DataField = "PANCardNo"
-        Me.TxtPANCardNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Text
+        Me.TxtPANCardNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtPANCardNo.DisableOnFormMode = True
         Me.TxtPANCardNo.EnterKeyBehaviour = False
         Me.TxtPANCardNo.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -398,7 +398,7 @@ Partial Class FrmEmployeeMaster
         Me.TxtCityName.ButtonRequered = False
         Me.TxtCityName.ClearOnFormMode = True
         Me.TxtCityName.DataField = "CityName"
-        Me.TxtCityName.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Text
+        Me.TxtCityName.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtCityName.DisableOnFormMode = True
         Me.TxtCityName.EnterKeyBehaviour = False
         Me.TxtCityName.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -471,7 +471,7 @@ Partial Class FrmEmployeeMaster
         Me.CmbSearch.Location = New System.Drawing.Point(98, 20)
         Me.CmbSearch.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.CmbSearch.Name = "CmbSearch"
-        Me.CmbSearch.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ValueField
+        Me.CmbSearch.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbSearch.Size = New System.Drawing.Size(150, 24)
         Me.CmbSearch.TabIndex = 14
         '
@@ -481,7 +481,7 @@ Partial Class FrmEmployeeMaster
         Me.TxtSearch.ButtonRequered = False
         Me.TxtSearch.ClearOnFormMode = True
         Me.TxtSearch.DataField = "ModelName"
-        Me.TxtSearch.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Text
+        Me.TxtSearch.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtSearch.DisableOnFormMode = True
         Me.TxtSearch.EnterKeyBehaviour = False
         Me.TxtSearch.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

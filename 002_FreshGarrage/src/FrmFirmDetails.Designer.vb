@@ -79,7 +79,7 @@ Partial Class FrmFirmDetails
         Me.TxtAddress.ButtonRequered = False
         Me.TxtAddress.ClearOnFormMode = True
         Me.TxtAddress.DataField = ""
-        Me.TxtAddress.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Textual
+        Me.TxtAddress.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtAddress.DisableOnFormMode = True
         Me.TxtAddress.EnterKeyBehaviour = False
         Me.TxtAddress.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -108,7 +108,7 @@ Partial Class FrmFirmDetails
         Me.TxtContactPerson.ButtonRequered = False
         Me.TxtContactPerson.ClearOnFormMode = True
         Me.TxtContactPerson.DataField = ""
-        Me.TxtContactPerson.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Textual
+        Me.TxtContactPerson.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtContactPerson.DisableOnFormMode = True
         Me.TxtContactPerson.EnterKeyBehaviour = False
         Me.TxtContactPerson.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -146,7 +146,7 @@ Partial Class FrmFirmDetails
         Me.TxtPhoneNo.ButtonRequered = False
         Me.TxtPhoneNo.ClearOnFormMode = True
         Me.TxtPhoneNo.DataField = ""
-        Me.TxtPhoneNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Textual
+        Me.TxtPhoneNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtPhoneNo.DisableOnFormMode = True
         Me.TxtPhoneNo.EnterKeyBehaviour = False
         Me.TxtPhoneNo.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -175,7 +175,7 @@ Partial Class FrmFirmDetails
         Me.TxtMobileNo.ButtonRequered = False
         Me.TxtMobileNo.ClearOnFormMode = True
         Me.TxtMobileNo.DataField = ""
-        Me.TxtMobileNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Textual
+        Me.TxtMobileNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtMobileNo.DisableOnFormMode = True
         Me.TxtMobileNo.EnterKeyBehaviour = False
         Me.TxtMobileNo.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -204,7 +204,7 @@ Partial Class FrmFirmDetails
         Me.TxtTINNo.ButtonRequered = False
         Me.TxtTINNo.ClearOnFormMode = True
         Me.TxtTINNo.DataField = ""
-        Me.TxtTINNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Textual
+        Me.TxtTINNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtTINNo.DisableOnFormMode = True
         Me.TxtTINNo.EnterKeyBehaviour = False
         Me.TxtTINNo.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

@@ -136,7 +136,7 @@ Partial Class FrmGarrageRpt
         Me.CmbWorkType.Location = New System.Drawing.Point(90, 8)
         Me.CmbWorkType.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.CmbWorkType.Name = "CmbWorkType"
-        Me.CmbWorkType.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.SaveID
+        Me.CmbWorkType.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbWorkType.Size = New System.Drawing.Size(295, 24)
         Me.CmbWorkType.TabIndex = 2
         Me.CmbWorkType.ValueMember = "WorkTypeID"
@@ -175,7 +175,7 @@ Partial Class FrmGarrageRpt
         Me.CmbModel.Location = New System.Drawing.Point(90, 8)
         Me.CmbModel.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
         Me.CmbModel.Name = "CmbModel"
-        Me.CmbModel.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.SaveID
+        Me.CmbModel.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbModel.Size = New System.Drawing.Size(295, 24)
         Me.CmbModel.TabIndex = 1
         Me.CmbModel.ValueMember = "ModelID"
@@ -212,7 +212,7 @@ Partial Class FrmGarrageRpt
         Me.CmbPartGroup.Location = New System.Drawing.Point(90, 8)
         Me.CmbPartGroup.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.CmbPartGroup.Name = "CmbPartGroup"
-        Me.CmbPartGroup.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.SaveID
+        Me.CmbPartGroup.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbPartGroup.Size = New System.Drawing.Size(295, 24)
         Me.CmbPartGroup.TabIndex = 3
         Me.CmbPartGroup.ValueMember = "PartGroupID"
@@ -309,7 +309,7 @@ Partial Class FrmGarrageRpt
         Me.CmbPart.Location = New System.Drawing.Point(90, 8)
         Me.CmbPart.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.CmbPart.Name = "CmbPart"
-        Me.CmbPart.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.SaveID
+        Me.CmbPart.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbPart.Size = New System.Drawing.Size(295, 24)
         Me.CmbPart.TabIndex = 3
         Me.CmbPart.ValueMember = "PartID"

@@ -278,12 +278,12 @@ Partial Class FrmLabourCharges
         Me.TxtDescription.ButtonRequered = False
         Me.TxtDescription.ClearOnFormMode = True
         Me.TxtDescription.DataField = "Description"
-        Me.TxtDescription.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Type_Text
+        Me.TxtDescription.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtDescription.DisableOnFormMode = True
         Me.TxtDescription.EnterKeyBehaviour = False
         Me.TxtDescription.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TxtDescription.IsCompulsory = False
-        Me.TxtDescription.Language = Fresh.Windows.Controls.ModiText.EnumLanguage.Language_English
+        Me.TxtDescription.Language = Fresh.Windows.Controls.ModiText.EnumLanguage.English
         Me.TxtDescription.Location = New System.Drawing.Point(17, 78)
         Me.TxtDescription.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
         Me.TxtDescription.MaxLength = 0
@@ -314,7 +314,7 @@ Partial Class FrmLabourCharges
         Me.CmbWorkType.Location = New System.Drawing.Point(17, 13)
         Me.CmbWorkType.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.CmbWorkType.Name = "CmbWorkType"
-        Me.CmbWorkType.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.eSaveValue
+        Me.CmbWorkType.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbWorkType.Size = New System.Drawing.Size(392, 24)
         Me.CmbWorkType.TabIndex = 1
         Me.CmbWorkType.ValueMember = "WorkTypeID"
@@ -325,12 +325,12 @@ Partial Class FrmLabourCharges
         Me.TxtWorkHeading.ButtonRequered = False
         Me.TxtWorkHeading.ClearOnFormMode = True
         Me.TxtWorkHeading.DataField = "WorkHeading"
-        Me.TxtWorkHeading.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Type_Text
+        Me.TxtWorkHeading.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtWorkHeading.DisableOnFormMode = True
         Me.TxtWorkHeading.EnterKeyBehaviour = False
         Me.TxtWorkHeading.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TxtWorkHeading.IsCompulsory = True
-        Me.TxtWorkHeading.Language = Fresh.Windows.Controls.ModiText.EnumLanguage.Language_English
+        Me.TxtWorkHeading.Language = Fresh.Windows.Controls.ModiText.EnumLanguage.English
         Me.TxtWorkHeading.Location = New System.Drawing.Point(17, 45)
         Me.TxtWorkHeading.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.TxtWorkHeading.MaxLength = 0
@@ -378,7 +378,7 @@ Partial Class FrmLabourCharges
         Me.CmbSearch.Location = New System.Drawing.Point(98, 20)
         Me.CmbSearch.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.CmbSearch.Name = "CmbSearch"
-        Me.CmbSearch.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.eSaveValue
+        Me.CmbSearch.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbSearch.Size = New System.Drawing.Size(164, 24)
         Me.CmbSearch.TabIndex = 14
         '
@@ -388,12 +388,12 @@ Partial Class FrmLabourCharges
         Me.TxtSearch.ButtonRequered = False
         Me.TxtSearch.ClearOnFormMode = True
         Me.TxtSearch.DataField = "ModelName"
-        Me.TxtSearch.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Type_Text
+        Me.TxtSearch.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtSearch.DisableOnFormMode = True
         Me.TxtSearch.EnterKeyBehaviour = False
         Me.TxtSearch.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TxtSearch.IsCompulsory = True
-        Me.TxtSearch.Language = Fresh.Windows.Controls.ModiText.EnumLanguage.Language_English
+        Me.TxtSearch.Language = Fresh.Windows.Controls.ModiText.EnumLanguage.English
         Me.TxtSearch.Location = New System.Drawing.Point(98, 58)
         Me.TxtSearch.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.TxtSearch.MaxLength = 0

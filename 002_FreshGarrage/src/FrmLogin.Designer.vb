@@ -89,7 +89,7 @@ Partial Class FrmLogin
         Me.txtUserNm.ButtonRequered = False
         Me.txtUserNm.ClearOnFormMode = True
         Me.txtUserNm.DataField = Nothing
-        Me.txtUserNm.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AllChars
+        Me.txtUserNm.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.txtUserNm.DisableOnFormMode = True
         Me.txtUserNm.EnterKeyBehaviour = False
         resources.ApplyResources(Me.txtUserNm, "txtUserNm")
@@ -115,7 +115,7 @@ Partial Class FrmLogin
         Me.txtPassword.ButtonRequered = False
         Me.txtPassword.ClearOnFormMode = True
         Me.txtPassword.DataField = Nothing
-        Me.txtPassword.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AllChars
+        Me.txtPassword.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.txtPassword.DisableOnFormMode = True
         Me.txtPassword.EnterKeyBehaviour = False
         resources.ApplyResources(Me.txtPassword, "txtPassword")
@@ -172,7 +172,7 @@ Partial Class FrmLogin
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.MenuStrip1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
-        Me.FormType = Fresh.Windows.Controls.Form.propFormType.Modaless
+        Me.FormType = Fresh.Windows.Controls.Form.propFormType.ProcessForm
         Me.MainMenuStrip = Me.MenuStrip1
         Me.MaximizeBox = False
         Me.MinimizeBox = False

@@ -223,7 +223,7 @@ Partial Class FrmMakeModel
         Me.CmbMake.IsCompulsory = True
         Me.CmbMake.Location = New System.Drawing.Point(9, 9)
         Me.CmbMake.Name = "CmbMake"
-        Me.CmbMake.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.Value
+        Me.CmbMake.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbMake.Size = New System.Drawing.Size(316, 22)
         Me.CmbMake.TabIndex = 7
         Me.CmbMake.ValueMember = "MakeID"

@@ -119,7 +119,7 @@ Partial Class FrmPartGroup
         Me.TxtGrup.ButtonRequered = False
         Me.TxtGrup.ClearOnFormMode = True
         Me.TxtGrup.DataField = "PartGroupName"
-        Me.TxtGrup.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.VarChar_50
+        Me.TxtGrup.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtGrup.DisableOnFormMode = True
         Me.TxtGrup.EnterKeyBehaviour = False
         Me.TxtGrup.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

@@ -262,7 +262,7 @@ Partial Class FrmPartMaster
         Me.CmbUnit.Location = New System.Drawing.Point(232, 84)
         Me.CmbUnit.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.CmbUnit.Name = "CmbUnit"
-        Me.CmbUnit.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ItemData
+        Me.CmbUnit.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbUnit.Size = New System.Drawing.Size(129, 24)
         Me.CmbUnit.TabIndex = 3
         Me.CmbUnit.ValueMember = "UnitID"
@@ -279,7 +279,7 @@ Partial Class FrmPartMaster
         Me.CmbPartGroup.Location = New System.Drawing.Point(17, 48)
         Me.CmbPartGroup.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.CmbPartGroup.Name = "CmbPartGroup"
-        Me.CmbPartGroup.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ItemData
+        Me.CmbPartGroup.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbPartGroup.Size = New System.Drawing.Size(343, 24)
         Me.CmbPartGroup.TabIndex = 1
         Me.CmbPartGroup.ValueMember = "PartGroupID"
@@ -296,7 +296,7 @@ Partial Class FrmPartMaster
         Me.CmbModel.Location = New System.Drawing.Point(17, 15)
         Me.CmbModel.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.CmbModel.Name = "CmbModel"
-        Me.CmbModel.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ItemData
+        Me.CmbModel.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbModel.Size = New System.Drawing.Size(343, 24)
         Me.CmbModel.TabIndex = 0
         Me.CmbModel.ValueMember = "ModelID"
@@ -307,7 +307,7 @@ Partial Class FrmPartMaster
         Me.TxtPartName.ButtonRequered = False
         Me.TxtPartName.ClearOnFormMode = True
         Me.TxtPartName.DataField = "PartName"
-        Me.TxtPartName.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.TEXTTYPE
+        Me.TxtPartName.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtPartName.DisableOnFormMode = True
         Me.TxtPartName.EnterKeyBehaviour = False
         Me.TxtPartName.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -336,7 +336,7 @@ Partial Class FrmPartMaster
         Me.ModiText5.ButtonRequered = False
         Me.ModiText5.ClearOnFormMode = True
         Me.ModiText5.DataField = "RackNo"
-        Me.ModiText5.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.TEXTTYPE
+        Me.ModiText5.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.ModiText5.DisableOnFormMode = True
         Me.ModiText5.EnterKeyBehaviour = False
         Me.ModiText5.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -365,7 +365,7 @@ Partial Class FrmPartMaster
         Me.TxtSaleRate.ButtonRequered = False
         Me.TxtSaleRate.ClearOnFormMode = True
         Me.TxtSaleRate.DataField = "SaleRate"
-        Me.TxtSaleRate.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.CURRENCY
+        Me.TxtSaleRate.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Numeric
         Me.TxtSaleRate.DisableOnFormMode = True
         Me.TxtSaleRate.EnterKeyBehaviour = False
         Me.TxtSaleRate.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -394,7 +394,7 @@ Partial Class FrmPartMaster
         Me.TxtPurRate.ButtonRequered = False
         Me.TxtPurRate.ClearOnFormMode = True
         Me.TxtPurRate.DataField = "PurchaseRate"
-        Me.TxtPurRate.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.CURRENCY
+        Me.TxtPurRate.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Numeric
         Me.TxtPurRate.DisableOnFormMode = True
         Me.TxtPurRate.EnterKeyBehaviour = False
         Me.TxtPurRate.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -423,7 +423,7 @@ Partial Class FrmPartMaster
         Me.TxtOpQty.ButtonRequered = False
         Me.TxtOpQty.ClearOnFormMode = True
         Me.TxtOpQty.DataField = "OpQty"
-        Me.TxtOpQty.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.CURRENCY
+        Me.TxtOpQty.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Numeric
         Me.TxtOpQty.DisableOnFormMode = True
         Me.TxtOpQty.EnterKeyBehaviour = False
         Me.TxtOpQty.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -452,7 +452,7 @@ Partial Class FrmPartMaster
         Me.TxtPartNo.ButtonRequered = False
         Me.TxtPartNo.ClearOnFormMode = True
         Me.TxtPartNo.DataField = "PartNo"
-        Me.TxtPartNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.TEXTTYPE
+        Me.TxtPartNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtPartNo.DisableOnFormMode = True
         Me.TxtPartNo.EnterKeyBehaviour = False
         Me.TxtPartNo.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -535,7 +535,7 @@ Partial Class FrmPartMaster
         Me.CmbSearch.Location = New System.Drawing.Point(98, 20)
         Me.CmbSearch.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.CmbSearch.Name = "CmbSearch"
-        Me.CmbSearch.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ItemData
+        Me.CmbSearch.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbSearch.Size = New System.Drawing.Size(150, 24)
         Me.CmbSearch.TabIndex = 14
         '
@@ -545,7 +545,7 @@ Partial Class FrmPartMaster
         Me.TxtSearch.ButtonRequered = False
         Me.TxtSearch.ClearOnFormMode = True
         Me.TxtSearch.DataField = "ModelName"
-        Me.TxtSearch.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.TEXTTYPE
+        Me.TxtSearch.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtSearch.DisableOnFormMode = True
         Me.TxtSearch.EnterKeyBehaviour = False
         Me.TxtSearch.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

@@ -315,7 +315,7 @@ Public Class FrmSales
         Dim sQry As String = "SELECT StockTrnid, BillNo,CONVERT(Nvarchar(10),BillDate,103) AS [Bill Date], CustmerName,TrnType, FinalAmount FROM SalesMaster WHERE YearID =" & YearDetails("YearID")
         Dim SFrm As New FrmSearch(sQry, "0")
         SFrm.ShowDialog()
-        If SFrm.DialogResult = Windows.Forms.DialogResult.OK Then
+        If SFrm.DialogResult = System.Windows.Forms.DialogResult.OK Then
             ' DisplayRecord reads the bill from this StockTrnid.
             TxtBillNo.ValueText = SFrm.FoundRow("StockTrnid").ToString
             DisplayRecord()
@@ -747,7 +747,7 @@ ErrLabel:
     End Sub
 
     Private Sub DgSaleItem_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DgSaleItem.MouseClick
-        If e.Button = Windows.Forms.MouseButtons.Right Then MnuPopUp.Show()
+        If e.Button = System.Windows.Forms.MouseButtons.Right Then MnuPopUp.Show()
     End Sub
     Private Sub CmbLedger_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CmbLedger.KeyUp
         ' F3 opens ledger entry only when that menu is enabled in the main window; F5 just reloads
@@ -895,7 +895,7 @@ ErrLabel:
         ClsConnection.ReturnTable(strQuery, Dt, "")
         Dim SFrm As New FrmSearch(Dt, "0,1,2,3,4,5")
         SFrm.ShowDialog()
-        If SFrm.DialogResult = Windows.Forms.DialogResult.OK Then
+        If SFrm.DialogResult = System.Windows.Forms.DialogResult.OK Then
             ' Column 3 is Part Name, bound to PartID, and column 2 is Part No.
             DgSaleItem.Item(3, Rowno).Value = SFrm.FoundRow("PartID")
             DgSaleItem.Item(2, Rowno).Value = SFrm.FoundRow("PartNo")

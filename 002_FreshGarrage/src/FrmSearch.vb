@@ -101,7 +101,7 @@ Public Class FrmSearch
                 ' With MultiSelect off and FullRowSelect on, at most one row is selected.
                 Dim drSelect As DataRowView = grdSearch.SelectedRows(0).DataBoundItem
                 FoundRow = drSelect.Row
-                Me.DialogResult = Windows.Forms.DialogResult.OK
+                Me.DialogResult = System.Windows.Forms.DialogResult.OK
                 Me.Close()
             Else
                 MsgBox("No record Selected", MsgBoxStyle.Critical, "Exam")
@@ -112,7 +112,7 @@ Public Class FrmSearch
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
-        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
 

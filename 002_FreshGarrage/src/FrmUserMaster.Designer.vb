@@ -238,7 +238,7 @@ Partial Class FrmUserMaster
         Me.CmbRole.Location = New System.Drawing.Point(17, 105)
         Me.CmbRole.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.CmbRole.Name = "CmbRole"
-        Me.CmbRole.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ValueField
+        Me.CmbRole.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbRole.Size = New System.Drawing.Size(176, 24)
         Me.CmbRole.TabIndex = 2
         Me.CmbRole.ValueMember = "RoleID"
@@ -249,7 +249,7 @@ Partial Class FrmUserMaster
         Me.TxtPassward.ButtonRequered = False
         Me.TxtPassward.ClearOnFormMode = True
         Me.TxtPassward.DataField = "Passward"
-        Me.TxtPassward.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.StringType
+        Me.TxtPassward.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtPassward.DisableOnFormMode = True
         Me.TxtPassward.EnterKeyBehaviour = False
         Me.TxtPassward.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -278,7 +278,7 @@ Partial Class FrmUserMaster
         Me.TxtFullName.ButtonRequered = True
         Me.TxtFullName.ClearOnFormMode = True
         Me.TxtFullName.DataField = "FullName"
-        Me.TxtFullName.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.StringType
+        Me.TxtFullName.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtFullName.DisableOnFormMode = True
         Me.TxtFullName.EnterKeyBehaviour = False
         Me.TxtFullName.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -307,7 +307,7 @@ Partial Class FrmUserMaster
         Me.TxtUserName.ButtonRequered = False
         Me.TxtUserName.ClearOnFormMode = True
         Me.TxtUserName.DataField = "UserName"
-        Me.TxtUserName.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.StringType
+        Me.TxtUserName.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtUserName.DisableOnFormMode = True
         Me.TxtUserName.EnterKeyBehaviour = False
         Me.TxtUserName.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -360,7 +360,7 @@ Partial Class FrmUserMaster
         Me.CmbSearch.Location = New System.Drawing.Point(98, 20)
         Me.CmbSearch.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.CmbSearch.Name = "CmbSearch"
-        Me.CmbSearch.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ValueField
+        Me.CmbSearch.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbSearch.Size = New System.Drawing.Size(150, 24)
         Me.CmbSearch.TabIndex = 9
         '
@@ -370,7 +370,7 @@ Partial Class FrmUserMaster
         Me.TxtSearch.ButtonRequered = False
         Me.TxtSearch.ClearOnFormMode = True
         Me.TxtSearch.DataField = "ModelName"
-        Me.TxtSearch.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.StringType
+        Me.TxtSearch.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtSearch.DisableOnFormMode = True
         Me.TxtSearch.EnterKeyBehaviour = False
         Me.TxtSearch.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

@@ -254,7 +254,7 @@ Partial Class FrmVeichaleRegister
         Me.TxtCoAddress.ButtonRequered = False
         Me.TxtCoAddress.ClearOnFormMode = True
         Me.TxtCoAddress.DataField = "CoAddress"
-        Me.TxtCoAddress.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.NumericData
+        Me.TxtCoAddress.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtCoAddress.DisableOnFormMode = True
         Me.TxtCoAddress.EnterKeyBehaviour = False
         Me.TxtCoAddress.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -283,7 +283,7 @@ Partial Class FrmVeichaleRegister
         Me.TxtInsuranceCo.ButtonRequered = False
         Me.TxtInsuranceCo.ClearOnFormMode = True
         Me.TxtInsuranceCo.DataField = "InsuranceCompany"
-        Me.TxtInsuranceCo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.NumericData
+        Me.TxtInsuranceCo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtInsuranceCo.DisableOnFormMode = True
         Me.TxtInsuranceCo.EnterKeyBehaviour = False
         Me.TxtInsuranceCo.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -322,7 +322,7 @@ Partial Class FrmVeichaleRegister
         Me.TxtInsuranceNo.ButtonRequered = False
         Me.TxtInsuranceNo.ClearOnFormMode = True
         Me.TxtInsuranceNo.DataField = "InsuranceNo"
-        Me.TxtInsuranceNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.NumericData
+        Me.TxtInsuranceNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtInsuranceNo.DisableOnFormMode = True
         Me.TxtInsuranceNo.EnterKeyBehaviour = False
         Me.TxtInsuranceNo.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -379,7 +379,7 @@ Partial Class FrmVeichaleRegister
         Me.TxtFitnessCertNo.ButtonRequered = False
         Me.TxtFitnessCertNo.ClearOnFormMode = True
         Me.TxtFitnessCertNo.DataField = "FitnessCertNo"
-        Me.TxtFitnessCertNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.NumericData
+        Me.TxtFitnessCertNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtFitnessCertNo.DisableOnFormMode = True
         Me.TxtFitnessCertNo.EnterKeyBehaviour = False
         Me.TxtFitnessCertNo.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -681,7 +681,7 @@ Partial Class FrmVeichaleRegister
         Me.CmbLedger.Location = New System.Drawing.Point(10, 5)
         Me.CmbLedger.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.CmbLedger.Name = "CmbLedger"
-        Me.CmbLedger.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.IDValue
+        Me.CmbLedger.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbLedger.Size = New System.Drawing.Size(333, 24)
         Me.CmbLedger.TabIndex = 12
         Me.CmbLedger.ValueMember = "LedgerID"
@@ -744,7 +744,7 @@ Partial Class FrmVeichaleRegister
         Me.CmbClass.Location = New System.Drawing.Point(10, 197)
         Me.CmbClass.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
         Me.CmbClass.Name = "CmbClass"
-        Me.CmbClass.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.TextValue
+        Me.CmbClass.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboText
         Me.CmbClass.Size = New System.Drawing.Size(168, 24)
         Me.CmbClass.TabIndex = 5
         Me.CmbClass.ValueMember = "Class"
@@ -762,7 +762,7 @@ Partial Class FrmVeichaleRegister
         Me.CmbFuleUse.Location = New System.Drawing.Point(10, 163)
         Me.CmbFuleUse.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
         Me.CmbFuleUse.Name = "CmbFuleUse"
-        Me.CmbFuleUse.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.TextValue
+        Me.CmbFuleUse.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboText
         Me.CmbFuleUse.Size = New System.Drawing.Size(168, 24)
         Me.CmbFuleUse.TabIndex = 4
         Me.CmbFuleUse.ValueMember = "FuleUse"
@@ -781,7 +781,7 @@ Partial Class FrmVeichaleRegister
         Me.CmbModel.Location = New System.Drawing.Point(10, 96)
         Me.CmbModel.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
         Me.CmbModel.Name = "CmbModel"
-        Me.CmbModel.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.IDValue
+        Me.CmbModel.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbModel.Size = New System.Drawing.Size(168, 24)
         Me.CmbModel.TabIndex = 2
         Me.CmbModel.ValueMember = "ModelID"
@@ -792,7 +792,7 @@ Partial Class FrmVeichaleRegister
         Me.TxChassisNo.ButtonRequered = False
         Me.TxChassisNo.ClearOnFormMode = True
         Me.TxChassisNo.DataField = "ChassisNo"
-        Me.TxChassisNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.NumericData
+        Me.TxChassisNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxChassisNo.DisableOnFormMode = True
         Me.TxChassisNo.EnterKeyBehaviour = False
         Me.TxChassisNo.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -821,7 +821,7 @@ Partial Class FrmVeichaleRegister
         Me.TxtRemark.ButtonRequered = False
         Me.TxtRemark.ClearOnFormMode = True
         Me.TxtRemark.DataField = "Remark"
-        Me.TxtRemark.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.NumericData
+        Me.TxtRemark.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtRemark.DisableOnFormMode = True
         Me.TxtRemark.EnterKeyBehaviour = False
         Me.TxtRemark.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -850,7 +850,7 @@ Partial Class FrmVeichaleRegister
         Me.TxtAddress.ButtonRequered = False
         Me.TxtAddress.ClearOnFormMode = True
         Me.TxtAddress.DataField = ""
-        Me.TxtAddress.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.NumericData
+        Me.TxtAddress.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtAddress.DisableOnFormMode = True
         Me.TxtAddress.Enabled = False
         Me.TxtAddress.EnterKeyBehaviour = False
@@ -880,7 +880,7 @@ Partial Class FrmVeichaleRegister
         Me.TxtRegNo.ButtonRequered = False
         Me.TxtRegNo.ClearOnFormMode = True
         Me.TxtRegNo.DataField = "RegNo"
-        Me.TxtRegNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.NumericData
+        Me.TxtRegNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtRegNo.DisableOnFormMode = True
         Me.TxtRegNo.EnterKeyBehaviour = False
         Me.TxtRegNo.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -909,7 +909,7 @@ Partial Class FrmVeichaleRegister
         Me.TxtEngineNo.ButtonRequered = False
         Me.TxtEngineNo.ClearOnFormMode = True
         Me.TxtEngineNo.DataField = "EngineNo"
-        Me.TxtEngineNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.NumericData
+        Me.TxtEngineNo.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtEngineNo.DisableOnFormMode = True
         Me.TxtEngineNo.EnterKeyBehaviour = False
         Me.TxtEngineNo.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -982,7 +982,7 @@ Partial Class FrmVeichaleRegister
         Me.CmbSearch.Location = New System.Drawing.Point(114, 25)
         Me.CmbSearch.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
         Me.CmbSearch.Name = "CmbSearch"
-        Me.CmbSearch.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.IDValue
+        Me.CmbSearch.SaveType = Fresh.Windows.Controls.ComboBox.eSaveTypeValue.ComboValue
         Me.CmbSearch.Size = New System.Drawing.Size(245, 24)
         Me.CmbSearch.TabIndex = 14
         '
@@ -992,7 +992,7 @@ Partial Class FrmVeichaleRegister
         Me.TxtSearch.ButtonRequered = False
         Me.TxtSearch.ClearOnFormMode = True
         Me.TxtSearch.DataField = "ModelName"
-        Me.TxtSearch.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.NumericData
+        Me.TxtSearch.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtSearch.DisableOnFormMode = True
         Me.TxtSearch.EnterKeyBehaviour = False
         Me.TxtSearch.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

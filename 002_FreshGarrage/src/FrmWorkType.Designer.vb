@@ -118,7 +118,7 @@ Partial Class FrmWorkType
         Me.TxtWorkType.ButtonRequered = False
         Me.TxtWorkType.ClearOnFormMode = True
         Me.TxtWorkType.DataField = "WorkType"
-        Me.TxtWorkType.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Character
+        Me.TxtWorkType.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.Charater
         Me.TxtWorkType.DisableOnFormMode = True
         Me.TxtWorkType.EnterKeyBehaviour = False
         Me.TxtWorkType.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

@@ -129,7 +129,7 @@ Partial Class FrmChangePassward
         Me.TxtNewPassward2.ButtonRequered = False
         Me.TxtNewPassward2.ClearOnFormMode = True
         Me.TxtNewPassward2.DataField = "Passward"
-        Me.TxtNewPassward2.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.VarChar
+        Me.TxtNewPassward2.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtNewPassward2.DisableOnFormMode = True
         Me.TxtNewPassward2.EnterKeyBehaviour = False
         Me.TxtNewPassward2.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -158,7 +158,7 @@ Partial Class FrmChangePassward
         Me.TxtNewPassward1.ButtonRequered = False
         Me.TxtNewPassward1.ClearOnFormMode = True
         Me.TxtNewPassward1.DataField = ""
-        Me.TxtNewPassward1.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.VarChar
+        Me.TxtNewPassward1.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtNewPassward1.DisableOnFormMode = True
         Me.TxtNewPassward1.EnterKeyBehaviour = False
         Me.TxtNewPassward1.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -187,7 +187,7 @@ Partial Class FrmChangePassward
         Me.TxtPassward.ButtonRequered = False
         Me.TxtPassward.ClearOnFormMode = True
         Me.TxtPassward.DataField = ""
-        Me.TxtPassward.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.VarChar
+        Me.TxtPassward.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtPassward.DisableOnFormMode = True
         Me.TxtPassward.EnterKeyBehaviour = False
         Me.TxtPassward.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -216,7 +216,7 @@ Partial Class FrmChangePassward
         Me.TxtUserName.ButtonRequered = False
         Me.TxtUserName.ClearOnFormMode = True
         Me.TxtUserName.DataField = ""
-        Me.TxtUserName.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.VarChar
+        Me.TxtUserName.DataType = Fresh.Windows.Controls.ModiText.EnumDataType.AlphaNumeric
         Me.TxtUserName.DisableOnFormMode = True
         Me.TxtUserName.EnterKeyBehaviour = False
         Me.TxtUserName.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
