@@ -16,14 +16,18 @@ Module MainModule
 
     Public Sub Main()
         Application.EnableVisualStyles()
-        Dim Dt As New DataTable
-        ClsConnection.ReturnTable("SELECT FirmName, FirmAddress, ContactPerson, MobileNo, PhoneNo, TINNo FROM FirmDetails", Dt, "FirmDetails")
-        FirmDetails = Dt.Rows(0)
+        LoadFirmDetails()
         FrmLogin.ShowDialog()
         If Not FrmLogin.blnLoginSuccessfull Then End
         My.Settings.Save()
         Application.Run(FrmMDI)
         My.Settings.Save()
+    End Sub
+
+    Public Sub LoadFirmDetails()
+        Dim Dt As New DataTable
+        ClsConnection.ReturnTable("SELECT FirmName, FirmAddress, ContactPerson, MobileNo, PhoneNo, TINNo FROM FirmDetails", Dt, "FirmDetails")
+        FirmDetails = Dt.Rows(0)
     End Sub
 
     ''' <summary>
