@@ -3,25 +3,16 @@ Imports Fresh.Windows.Controls
 
 ''' <summary>The start: login, FrmMDI with its menus, rights and the module's helpers.</summary>
 Public Class StartTests
-    Private Shared Function LogIn(ByVal UserName As String, ByVal Passward As String, ByVal Dlg As Dialogs) As FrmLogin
-        Dim Frm As New FrmLogin
-        Frm.Show()
-        Find(Of ModiText)(Frm, "txtUserNm").Text = UserName
-        Find(Of ModiText)(Frm, "txtPassword").Text = Passward
-        Find(Of Button)(Frm, "OK").PerformClick()
-        Return Frm
-    End Function
-
     <Fact>
     Public Sub LoginRefusesEmptyFieldsUnknownUsersAndWrongPasswords()
         Using Dlg As New Dialogs
             FrmLogin.blnLoginSuccessfull = False
-            Dim Frm As FrmLogin = LogIn("Admin", "", Dlg)
+            Dim Frm As FrmLogin = LogIn("Admin", "")
             Assert.Contains("comlpulsory", Dlg.Last)
             Assert.NotEqual("", Frm.ErrProvider.GetError(Find(Of ModiText)(Frm, "txtPassword")))
-            LogIn("Nobody", "admin", Dlg)
+            LogIn("Nobody", "admin")
             Assert.Contains("Invalid user name", Dlg.Last)
-            LogIn("Admin", "wrong", Dlg)
+            LogIn("Admin", "wrong")
             Assert.Contains("Invalid password", Dlg.Last)
             Assert.False(FrmLogin.blnLoginSuccessfull)
         End Using
@@ -31,18 +22,18 @@ Public Class StartTests
     Public Sub LoginOpensTheMainWindowWithTheFirmAndTheRolesMenus()
         Using Dlg As New Dialogs
             MainModule.LoadFirmDetails()
-            Dim Frm As FrmLogin = LogIn("admin", "ADMIN", Dlg)
+            Dim Frm As FrmLogin = LogIn("admin", "ADMIN")
             Assert.True(FrmLogin.blnLoginSuccessfull)
             Assert.Equal(DialogResult.OK, Frm.DialogResult)
             Assert.Equal(1, CInt(MainModule.UserDetails("UserID")))
-            Dim Mdi As FrmMDI = Global.Fresh.Garrage.My.MyProject.Forms.FrmMDI
+            Dim Mdi As FrmMDI = Forms.FrmMDI
             Mdi.Show()
             Assert.Equal("Garage Plus - My Garage", Mdi.Text)
             Assert.Equal("Admin", Mdi.SLblUserName.Text)
             Assert.True(Mdi.mnuM_PartGroup.Enabled)
             Assert.True(Mdi.MnuU_UserRights.Enabled)
             Assert.Empty(Dlg.Seen)
-            Global.Fresh.Garrage.My.MyProject.Forms.FrmMDI = Nothing
+            Forms.FrmMDI = Nothing
         End Using
     End Sub
 End Class

@@ -1,0 +1,59 @@
+Imports System.Reflection
+Imports Fresh.Garrage
+Imports Fresh.Windows.Controls
+
+''' <summary>The program as a user has it: logged in, FrmMDI shown, forms opened from its menus.</summary>
+Friend Module App
+    Public ReadOnly Property Forms As Global.Fresh.Garrage.My.MyProject.MyForms
+        Get
+            Return Global.Fresh.Garrage.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public Function LogIn(ByVal UserName As String, ByVal Passward As String) As FrmLogin
+        Dim Frm As New FrmLogin
+        Frm.Show()
+        Find(Of ModiText)(Frm, "txtUserNm").Text = UserName
+        Find(Of ModiText)(Frm, "txtPassword").Text = Passward
+        Find(Of Button)(Frm, "OK").PerformClick()
+        Return Frm
+    End Function
+
+    ''' <summary>FrmMDI after the given user logged in, as the program's start leaves it.</summary>
+    Public Function Mdi(Optional ByVal UserName As String = "Admin", Optional ByVal Passward As String = "admin") As FrmMDI
+        If MainModule.UserDetails Is Nothing OrElse Not String.Equals(CStr(MainModule.UserDetails("UserName")), UserName, StringComparison.OrdinalIgnoreCase) Then
+            Forms.FrmMDI = Nothing
+            MainModule.LoadFirmDetails()
+            Using New Dialogs
+                LogIn(UserName, Passward)
+            End Using
+        End If
+        Forms.FrmMDI.Show()
+        Return Forms.FrmMDI
+    End Function
+
+    Public Sub CloseAll()
+        For Each Child As System.Windows.Forms.Form In Forms.FrmMDI.MdiChildren
+            Child.Close()
+        Next
+    End Sub
+
+    Public Sub DoubleClick(ByVal Grid As DataGridView, ByVal RowIndex As Integer)
+        Grid.CurrentCell = Grid.Rows(RowIndex).Cells.Cast(Of DataGridViewCell)().First(Function(C) C.Visible)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Grid, New Object() {EventArgs.Empty})
+    End Sub
+
+    Public Function Rows(ByVal Sql As String) As DataTable
+        Dim Dt As New DataTable
+        ClsConnection.ReturnTable(Sql, Dt)
+        Return Dt
+    End Function
+
+    Public Function Value(ByVal Sql As String) As Object
+        Return New ClsConnection().ReturnValue(Sql, True, DBNull.Value)
+    End Function
+
+    Public Sub Exec(ByVal Sql As String)
+        Call New ClsConnection().ExecuteQry(Sql)
+    End Sub
+End Module
