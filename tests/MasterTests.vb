@@ -60,4 +60,104 @@ Public Class MasterTests
             Exec("DELETE FROM Make WHERE MakeID = " & MakeID)
         End Using
     End Sub
+    Private Shared Function RowOf(ByVal Grid As DataGridView, ByVal Filter As String) As Integer
+        Dim View As DataView = DirectCast(Grid.DataSource, DataTable).DefaultView
+        For i As Integer = 0 To View.Count - 1
+            If View.Table.Select(Filter).Contains(View(i).Row) Then Return i
+        Next
+        Return -1
+    End Function
+
+    Private Shared Sub Search(ByVal Frm As Control, ByVal Column As String, ByVal Text As String)
+        Find(Of System.Windows.Forms.ComboBox)(Frm, "CmbSearch").Text = Column
+        Dim Box As ModiText = Find(Of ModiText)(Frm, "TxtSearch")
+        Box.Text = Text
+        Press(Box, ChrW(13))
+    End Sub
+
+    <Fact>
+    Public Sub PartMasterAddSearchEditDelete()
+        Using Dlg As New Dialogs
+            Exec("INSERT INTO PartGroup (PartGroupID, PartGroupName) VALUES (501, 'Filters')")
+            Mdi().mnuM_PartMaster.PerformClick()
+            Dim Frm As FrmPartMaster = Forms.FrmPartMaster
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbPartGroup").SelectedValue = 501
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbUnit").SelectedValue = 1
+            Find(Of ModiText)(Frm, "TxtPartNo").Text = "OF-1"
+            Find(Of ModiText)(Frm, "TxtPartName").Text = "Oil filter"
+            Find(Of ModiText)(Frm, "TxtSaleRate").Text = "250"
+            Find(Of ModiText)(Frm, "TxtPurRate").Text = "200"
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Contains("Record saved", Dlg.Last)
+            Assert.Equal(250.0, CDbl(Value("SELECT LastSaleRate FROM PartMaster WHERE PartName = 'Oil filter'")))
+
+            Find(Of Button)(Frm, "BtnNew").PerformClick()
+            Dim Grid As DataGridView = Find(Of DataGridView)(Frm, "DgPartList")
+            Search(Frm, "PartName", "oil")
+            Assert.Equal(1, DirectCast(Grid.DataSource, DataTable).DefaultView.Count)
+            DoubleClick(Grid, 0)
+            Assert.Equal("Oil filter", Find(Of ModiText)(Frm, "TxtPartName").Text)
+            Find(Of ModiText)(Frm, "TxtSaleRate").Text = "275"
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Equal(275.0, CDbl(Value("SELECT SaleRate FROM PartMaster WHERE PartName = 'Oil filter'")))
+            Find(Of Button)(Frm, "BtnDelete").PerformClick()
+            Assert.Equal(0, Rows("SELECT * FROM PartMaster WHERE PartName = 'Oil filter'").Rows.Count)
+            Exec("DELETE FROM PartGroup WHERE PartGroupID = 501")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DesignationAndEmployeeAddSearchEditDelete()
+        Using Dlg As New Dialogs
+            Mdi().mnuM_DesignationMaster.PerformClick()
+            Dim Frm As FrmDesignation = Forms.FrmDesignation
+            Find(Of ModiText)(Frm, "TxtDesignation").Text = "Mechanic"
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Dim DesignationID As Integer = CInt(Value("SELECT DesignationID FROM DesignationMaster WHERE Designation = 'Mechanic'"))
+
+            Mdi().mnuM_EmployeeMaster.PerformClick()
+            Dim Emp As FrmEmployeeMaster = Forms.FrmEmployeeMaster
+            Find(Of ModiText)(Emp, "TxtEmployeeName").Text = "Ravi Kumar"
+            Find(Of ModiText)(Emp, "TxtCityName").Text = "Pune"
+            Find(Of Fresh.Windows.Controls.ComboBox)(Emp, "CmbDesignation").SelectedValue = DesignationID
+            Find(Of Button)(Emp, "BtnSave").PerformClick()
+            Assert.Contains("Record saved", Dlg.Last)
+            Assert.Equal("Pune", Value("SELECT CityName FROM EmployeeMaster WHERE EmployeeName = 'Ravi Kumar'"))
+
+            Dim Grid As DataGridView = Find(Of DataGridView)(Emp, "DgPartList")
+            Search(Emp, "EmployeeName", "ravi")
+            Assert.Equal(1, DirectCast(Grid.DataSource, DataTable).DefaultView.Count)
+            DoubleClick(Grid, 0)
+            Find(Of ModiText)(Emp, "TxtCityName").Text = "Mumbai"
+            Find(Of Button)(Emp, "BtnSave").PerformClick()
+            Assert.Equal("Mumbai", Value("SELECT CityName FROM EmployeeMaster WHERE EmployeeName = 'Ravi Kumar'"))
+
+            DoubleClick(Find(Of DataGridView)(Frm, "DgDesignation"), RowOf(Find(Of DataGridView)(Frm, "DgDesignation"), "Designation = 'Mechanic'"))
+            Find(Of Button)(Frm, "BtnDelete").PerformClick()
+            Assert.Contains("used in another record", Dlg.Last)
+
+            Find(Of Button)(Emp, "BtnDelete").PerformClick()
+            Assert.Equal(0, Rows("SELECT * FROM EmployeeMaster").Rows.Count)
+            Find(Of Button)(Frm, "BtnDelete").PerformClick()
+            Assert.Equal(0, Rows("SELECT * FROM DesignationMaster").Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WorkTypeAddEditDelete()
+        Using Dlg As New Dialogs
+            Mdi().mnuM_WorkType.PerformClick()
+            Dim Frm As FrmWorkType = Forms.FrmWorkType
+            Find(Of ModiText)(Frm, "TxtWorkType").Text = "Denting"
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Dim Grid As DataGridView = Find(Of DataGridView)(Frm, "DgWorkTYpe")
+            Find(Of Button)(Frm, "BtnNew").PerformClick()
+            DoubleClick(Grid, RowOf(Grid, "WorkType = 'Denting'"))
+            Find(Of ModiText)(Frm, "TxtWorkType").Text = "Denting and painting"
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Equal(1, Rows("SELECT * FROM WorkType WHERE WorkType = 'Denting and painting'").Rows.Count)
+            Find(Of Button)(Frm, "BtnDelete").PerformClick()
+            Assert.Equal(0, Rows("SELECT * FROM WorkType WHERE WorkType LIKE 'Denting%'").Rows.Count)
+        End Using
+    End Sub
 End Class
