@@ -160,4 +160,102 @@ Public Class MasterTests
             Assert.Equal(0, Rows("SELECT * FROM WorkType WHERE WorkType LIKE 'Denting%'").Rows.Count)
         End Using
     End Sub
+    <Fact>
+    Public Sub LabourChargesWithDetailRowsAddSearchEditDelete()
+        Using Dlg As New Dialogs
+            Exec("INSERT INTO WorkType (WorkTypeID, WorkType) VALUES (601, 'Service')")
+            Exec("INSERT INTO Make (MakeID, MakeName) VALUES (601, 'Maruti')")
+            Exec("INSERT INTO Model (ModelID, MakeID, ModelName) VALUES (601, 601, 'Swift')")
+            Mdi().mnuM_laboureCharges.PerformClick()
+            Dim Frm As FrmLabourCharges = Forms.FrmLabourCharges
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbWorkType").SelectedValue = 601
+            Find(Of ModiText)(Frm, "TxtWorkHeading").Text = "Oil change"
+            Dim Charges As DataTable = DirectCast(Find(Of DataGridView)(Frm, "DgCharges").DataSource, DataTable)
+            Charges.Select("ModelID = 601")(0)("WorkShopCharges") = 300
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Contains("Record saved", Dlg.Last)
+            Dim WorkID As Integer = CInt(Value("SELECT WorkID FROM WorkMaster WHERE WorkHeading = 'Oil change'"))
+            Assert.Equal(300.0, CDbl(Value("SELECT WorkShopCharges FROM WorkDetail WHERE WorkID = " & WorkID & " AND ModelID = 601")))
+
+            Find(Of Button)(Frm, "BtnNew").PerformClick()
+            Search(Frm, "WorkHeading", "Oil")
+            DoubleClick(Find(Of DataGridView)(Frm, "DgPartList"), 0)
+            Charges = DirectCast(Find(Of DataGridView)(Frm, "DgCharges").DataSource, DataTable)
+            Charges.Select("ModelID = 601")(0)("WorkShopCharges") = 350
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Equal(350.0, CDbl(Value("SELECT WorkShopCharges FROM WorkDetail WHERE WorkID = " & WorkID)))
+            Assert.Equal(1, Rows("SELECT * FROM WorkDetail").Rows.Count)
+
+            Find(Of Button)(Frm, "BtnDelete").PerformClick()
+            Assert.Equal(0, Rows("SELECT * FROM WorkMaster").Rows.Count)
+            Exec("DELETE FROM Model WHERE ModelID = 601")
+            Exec("DELETE FROM Make WHERE MakeID = 601")
+            Exec("DELETE FROM WorkType WHERE WorkTypeID = 601")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LedgerAddSearchEditDeleteByLedgerType()
+        Using Dlg As New Dialogs
+            Mdi().mnuM_LedgerMaster.PerformClick()
+            Dim Frm As FrmAccountLedger = Forms.FrmAccountLedger
+            Find(Of OptionButton)(Frm, "OptSupplier").Checked = True
+            Dim Group As Fresh.Windows.Controls.ComboBox = Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbLedgerGroup")
+            Assert.Equal(1, DirectCast(Group.DataSource, DataTable).DefaultView.Count)
+            Group.SelectedValue = 2
+            Find(Of ModiText)(Frm, "TxtLedgerName").Text = "Auto Spares"
+            Find(Of ModiText)(Frm, "TxtCity").Text = "Nashik"
+            Find(Of System.Windows.Forms.ComboBox)(Frm, "CmbDrCr").Text = "Credit"
+            Find(Of ModiText)(Frm, "TxtOpBal").Text = "1500"
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Contains("Record saved", Dlg.Last)
+            Dim Saved As DataRow = Rows("SELECT LedgerType, PartyName, CrOpening, DrOpening FROM Ledger WHERE LedgerName = 'Auto Spares'").Rows(0)
+            Assert.Equal("SUPPLIER", Saved("LedgerType"))
+            Assert.Equal(1500.0, Saved("CrOpening"))
+            Assert.Equal(0.0, Saved("DrOpening"))
+
+            Find(Of Button)(Frm, "BtnNew").PerformClick()
+            Search(Frm, "City", "Nash")
+            DoubleClick(Find(Of DataGridView)(Frm, "DgPartList"), 0)
+            Assert.Equal("Credit", Find(Of System.Windows.Forms.ComboBox)(Frm, "CmbDrCr").Text)
+            Find(Of ModiText)(Frm, "TxtCity").Text = "Pune"
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Equal("Pune", Value("SELECT City FROM Ledger WHERE LedgerName = 'Auto Spares'"))
+            Find(Of Button)(Frm, "BtnDelete").PerformClick()
+            Assert.Equal(0, Rows("SELECT * FROM Ledger WHERE LedgerName = 'Auto Spares'").Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VehicleAddSearchEditDelete()
+        Using Dlg As New Dialogs
+            Exec("INSERT INTO Ledger (LedgerID, LedgerGroupID, LedgerName, LedgerType, PartyName, City) VALUES (701, 1, 'Sunil Patil', 'CUSTOMER', 'Sunil Patil', 'Satara')")
+            Exec("INSERT INTO Make (MakeID, MakeName) VALUES (701, 'Honda')")
+            Exec("INSERT INTO Model (ModelID, MakeID, ModelName) VALUES (701, 701, 'City')")
+            Mdi().mnuM_VeichaleRegister.PerformClick()
+            Dim Frm As FrmVeichaleRegister = Forms.FrmVeichaleRegister
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbLedger").SelectedValue = 701
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbModel").SelectedValue = 701
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbFuleUse").Text = "Petrol"
+            Find(Of ModiText)(Frm, "TxtRegNo").Text = "MH 11 AB 1234"
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Contains("Record saved", Dlg.Last)
+            Assert.Equal("Petrol", Value("SELECT FuleUse FROM VehicleRegister WHERE RegNo = 'MH 11 AB 1234'"))
+
+            Find(Of Button)(Frm, "BtnNew").PerformClick()
+            Search(Frm, "Make Model", "Honda")
+            Dim Grid As DataGridView = Find(Of DataGridView)(Frm, "DgPartList")
+            Assert.Equal(1, DirectCast(Grid.DataSource, DataTable).DefaultView.Count)
+            DoubleClick(Grid, 0)
+            Assert.Equal("MH 11 AB 1234", Find(Of ModiText)(Frm, "TxtRegNo").Text)
+            Find(Of ModiText)(Frm, "TxtEngineNo").Text = "E123"
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Equal("E123", Value("SELECT EngineNo FROM VehicleRegister WHERE RegNo = 'MH 11 AB 1234'"))
+            Find(Of Button)(Frm, "BtnDelete").PerformClick()
+            Assert.Equal(0, Rows("SELECT * FROM VehicleRegister").Rows.Count)
+            Exec("DELETE FROM Model WHERE ModelID = 701")
+            Exec("DELETE FROM Make WHERE MakeID = 701")
+            Exec("DELETE FROM Ledger WHERE LedgerID = 701")
+        End Using
+    End Sub
 End Class
