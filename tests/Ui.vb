@@ -36,12 +36,27 @@ Public Class Dialogs
     Public Answer As DialogResult = DialogResult.Yes
     Private WithEvents Ticker As New Timer With {.Interval = 50}
 
+    Private ReadOnly Actions As New Dictionary(Of Type, Action(Of System.Windows.Forms.Form))
+    Private ReadOnly Handled As New List(Of System.Windows.Forms.Form)
+
     Public Sub New()
         Ticker.Start()
     End Sub
 
+    ''' <summary>Runs Act once on each form of type T that opens, such as a modal dialog.</summary>
+    Public Sub OnShown(Of T As System.Windows.Forms.Form)(ByVal Act As Action(Of T))
+        Actions(GetType(T)) = Sub(F) Act(DirectCast(F, T))
+    End Sub
+
     Private Sub Ticker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Ticker.Tick
         For Each Frm As System.Windows.Forms.Form In Application.OpenForms.Cast(Of System.Windows.Forms.Form)().ToList()
+            If Actions.ContainsKey(Frm.GetType) AndAlso Frm.Visible AndAlso Not Handled.Contains(Frm) Then
+                Handled.Add(Frm)
+                Dim Act As Action(Of System.Windows.Forms.Form) = Actions(Frm.GetType)
+                Dim Shown As System.Windows.Forms.Form = Frm
+                Frm.BeginInvoke(New MethodInvoker(Sub() Act(Shown)))
+                Continue For
+            End If
             Dim Text As String
             If Frm.GetType.Name = "MessageBoxForm" Then
                 Text = CStr(Frm.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Frm))
@@ -63,7 +78,14 @@ Public Class Dialogs
         End Get
     End Property
 
+    ''' <summary>Disposes the dialogs and the stray forms a test left, as modal forms aren't disposed on Close.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         Ticker.Dispose()
+        For Each Frm As System.Windows.Forms.Form In Application.OpenForms.Cast(Of System.Windows.Forms.Form)().ToList()
+            If Not TypeOf Frm Is Fresh.Garrage.FrmMDI AndAlso Frm.MdiParent Is Nothing Then Frm.Dispose()
+        Next
+        For Each Frm As System.Windows.Forms.Form In Handled
+            Frm.Dispose()
+        Next
     End Sub
 End Class
