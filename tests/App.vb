@@ -57,3 +57,25 @@ Friend Module App
         Call New ClsConnection().ExecuteQry(Sql)
     End Sub
 End Module
+
+Friend Module Grid
+    ''' <summary>Enters Value in a cell as a user's edit does: the cell becomes current, takes the value and ends its edit.</summary>
+    Public Sub EditCell(ByVal Grd As DataGridView, ByVal ColumnName As String, ByVal Row As Integer, ByVal Value As Object)
+        Dim Column As Integer = Grd.Columns(ColumnName).Index
+        Grd.CurrentCell = Grd.Item(Column, Row)
+        Grd.Item(Column, Row).Value = Value
+        GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Grd, New Object() {New DataGridViewCellEventArgs(Column, Row)})
+    End Sub
+
+    ''' <summary>Picks the row of FrmSearch whose first column holds Key, as a double click does.</summary>
+    Public Sub PickInSearch(ByVal Frm As Fresh.Garrage.FrmSearch, ByVal Key As Object)
+        Dim Grd As DataGridView = Find(Of DataGridView)(Frm, "grdSearch")
+        For Each Row As DataGridViewRow In Grd.Rows
+            If Row.Cells(0).Value.ToString = Key.ToString Then
+                Grd.CurrentCell = Row.Cells.Cast(Of DataGridViewCell)().First(Function(C) C.Visible)
+                Row.Selected = True
+            End If
+        Next
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Grd, New Object() {EventArgs.Empty})
+    End Sub
+End Module

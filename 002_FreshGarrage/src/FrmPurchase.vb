@@ -521,7 +521,7 @@ Public Class FrmPurchase
             Case UCase("INS_StockLedger")
                 Cmd.CommandText = "INSERT INTO StockLedger (StockTrnid, TrnType, PartID, TrDate, InwardQty, Rate, VatLedgerID, VatRate, VatAmount, FinalRate, FinalAmount,YearID) VALUES (@StockTrnid,@TrnType,@PartID,@TrDate,@InwardQty,@Rate,@VatLedgerID,@VatRate,@VatAmount,@FinalRate,@FinalAmount,@YearID)"
                 Cmd.Parameters.Add("@StockTrnid", SqlDbType.Int)
-                Cmd.Parameters.Add("@TrnType", SqlDbType.NVarChar, 10).Value = "SALE"
+                Cmd.Parameters.Add("@TrnType", SqlDbType.NVarChar, 10).Value = "PURCHASE"
                 Cmd.Parameters.Add("@PartID", SqlDbType.Int)
                 Cmd.Parameters.Add("@TrDate", SqlDbType.DateTime)
                 Cmd.Parameters.Add("@InwardQty", SqlDbType.Float)

@@ -1,0 +1,80 @@
+Imports Fresh.Garrage
+Imports Fresh.Windows.Controls
+
+''' <summary>Purchases, sales, vouchers and job cards from FrmMDI's Transaction menu.</summary>
+Public Class TransactionTests
+    Implements IDisposable
+
+    Public Sub New()
+        Exec("INSERT INTO PartGroup (PartGroupID, PartGroupName) VALUES (1001, 'Lubricants')")
+        Exec("INSERT INTO PartMaster (PartID, PartGroupID, PartNo, PartName, UnitID, PurchaseRate, SaleRate, OpQty) VALUES (1001, 1001, 'EO-1', 'Engine oil', 2, 80, 100, 0)")
+        Exec("INSERT INTO PartMaster (PartID, PartGroupID, PartNo, PartName, UnitID, PurchaseRate, SaleRate, OpQty) VALUES (1002, 1001, 'CL-1', 'Coolant', 2, 40, 50, 0)")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+        For Each Table As String In New String() {"AccountVoucherDet", "AccountVoucher", "StockLedger", "PurchaseMaster", "SalesMaster"}
+            Exec("DELETE FROM " & Table)
+        Next
+        Exec("DELETE FROM PartMaster WHERE PartGroupID = 1001")
+        Exec("DELETE FROM PartGroup WHERE PartGroupID = 1001")
+    End Sub
+
+    Private Shared Sub AddItem(ByVal Frm As Control, ByVal Items As DataGridView, ByVal PartID As Integer, ByVal Rate As Double, ByVal Qty As Double, ByVal TaxLedgerID As Integer)
+        Find(Of Button)(Frm, "btnInsert").PerformClick()
+        Dim Row As Integer = Items.Rows.Count - 1
+        EditCell(Items, "colPartName", Row, PartID)
+        EditCell(Items, "colFinalRate", Row, Rate)
+        EditCell(Items, "colQty", Row, Qty)
+        EditCell(Items, "colTaxLedger", Row, TaxLedgerID)
+        ' Enter moves on to the tax rate that the ledger filled in, and confirms it.
+        EditCell(Items, "colTaxRate", Row, Items.Item("colTaxRate", Row).Value)
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseBillWithTwoItemsAndTaxSavesStockAndVoucherThenBrowseEditDelete()
+        Using Dlg As New Dialogs
+            Mdi().MnuT_Purchase.PerformClick()
+            Dim Frm As FrmPurchase = Forms.FrmPurchase
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Contains("comlpulsory", Dlg.Last)
+
+            Find(Of ModiText)(Frm, "TxtBillNo").Text = "P-101"
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbTrType").Text = "Cash"
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbLedger").SelectedValue = 1
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "cmbSalesLedger").SelectedValue = 4
+            Find(Of ModiText)(Frm, "TxtLedgerName").Text = "Cash"
+            Dim Items As DataGridView = Find(Of DataGridView)(Frm, "DgPurchaseItem")
+            AddItem(Frm, Items, 1001, 80, 2, 6)
+            AddItem(Frm, Items, 1002, 40, 5, 6)
+            Assert.Equal("378", Find(Of ModiText)(Frm, "TxtNetAmt").Text)
+            Assert.Equal("18", Find(Of ModiText)(Frm, "TxtTotalTax").Text)
+            Dim Taxes As DataTable = DirectCast(Find(Of DataGridView)(Frm, "DgSaleTax").DataSource, DataTable)
+            Assert.Equal(1, Taxes.Rows.Count)
+            Assert.Equal(18.0, CDbl(Taxes.Rows(0)("VatAmount")))
+
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Contains("Record saved", Dlg.Last)
+            Assert.Equal(7.0, CDbl(Value("SELECT SUM(InwardQty) FROM StockLedger")))
+            Dim Lines As DataTable = Rows("SELECT SUM(DrAmount) AS Dr, SUM(CrAmount) AS Cr, COUNT(*) AS N FROM AccountVoucherDet")
+            Assert.Equal(3, CInt(Lines.Rows(0)("N")))
+            Assert.Equal(CDbl(Lines.Rows(0)("Dr")), CDbl(Lines.Rows(0)("Cr")))
+
+            Dim StockTrnid As Integer = CInt(Value("SELECT StockTrnid FROM PurchaseMaster WHERE BillNo = 'P-101'"))
+            Find(Of Button)(Frm, "BtnNew").PerformClick()
+            Dlg.OnShown(Of FrmSearch)(Sub(Search) PickInSearch(Search, StockTrnid))
+            Find(Of Button)(Frm, "BtnBrowse").PerformClick()
+            Assert.Equal("P-101", Find(Of ModiText)(Frm, "TxtBillNo").Text)
+            Assert.Equal(2, Items.Rows.Count)
+            EditCell(Items, "colQty", 0, 3)
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Equal(8.0, CDbl(Value("SELECT SUM(InwardQty) FROM StockLedger")))
+            Assert.Equal(1, Rows("SELECT * FROM AccountVoucher").Rows.Count)
+
+            Find(Of Button)(Frm, "BtnDelete").PerformClick()
+            Assert.Equal(0, Rows("SELECT * FROM PurchaseMaster").Rows.Count)
+            Assert.Equal(0, Rows("SELECT * FROM StockLedger").Rows.Count)
+            Assert.Equal(0, Rows("SELECT * FROM AccountVoucher").Rows.Count)
+        End Using
+    End Sub
+End Class
