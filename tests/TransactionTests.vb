@@ -77,4 +77,43 @@ Public Class TransactionTests
             Assert.Equal(0, Rows("SELECT * FROM AccountVoucher").Rows.Count)
         End Using
     End Sub
+    <Fact>
+    Public Sub SaleBillWithTwoItemsAndTaxSavesStockAndVoucherThenBrowseEditDelete()
+        Using Dlg As New Dialogs
+            Mdi().MnuT_Sale.PerformClick()
+            Dim Frm As FrmSales = Forms.FrmSales
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbTrType").Text = "Cash"
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbLedger").SelectedValue = 1
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "cmbSalesLedger").SelectedValue = 3
+            Find(Of ModiText)(Frm, "TxtLedgerName").Text = "Walk-in customer"
+            Dim Items As DataGridView = Find(Of DataGridView)(Frm, "DgSaleItem")
+            AddItem(Frm, Items, 1001, 100, 1, 5)
+            AddItem(Frm, Items, 1002, 50, 2, 5)
+            Assert.Equal("210", Find(Of ModiText)(Frm, "TxtNetAmt").Text)
+            Assert.Equal("10", Find(Of ModiText)(Frm, "TxtTotalTax").Text)
+
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Contains("Record saved", Dlg.Last)
+            Assert.Equal("000001", Value("SELECT BillNo FROM SalesMaster"))
+            Assert.Equal(3.0, CDbl(Value("SELECT SUM(OutwardQty) FROM StockLedger")))
+            Dim Lines As DataTable = Rows("SELECT SUM(DrAmount) AS Dr, SUM(CrAmount) AS Cr, COUNT(*) AS N FROM AccountVoucherDet")
+            Assert.Equal(3, CInt(Lines.Rows(0)("N")))
+            Assert.Equal(CDbl(Lines.Rows(0)("Dr")), CDbl(Lines.Rows(0)("Cr")))
+            Assert.Equal("Receipt", Value("SELECT VoucherType FROM AccountVoucher"))
+
+            Dim StockTrnid As Integer = CInt(Value("SELECT StockTrnid FROM SalesMaster WHERE BillNo = '000001'"))
+            Find(Of Button)(Frm, "BtnNew").PerformClick()
+            Dlg.OnShown(Of FrmSearch)(Sub(Search) PickInSearch(Search, StockTrnid))
+            Find(Of Button)(Frm, "BtnBrowse").PerformClick()
+            Assert.Equal("000001", Find(Of ModiText)(Frm, "TxtBillNo").Text)
+            EditCell(Items, "colQty", 1, 4)
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Equal(5.0, CDbl(Value("SELECT SUM(OutwardQty) FROM StockLedger")))
+
+            Find(Of Button)(Frm, "BtnDelete").PerformClick()
+            Assert.Equal(0, Rows("SELECT * FROM SalesMaster").Rows.Count)
+            Assert.Equal(0, Rows("SELECT * FROM StockLedger").Rows.Count)
+            Assert.Equal(0, Rows("SELECT * FROM AccountVoucher").Rows.Count)
+        End Using
+    End Sub
 End Class

@@ -795,8 +795,8 @@ ErrLabel:
         CmbTrType_Validated(Nothing, Nothing)
     End Sub
 
-    Private Sub LblMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblMode.Click
-        ' Delete is enabled only outside ADD mode, checked when the mode label is clicked.
+    Private Sub LblMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblMode.TextChanged
+        ' Delete is enabled only outside ADD mode, checked whenever the mode changes.
         BtnDelete.Enabled = IIf(LblMode.Text = "ADD", False, True)
     End Sub
 
