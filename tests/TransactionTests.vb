@@ -116,4 +116,52 @@ Public Class TransactionTests
             Assert.Equal(0, Rows("SELECT * FROM AccountVoucher").Rows.Count)
         End Using
     End Sub
+    Private Shared Sub VoucherLine(ByVal Lines As DataGridView, ByVal Row As Integer, ByVal CrDr As String, ByVal LedgerID As Integer, ByVal Amount As Double)
+        If Row = Lines.Rows.Count Then Find(Of Button)(Lines.FindForm(), "btnInsert").PerformClick()
+        If Row > 0 Then EditCell(Lines, "colCrDr", Row, CrDr)
+        EditCell(Lines, "colLedger", Row, LedgerID)
+        EditCell(Lines, If(CrDr = "Dr", "colDrAmount", "colCrAmount"), Row, Amount)
+    End Sub
+
+    <Fact>
+    Public Sub ReceiptAndJournalVouchersSaveBalancedLinesThenBrowseEditDelete()
+        Using Dlg As New Dialogs
+            Mdi().MnuT_Voucher.PerformClick()
+            Dim Frm As FrmAccVoucher = Forms.FrmAccVoucher
+            Dim Lines As DataGridView = Find(Of DataGridView)(Frm, "DgVoucher")
+            Find(Of ModiText)(Frm, "TxtNarration").Text = "Cash received"
+            VoucherLine(Lines, 0, "Dr", 1, 500)
+            VoucherLine(Lines, 1, "Cr", 3, 400)
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Contains("must be equal", Dlg.Last)
+            VoucherLine(Lines, 1, "Cr", 3, 500)
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Contains("Record saved", Dlg.Last)
+            Assert.Equal("Receipt", Value("SELECT VoucherType FROM AccountVoucher"))
+            Assert.Equal(2, Rows("SELECT * FROM AccountVoucherDet").Rows.Count)
+
+            Find(Of Button)(Frm, "BtnNew").PerformClick()
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbVoucherType").SelectedItem = "Journal"
+            Find(Of ModiText)(Frm, "TxtNarration").Text = "Transfer"
+            VoucherLine(Lines, 0, "Dr", 2, 300)
+            VoucherLine(Lines, 1, "Cr", 1, 300)
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Dim JournalID As Integer = CInt(Value("SELECT VoucherID FROM AccountVoucher WHERE VoucherType = 'Journal'"))
+            Assert.Equal("1", Value("SELECT VoucherNo FROM AccountVoucher WHERE VoucherID = " & JournalID))
+
+            Find(Of Button)(Frm, "BtnNew").PerformClick()
+            Dlg.OnShown(Of FrmSearch)(Sub(Search) PickInSearch(Search, JournalID))
+            Find(Of Button)(Frm, "BtnBrowse").PerformClick()
+            Assert.Equal("Transfer", Find(Of ModiText)(Frm, "TxtNarration").Text)
+            VoucherLine(Lines, 0, "Dr", 2, 350)
+            VoucherLine(Lines, 1, "Cr", 1, 350)
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Equal(350.0, CDbl(Value("SELECT SUM(DrAmount) FROM AccountVoucherDet WHERE VoucherID = " & JournalID)))
+
+            Find(Of Button)(Frm, "BtnDelete").PerformClick()
+            Assert.Equal(0, Rows("SELECT * FROM AccountVoucher WHERE VoucherID = " & JournalID).Rows.Count)
+            Assert.Equal(0, Rows("SELECT * FROM AccountVoucherDet WHERE VoucherID = " & JournalID).Rows.Count)
+            Assert.Equal(1, Rows("SELECT * FROM AccountVoucher").Rows.Count)
+        End Using
+    End Sub
 End Class

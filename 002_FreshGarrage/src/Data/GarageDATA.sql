@@ -19,7 +19,7 @@ CREATE TABLE Ledger (LedgerID int NOT NULL PRIMARY KEY, LedgerGroupID int NOT NU
 CREATE TABLE AccountVoucher (VoucherID int NOT NULL PRIMARY KEY, VoucherNo nvarchar(10) NULL, VoucherDate datetime NULL,
     VoucherType nvarchar(10) NULL, Narration nvarchar(250) NULL, ChequeNo nvarchar(20) NULL, ReconciliationDate datetime NULL,
     RefranceID int NULL, SourceType nvarchar(10) NULL, YearID int NULL);
-CREATE TABLE AccountVoucherDet (VoucherDetID int NOT NULL, VoucherID int NOT NULL, LedgerID int NOT NULL REFERENCES Ledger (LedgerID),
+CREATE TABLE AccountVoucherDet (VoucherDetID int NOT NULL, VoucherID int NOT NULL REFERENCES AccountVoucher (VoucherID) ON DELETE CASCADE, LedgerID int NOT NULL REFERENCES Ledger (LedgerID),
     DrAmount float NULL, CrAmount float NULL, PRIMARY KEY (VoucherID, VoucherDetID));
 CREATE TABLE tmpAccountLedger (TAG int NULL, VoucherDate datetime NULL, VoucherNO nvarchar(10) NULL, ChequeNo nvarchar(20) NULL,
     VoucherType nvarchar(10) NULL, MainLedgerID int NULL, LedgerName nvarchar(120) NULL, DrAmount float NULL, CrAmount float NULL);
