@@ -13,9 +13,10 @@ Public Class TransactionTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
-        For Each Table As String In New String() {"AccountVoucherDet", "AccountVoucher", "StockLedger", "PurchaseMaster", "SalesMaster"}
+        For Each Table As String In New String() {"AccountVoucherDet", "AccountVoucher", "StockLedger", "PurchaseMaster", "SalesMaster", "JobVehicleDetailsTrn", "JobWorkAdvice", "JobCardEmpWorked", "JobCardLebourCharge", "JobCardOutSource", "JobCardMaster", "VehicleRegister", "WorkDetail", "WorkMaster", "WorkType", "EmployeeMaster", "Model", "Make"}
             Exec("DELETE FROM " & Table)
         Next
+        Exec("DELETE FROM Ledger WHERE LedgerID = 1101")
         Exec("DELETE FROM PartMaster WHERE PartGroupID = 1001")
         Exec("DELETE FROM PartGroup WHERE PartGroupID = 1001")
     End Sub
@@ -162,6 +163,106 @@ Public Class TransactionTests
             Assert.Equal(0, Rows("SELECT * FROM AccountVoucher WHERE VoucherID = " & JournalID).Rows.Count)
             Assert.Equal(0, Rows("SELECT * FROM AccountVoucherDet WHERE VoucherID = " & JournalID).Rows.Count)
             Assert.Equal(1, Rows("SELECT * FROM AccountVoucher").Rows.Count)
+        End Using
+    End Sub
+    <Fact>
+    Public Sub JobCardSavedWorkedOnClosedWithItsVoucherAndPrinted()
+        Exec("INSERT INTO Ledger (LedgerID, LedgerGroupID, LedgerName, LedgerType, PartyName) VALUES (1101, 1, 'Anil Joshi', 'CUSTOMER', 'Anil Joshi')")
+        Exec("INSERT INTO Make (MakeID, MakeName) VALUES (1101, 'Hyundai')")
+        Exec("INSERT INTO Model (ModelID, MakeID, ModelName) VALUES (1101, 1101, 'i20')")
+        Exec("INSERT INTO VehicleRegister (VeichaleID, LedgerID, RegNo, ModelID, FuleUse, YearID) VALUES (1101, 1101, 'MH 12 JC 1', 1101, 'Petrol', 1)")
+        Exec("INSERT INTO WorkType (WorkTypeID, WorkType) VALUES (1101, 'Service')")
+        Exec("INSERT INTO WorkMaster (WorkID, WorkTypeID, WorkHeading) VALUES (1101, 1101, 'General service')")
+        Exec("INSERT INTO WorkDetail (WorkDetailID, WorkID, ModelID, WorkShopCharges, CompanyCharges, YearID, TAXLedgerID, TAXRate) VALUES (1101, 1101, 1101, 500, 450, 1, 5, 5)")
+        Exec("INSERT INTO EmployeeMaster (EmployeeID, EmployeeName) VALUES (1101, 'Ravi')")
+        Using Dlg As New Dialogs
+            Mdi().MnuT_JobCard.PerformClick()
+            Dim Frm As FrmJobCard = Forms.FrmJobCard
+            Dim Tabs As TabControl = Find(Of TabControl)(Frm, "TabJobCard")
+            Dlg.OnShown(Of FrmSearch)(Sub(Search) PickInSearch(Search, 1101))
+            Find(Of ModiText)(Frm, "TxtRegNo").Controls.OfType(Of Button)().First().PerformClick()
+            Assert.Equal("MH 12 JC 1", Find(Of ModiText)(Frm, "TxtRegNo").Text)
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbServiceType").Text = "Paid Service"
+            Find(Of Button)(Frm, "btnInsert_workDet").PerformClick()
+            EditCell(Find(Of DataGridView)(Frm, "DgWorkAdvice"), "colAdvWorkDetail", 0, 1101)
+            Find(Of Button)(Frm, "BtnInsert_Emp").PerformClick()
+            EditCell(Find(Of DataGridView)(Frm, "DgEmployee"), "colEmployeeID", 0, 1101)
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Contains("Job Card Saved", Dlg.Last)
+            Dim JobCardID As Integer = CInt(Value("SELECT JobCardID FROM JobCardMaster WHERE RegNo = 'MH 12 JC 1'"))
+            Assert.Equal(5, Rows("SELECT * FROM JobVehicleDetailsTrn").Rows.Count)
+            Assert.Equal(1, Rows("SELECT * FROM JobWorkAdvice WHERE WorkDetailID = 1101").Rows.Count)
+            Assert.Equal(1, Rows("SELECT * FROM JobCardEmpWorked WHERE EmployeeID = 1101").Rows.Count)
+
+            Find(Of Button)(Frm, "BtnNew").PerformClick()
+            Tabs.SelectedTab = Frm.PnlOpenJobCard
+            Dim Open As DataGridView = Find(Of DataGridView)(Frm, "DgAllJobCard")
+            Assert.Equal(1, Open.Rows.Count)
+            DoubleClick(Open, 0)
+            Assert.Equal("MH 12 JC 1", Find(Of ModiText)(Frm, "TxtRegNo").Text)
+
+            Tabs.SelectedTab = Frm.PnlLabourDetails
+            Find(Of Button)(Frm, "BtnInsert_LebChar").PerformClick()
+            Dim Labour As DataGridView = Find(Of DataGridView)(Frm, "DgLabourCharge")
+            EditCell(Labour, "colWorkDetailID", 0, 1101)
+            EditCell(Labour, "colWorkCharges", 0, 500)
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Equal(525.0, CDbl(Value("SELECT WorkTotalAmount FROM JobCardLebourCharge")))
+
+            Tabs.SelectedTab = Frm.PnlPartUsed
+            Find(Of Button)(Frm, "btnInsert_Part").PerformClick()
+            Dim Parts As DataGridView = Find(Of DataGridView)(Frm, "DgSaleItem")
+            EditCell(Parts, "colPartName", 0, 1001)
+            EditCell(Parts, "colFinalRate", 0, 100)
+            EditCell(Parts, "colQty", 0, 2)
+            EditCell(Parts, "colTaxLedger", 0, 5)
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Equal(2.0, CDbl(Value("SELECT OutwardQty FROM StockLedger")))
+            Assert.Equal(CInt(Value("SELECT StockTrnid FROM StockLedger")), CInt(Value("SELECT StockTrnid FROM JobCardMaster")))
+
+            Tabs.SelectedTab = Frm.PnlOutSourcing
+            Find(Of Button)(Frm, "BtnInsert_OutSource").PerformClick()
+            Dim Outside As DataGridView = Find(Of DataGridView)(Frm, "DgOutSource")
+            EditCell(Outside, "colOutSourceDescription", 0, "Painting")
+            EditCell(Outside, "colOutSourRate", 0, 1000)
+            EditCell(Outside, "colOutSourTaxLedgerID", 0, 5)
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Equal(1050.0, CDbl(Value("SELECT OutSourAmount FROM JobCardOutSource")))
+
+            Tabs.SelectedTab = Frm.PnlCloseJob
+            Find(Of Button)(Frm, "BtnCalculate").PerformClick()
+            Dim TotalTax As DataTable = DirectCast(Find(Of DataGridView)(Frm, "DgTotalTax").DataSource, DataTable)
+            Assert.Equal(1, TotalTax.DefaultView.Count)
+            Assert.Equal(85.0, CDbl(TotalTax.DefaultView(0)("TaxAmount")))
+            Assert.Equal("1785", Find(Of ModiText)(Frm, "TxtTotalPayble").Text)
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbTrType").SelectedItem = "Cash"
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "cmbJobLedger").SelectedValue = 3
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbTrnsLedger").SelectedValue = 1
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Contains("Job Card Closed", Dlg.Last)
+            Assert.Equal("CLOSED", Value("SELECT JobStatus FROM JobCardMaster"))
+            Dim Lines As DataTable = Rows("SELECT SUM(DrAmount) AS Dr, SUM(CrAmount) AS Cr FROM AccountVoucherDet")
+            Assert.Equal(1785.0, CDbl(Lines.Rows(0)("Dr")))
+            Assert.Equal(1785.0, CDbl(Lines.Rows(0)("Cr")))
+
+            Tabs.SelectedTab = Frm.PnlOpenJobCard
+            Assert.Equal(0, Open.Rows.Count)
+            Tabs.SelectedTab = Frm.PnlJobCard
+            Find(Of Button)(Frm, "BtnNew").PerformClick()
+            Dlg.OnShown(Of FrmSearch)(Sub(Search) PickInSearch(Search, JobCardID))
+            Find(Of Button)(Frm, "BtnBrowse").PerformClick()
+            Assert.Equal(1, Labour.Rows.Count)
+            Assert.Equal(1, Parts.Rows.Count)
+
+            Tabs.SelectedTab = Frm.PnlCloseJob
+            Find(Of Button)(Frm, "BtnPrint").PerformClick()
+            Dim Report As CrystalDecisions.CrystalReports.Engine.ReportDocument = Forms.FrmMDI.MdiChildren.OfType(Of FrmRptView)().Last().Viewer.ReportSource
+            Assert.IsType(Of rptJobCardMain)(Report)
+            Assert.Equal("MH 12 JC 1", Report.DataSource.Tables("rptJobcardMain").Rows(0)("RegNo"))
+            Assert.Equal("Hyundai - i20", Report.DataSource.Tables("rptJobcardMain").Rows(0)("MakeModel"))
+            Assert.Equal(1, Report.DataSource.Tables("rptJobCardLabourCharges").Rows.Count)
+            Assert.Equal(1, Report.DataSource.Tables("rptJobCardPartUsed").Rows.Count)
+            Assert.Equal(1, Report.DataSource.Tables("rptJobCardOutSource").Rows.Count)
         End Using
     End Sub
 End Class

@@ -308,7 +308,7 @@ Public Class Session
             Reply.Write(0)
             Reply.Write(CUShort(If(notNull(i), &H8, &H9)))
             Value.WriteTypeInfo(Reply, columns(i), notNull(i), Collation)
-            BVarChar(Reply, r.GetName(i))
+            BVarChar(Reply, ColumnName(r.GetName(i)))
         Next
         If schema IsNot Nothing Then WriteBrowseInfo(r, schema)
         For Each row As Object() In rows
@@ -318,6 +318,16 @@ Public Class Session
             Next
         Next
     End Sub
+
+    ''' <summary>
+    ''' SQLite names a column that a parenthesized join holds twice "Name:1"; SQL Server keeps the
+    ''' name as selected.
+    ''' </summary>
+    Private Shared Function ColumnName(ByVal name As String) As String
+        Dim colon As Integer = name.LastIndexOf(":"c)
+        If colon > 0 AndAlso colon < name.Length - 1 AndAlso name.Substring(colon + 1).All(AddressOf Char.IsDigit) Then Return name.Substring(0, colon)
+        Return name
+    End Function
 
     ''' <summary>TABNAME and COLINFO, so that the client finds each column's table and the keys.</summary>
     Private Sub WriteBrowseInfo(ByVal r As SqliteDataReader, ByVal schema As DataTable)
