@@ -36,4 +36,19 @@ Public Class StartTests
             Forms.FrmMDI = Nothing
         End Using
     End Sub
+    <Fact>
+    Public Sub CloseAllAsksThenClosesEveryChild()
+        Using Dlg As New Dialogs
+            Dim Menu As FrmMDI = Mdi()
+            Menu.mnuM_PartGroup.PerformClick()
+            Menu.mnuM_WorkType.PerformClick()
+            Dlg.Answer = DialogResult.No
+            Menu.mnuW_CloseAll.PerformClick()
+            Assert.Contains("You have 2 Form(s) open", Dlg.Last)
+            Assert.Equal(2, Menu.MdiChildren.Length)
+            Dlg.Answer = DialogResult.Yes
+            Menu.mnuW_CloseAll.PerformClick()
+            Assert.Empty(Menu.MdiChildren)
+        End Using
+    End Sub
 End Class
