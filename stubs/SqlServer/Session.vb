@@ -9,7 +9,6 @@ Imports Microsoft.Data.Sqlite
 Public Class Session
     Private Shared LastTransaction As Long
     Private Shared ReadOnly Collation As Byte() = {&H9, &H4, &HD0, &H0, &H34}
-    Private Shared ReadOnly BaseDate As New Date(1900, 1, 1)
 
     Private ReadOnly Client As TcpClient
     Private ReadOnly Net As NetworkStream

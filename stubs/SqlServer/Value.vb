@@ -25,7 +25,7 @@ Public Module Value
             Case "INT", "SMALLINT", "TINYINT" : Return ColumnType.Int
             Case "BIGINT" : Return ColumnType.BigInt
             Case "BIT" : Return ColumnType.Bit
-            Case "FLOAT", "REAL", "DECIMAL", "NUMERIC", "MONEY" : Return If(declared = "REAL" AndAlso AllIntegers(rows, column), ColumnType.Int, ColumnType.Float)
+            Case "FLOAT", "DECIMAL", "NUMERIC", "MONEY" : Return ColumnType.Float
             Case "DATETIME", "DATE", "SMALLDATETIME" : Return ColumnType.DateTime
         End Select
         Dim kind As ColumnType = ColumnType.Int
@@ -46,10 +46,6 @@ Public Module Value
             End Select
         Next
         Return kind
-    End Function
-
-    Private Function AllIntegers(ByVal rows As List(Of Object()), ByVal column As Integer) As Boolean
-        Return rows.TrueForAll(Function(row) Not TypeOf row(column) Is Double)
     End Function
 
     Private Function LongestText(ByVal rows As List(Of Object()), ByVal column As Integer) As ColumnType
