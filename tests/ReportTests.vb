@@ -79,4 +79,43 @@ Public Class ReportTests
             End Try
         End Using
     End Sub
+    <Fact>
+    Public Sub StockReportsCountOpeningInwardAndOutward()
+        Using Dlg As New Dialogs
+            Dim Stamp As String = Format(Today, "yyyy-MM-dd") & " 15:00:00"
+            Exec("INSERT INTO PartGroup (PartGroupID, PartGroupName) VALUES (960, 'Tyres')")
+            Exec("INSERT INTO PartMaster (PartID, PartGroupID, PartNo, PartName, UnitID, PurchaseRate, SaleRate, OpQty) VALUES (960, 960, 'T-1', 'Tyre', 1, 2000, 2500, 4)")
+            Exec("INSERT INTO PurchaseMaster (StockTrnid, SupplierName, BillNo, BillDate, TrnType, YearID) VALUES (960, 'Auto Spares', 'B-8', '" & Stamp & "', 'Cash', 1)")
+            Exec("INSERT INTO StockLedger (StockTrnid, TrnType, PartID, TrDate, InwardQty, Rate, FinalRate, YearID) VALUES (960, 'PURCHASE', 960, '" & Stamp & "', 6, 2000, 2000, 1)")
+            Exec("INSERT INTO SalesMaster (StockTrnid, CustmerName, BillNo, BillDate, TrnType, YearID) VALUES (961, 'Walk-in', '000009', '" & Stamp & "', 'Cash', 1)")
+            Exec("INSERT INTO StockLedger (StockTrnid, TrnType, PartID, TrDate, OutwardQty, Rate, FinalRate, YearID) VALUES (961, 'SALE', 960, '" & Stamp & "', 3, 2500, 2500, 1)")
+            Try
+                Mdi().MnuR_GarrageReports.PerformClick()
+                Dim Frm As FrmGarrageRpt = Forms.FrmGarrageRpt
+                Dim Tree As TreeView = Find(Of TreeView)(Frm, "TV")
+                Tree.SelectedNode = Node(Tree.Nodes, "Stock Position")
+                Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbPartGroup").SelectedValue = 960
+                Find(Of DateTimePicker)(Frm, "DtpUpto").Value = Today.AddDays(1)
+                Find(Of Button)(Frm, "BtnShow").PerformClick()
+                Dim Position As DataTable = DirectCast(Forms.FrmMDI.MdiChildren.OfType(Of FrmRptView)().Last().Viewer.ReportSource, ReportDocument).DataSource.Tables(0)
+                Assert.Equal(10.0, CDbl(Position.Rows(0)("InQty")))
+                Assert.Equal(3.0, CDbl(Position.Rows(0)("OutQty")))
+
+                Dim Ledger As ReportDocument = Show(Frm, "Stock Ledger")
+                Dim Lines As DataTable = Ledger.DataSource.Tables(0)
+                Assert.Equal(3, Lines.Rows.Count)
+                Assert.Equal("Opening Stock", Lines.Rows(0)("Desp"))
+                Assert.Equal(4.0, CDbl(Lines.Rows(0)("InQty")))
+                Assert.Equal("Cash Purchse- Auto Spares", Lines.Rows(1)("Desp"))
+                Assert.Equal("Cash Sale- Walk-in", Lines.Rows(2)("Desp"))
+                Assert.Equal(2500.0, CDbl(Lines.Rows(2)("LastSaleRate")))
+            Finally
+                Exec("DELETE FROM StockLedger WHERE PartID = 960")
+                Exec("DELETE FROM PurchaseMaster WHERE StockTrnid = 960")
+                Exec("DELETE FROM SalesMaster WHERE StockTrnid = 961")
+                Exec("DELETE FROM PartMaster WHERE PartID = 960")
+                Exec("DELETE FROM PartGroup WHERE PartGroupID = 960")
+            End Try
+        End Using
+    End Sub
 End Class
