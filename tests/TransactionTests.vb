@@ -194,13 +194,6 @@ Public Class TransactionTests
             Assert.Equal(1, Rows("SELECT * FROM JobWorkAdvice WHERE WorkDetailID = 1101").Rows.Count)
             Assert.Equal(1, Rows("SELECT * FROM JobCardEmpWorked WHERE EmployeeID = 1101").Rows.Count)
 
-            Find(Of Button)(Frm, "BtnNew").PerformClick()
-            Tabs.SelectedTab = Frm.PnlOpenJobCard
-            Dim Open As DataGridView = Find(Of DataGridView)(Frm, "DgAllJobCard")
-            Assert.Equal(1, Open.Rows.Count)
-            DoubleClick(Open, 0)
-            Assert.Equal("MH 12 JC 1", Find(Of ModiText)(Frm, "TxtRegNo").Text)
-
             Tabs.SelectedTab = Frm.PnlLabourDetails
             Find(Of Button)(Frm, "BtnInsert_LebChar").PerformClick()
             Dim Labour As DataGridView = Find(Of DataGridView)(Frm, "DgLabourCharge")
@@ -228,6 +221,14 @@ Public Class TransactionTests
             EditCell(Outside, "colOutSourTaxLedgerID", 0, 5)
             Find(Of Button)(Frm, "BtnSave").PerformClick()
             Assert.Equal(1050.0, CDbl(Value("SELECT OutSourAmount FROM JobCardOutSource")))
+
+            Find(Of Button)(Frm, "BtnNew").PerformClick()
+            Tabs.SelectedTab = Frm.PnlOpenJobCard
+            Dim Open As DataGridView = Find(Of DataGridView)(Frm, "DgAllJobCard")
+            Assert.Equal(1, Open.Rows.Count)
+            DoubleClick(Open, 0)
+            Assert.Equal("MH 12 JC 1", Find(Of ModiText)(Frm, "TxtRegNo").Text)
+            Assert.Equal(1, Labour.Rows.Count)
 
             Tabs.SelectedTab = Frm.PnlCloseJob
             Find(Of Button)(Frm, "BtnCalculate").PerformClick()

@@ -250,6 +250,8 @@ Partial Public Class FrmJobCard
             Else
                 FrmMsgBox.ShowMessage("Job Card Saved Successfully...", "", 1, FrmMsgBox.MsgBoxIcon.Success)
             End If
+            ' A new card gets its (empty) labour and out-sourcing lists, as an opened card does.
+            If LblMode.Text = "ADD" Then DisplayLabourCharges() : DisplayOutsourcing()
             ' Later saves run Upd_JobCardMaster with the same JobCardID instead of inserting
             ' another card.
             LblMode.Text = "EDIT"
