@@ -40,7 +40,6 @@ Public Class ReportTests
                 Mdi().MnuR_AccountReports.PerformClick()
                 Dim Frm As FrmAccountRpt = Forms.FrmAccountRpt
                 Dim Ledgers As ListBox = Find(Of ListBox)(Frm, "LstLedger")
-                Find(Of TreeView)(Frm, "TV").SelectedNode = Node(Find(Of TreeView)(Frm, "TV").Nodes, "Account Ledger")
                 Ledgers.SelectedIndex = 0
                 Dim Report As ReportDocument = Show(Frm, "Account Ledger")
                 Assert.IsType(Of rptAccountLedger)(Report)

@@ -13,6 +13,7 @@ Public Class FrmUserRights
     Friend WithEvents BtnSave As New Button With {.Text = "&Save", .Location = New Point(410, 385), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
     Private WithEvents BtnExit As New Button With {.Text = "E&xit", .Location = New Point(495, 385), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
     Private ReadOnly Utility As New ClsUtility
+    Private ReadOnly RightNames As String() = {"ViewRight", "AddRight", "EditRight", "DeleteRight"}
 
     Public Sub New()
         Text = "User Rights"
@@ -34,7 +35,7 @@ Public Class FrmUserRights
         Dim DA As New SqlDataAdapter(Cmd)
         DA.Fill(Dt)
         For Each Row As DataRow In Dt.Rows
-            For Each RightName As String In New String() {"ViewRight", "AddRight", "EditRight", "DeleteRight"}
+            For Each RightName As String In RightNames
                 Row(RightName) = ReplaceDBNullTO(Row(RightName), False)
             Next
         Next
@@ -58,13 +59,13 @@ Public Class FrmUserRights
             Cmd.ExecuteNonQuery()
             Cmd.CommandText = "INSERT INTO UserRights (RoleID, FormID, ViewRight, AddRight, EditRight, DeleteRight) VALUES (@RoleID, @FormID, @ViewRight, @AddRight, @EditRight, @DeleteRight)"
             Cmd.Parameters.Add("@FormID", SqlDbType.Int)
-            For Each RightName As String In New String() {"ViewRight", "AddRight", "EditRight", "DeleteRight"}
+            For Each RightName As String In RightNames
                 Cmd.Parameters.Add("@" & RightName, SqlDbType.Bit)
             Next
             For Each Row As DataRow In DirectCast(DgRights.DataSource, DataTable).Rows
                 If CBool(Row("ViewRight")) Then
                     Cmd.Parameters("@FormID").Value = Row("FormID")
-                    For Each RightName As String In New String() {"ViewRight", "AddRight", "EditRight", "DeleteRight"}
+                    For Each RightName As String In RightNames
                         Cmd.Parameters("@" & RightName).Value = Row(RightName)
                     Next
                     Cmd.ExecuteNonQuery()
