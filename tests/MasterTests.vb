@@ -30,6 +30,7 @@ Public Class MasterTests
             Assert.Equal(1, Rows("SELECT * FROM PartGroup WHERE PartGroupName = 'Brake parts'").Rows.Count)
             Find(Of Button)(Frm, "BtnDelete").PerformClick()
             Assert.Equal(0, Rows("SELECT * FROM PartGroup WHERE PartGroupName LIKE 'Brake%'").Rows.Count)
+            Assert.Empty(DirectCast(Grid.DataSource, DataTable).Select("PartGroupName LIKE 'Brake%'"))
         End Using
     End Sub
 
@@ -123,6 +124,7 @@ Public Class MasterTests
             Find(Of Button)(Emp, "BtnSave").PerformClick()
             Assert.Contains("Record saved", Dlg.Last)
             Assert.Equal("Pune", Value("SELECT CityName FROM EmployeeMaster WHERE EmployeeName = 'Ravi Kumar'"))
+            Assert.Equal(DBNull.Value, Value("SELECT LeaveDate FROM EmployeeMaster WHERE EmployeeName = 'Ravi Kumar'"))
 
             Dim Grid As DataGridView = Find(Of DataGridView)(Emp, "DgPartList")
             Search(Emp, "EmployeeName", "ravi")
@@ -176,6 +178,8 @@ Public Class MasterTests
             Assert.Contains("Record saved", Dlg.Last)
             Dim WorkID As Integer = CInt(Value("SELECT WorkID FROM WorkMaster WHERE WorkHeading = 'Oil change'"))
             Assert.Equal(300.0, CDbl(Value("SELECT WorkShopCharges FROM WorkDetail WHERE WorkID = " & WorkID & " AND ModelID = 601")))
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Equal(1, Rows("SELECT * FROM WorkDetail").Rows.Count)
 
             Find(Of Button)(Frm, "BtnNew").PerformClick()
             Search(Frm, "WorkHeading", "Oil")
@@ -188,6 +192,7 @@ Public Class MasterTests
 
             Find(Of Button)(Frm, "BtnDelete").PerformClick()
             Assert.Equal(0, Rows("SELECT * FROM WorkMaster").Rows.Count)
+            Assert.Equal(0, DirectCast(Find(Of DataGridView)(Frm, "DgPartList").DataSource, DataTable).Rows.Count)
             Exec("DELETE FROM Model WHERE ModelID = 601")
             Exec("DELETE FROM Make WHERE MakeID = 601")
             Exec("DELETE FROM WorkType WHERE WorkTypeID = 601")

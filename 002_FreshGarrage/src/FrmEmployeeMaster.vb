@@ -16,6 +16,7 @@ Public Class FrmEmployeeMaster
         Utility.FillCombo(CmbDesignation, "SELECT DesignationID,Designation FROM DesignationMaster ORDER BY Designation", "DesignationMaster")
         Call ShowList()
         CmbSearch.Text = "EmployeeName"
+        Utility.ClearControls(PnlEmployee)
         LblMode.Text = "ADD"
     End Sub
     Private Sub BtnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNew.Click

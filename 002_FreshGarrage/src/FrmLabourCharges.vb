@@ -73,6 +73,7 @@ Public Class FrmLabourCharges
                     cmd.Connection = cn
                     cmd.Transaction = Trn
                     cmd.ExecuteNonQuery()
+                    Dr.Item("WorkDetailID") = intWorkDetID
                     intWorkDetID += 1
 
                 ElseIf Dr.RowState = DataRowState.Modified And Not IsDBNull(Dr.Item("WorkDetailID")) Then
@@ -87,6 +88,9 @@ Public Class FrmLabourCharges
             End If
         Next
         Trn.Commit()
+        ' The saved rows now carry their IDs and count as unchanged, so a second save inserts
+        ' nothing again.
+        CType(DgCharges.DataSource, DataTable).AcceptChanges()
         cn.Close()
         FrmMsgBox.ShowMessage("Record saved Successfully...", "", 1, FrmMsgBox.MsgBoxIcon.Success)
         ' After saving, the mode becomes EDIT, so saving again updates the same WorkID instead of
@@ -111,8 +115,10 @@ Public Class FrmLabourCharges
                 Conn.ExecuteQry(" DELETE FROM WorkDetail WHERE WORKID=" & CInt(TxtWorkHeading.ValueText), Trn)
                 Conn.ExecuteQry(" DELETE FROM WorkMaster WHERE WORKID=" & CInt(TxtWorkHeading.ValueText), Trn)
                 Trn.Commit()
-                ' After a delete, the form resets to an empty ADD entry.
+                ' After a delete, the form resets to an empty ADD entry and the list is read
+                ' again.
                 BtnNew_Click(Nothing, Nothing)
+                ShowList()
             Catch ex As SqlClient.SqlException
                 MsgBox("You Cann't delete this record" & vbCrLf & vbCrLf & "This recdord is used in another record " & vbCrLf & "If you want to delete this record frist delete all depanded records", MsgBoxStyle.Information)
                 Trn.Rollback()

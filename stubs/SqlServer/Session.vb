@@ -127,10 +127,11 @@ Public Class Session
                     End Sub)
     End Sub
 
-    Private Sub Done(ByVal token As Byte, ByVal status As Integer, ByVal count As Long)
+    ''' <summary>curCmd: SELECT (0xC1), INSERT (0xC3), DELETE (0xC4) or UPDATE (0xC5); SqlClient ignores the count of a SELECT.</summary>
+    Private Sub Done(ByVal token As Byte, ByVal status As Integer, ByVal count As Long, Optional ByVal curCmd As Integer = &HC1)
         Reply.Write(token)
         Reply.Write(CUShort(status))
-        Reply.Write(CUShort(&HC1))
+        Reply.Write(CUShort(curCmd))
         Reply.Write(count)
     End Sub
 
@@ -266,7 +267,8 @@ Public Class Session
                             WriteResult(r)
                             Done(doneToken, &H11, 0)
                         Else
-                            Done(doneToken, &H11, Math.Max(r.RecordsAffected, 0))
+                            Dim kind As Integer = Array.IndexOf({"INSERT", "DELETE", "UPDATE"}, solid(0).Upper)
+                            Done(doneToken, &H11, Math.Max(r.RecordsAffected, 0), If(kind < 0, &HC1, &HC3 + kind))
                         End If
                     End Using
                 End Using
