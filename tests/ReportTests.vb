@@ -18,11 +18,11 @@ Public Class ReportTests
         Return Nothing
     End Function
 
-    ''' <summary>Picks the report, sets the date range to the year so far and shows it.</summary>
+    ''' <summary>Picks the report, sets the date range to today and shows it; a period starts at 00:00 of its from-date.</summary>
     Private Shared Function Show(ByVal Frm As System.Windows.Forms.Form, ByVal Tag As String) As ReportDocument
         Dim Tree As TreeView = Find(Of TreeView)(Frm, "TV")
         Tree.SelectedNode = Node(Tree.Nodes, Tag)
-        Find(Of DateTimePicker)(Frm, "DtpFrom").Value = Today.AddDays(-1)
+        Find(Of DateTimePicker)(Frm, "DtpFrom").Value = Today
         Find(Of DateTimePicker)(Frm, "DtpTo").Value = Today
         Find(Of Button)(Frm, "BtnShow").PerformClick()
         Dim View As FrmRptView = Forms.FrmMDI.MdiChildren.OfType(Of FrmRptView)().Last()
@@ -61,13 +61,13 @@ Public Class ReportTests
     <Fact>
     Public Sub PurchaseRegisterShowsTheBillsOfTheRange()
         Using Dlg As New Dialogs
-            Dim Stamp As String = Format(Today, "yyyy-MM-dd") & " 15:00:00"
+            Dim Stamp As String = Format(Today, "yyyy-MM-dd") & " 09:30:00"
             Exec("INSERT INTO PurchaseMaster (StockTrnid, SupplierName, BillNo, BillDate, TrnType, TotalAmount, TotalTax, FinalAmount, YearID) VALUES (950, 'Auto Spares', 'B-7', '" & Stamp & "', 'Cash', 100, 5, 105, 1)")
             Try
                 Mdi().MnuR_GarrageReports.PerformClick()
                 Dim Report As ReportDocument = Show(Forms.FrmGarrageRpt, "Purchase Register")
                 Assert.IsType(Of rptPurchaseRegister)(Report)
-                Assert.Equal("'From " & Format(Today.AddDays(-1), "dd-MM-yyyy") & " To " & Format(Today, "dd-MM-yyyy") & "'", Report.DataDefinition.FormulaFields("Title2").Text)
+                Assert.Equal("'From " & Format(Today, "dd-MM-yyyy") & " To " & Format(Today, "dd-MM-yyyy") & "'", Report.DataDefinition.FormulaFields("Title2").Text)
                 Dim Bills As DataTable = Report.DataSource.Tables(0)
                 Assert.Equal(1, Bills.Rows.Count)
                 Assert.Equal("B-7", Bills.Rows(0)("BillNo"))
@@ -81,20 +81,22 @@ Public Class ReportTests
     <Fact>
     Public Sub StockReportsCountOpeningInwardAndOutward()
         Using Dlg As New Dialogs
-            Dim Stamp As String = Format(Today, "yyyy-MM-dd") & " 15:00:00"
+            ' Bought before noon and sold after it: both belong to today's period and to the stock as on today.
+            Dim Stamp As String = Format(Today, "yyyy-MM-dd") & " 09:30:00"
+            Dim Afternoon As String = Format(Today, "yyyy-MM-dd") & " 15:00:00"
             Exec("INSERT INTO PartGroup (PartGroupID, PartGroupName) VALUES (960, 'Tyres')")
             Exec("INSERT INTO PartMaster (PartID, PartGroupID, PartNo, PartName, UnitID, PurchaseRate, SaleRate, OpQty) VALUES (960, 960, 'T-1', 'Tyre', 1, 2000, 2500, 4)")
             Exec("INSERT INTO PurchaseMaster (StockTrnid, SupplierName, BillNo, BillDate, TrnType, YearID) VALUES (960, 'Auto Spares', 'B-8', '" & Stamp & "', 'Cash', 1)")
             Exec("INSERT INTO StockLedger (StockTrnid, TrnType, PartID, TrDate, InwardQty, Rate, FinalRate, YearID) VALUES (960, 'PURCHASE', 960, '" & Stamp & "', 6, 2000, 2000, 1)")
-            Exec("INSERT INTO SalesMaster (StockTrnid, CustmerName, BillNo, BillDate, TrnType, YearID) VALUES (961, 'Walk-in', '000009', '" & Stamp & "', 'Cash', 1)")
-            Exec("INSERT INTO StockLedger (StockTrnid, TrnType, PartID, TrDate, OutwardQty, Rate, FinalRate, YearID) VALUES (961, 'SALE', 960, '" & Stamp & "', 3, 2500, 2500, 1)")
+            Exec("INSERT INTO SalesMaster (StockTrnid, CustmerName, BillNo, BillDate, TrnType, YearID) VALUES (961, 'Walk-in', '000009', '" & Afternoon & "', 'Cash', 1)")
+            Exec("INSERT INTO StockLedger (StockTrnid, TrnType, PartID, TrDate, OutwardQty, Rate, FinalRate, YearID) VALUES (961, 'SALE', 960, '" & Afternoon & "', 3, 2500, 2500, 1)")
             Try
                 Mdi().MnuR_GarrageReports.PerformClick()
                 Dim Frm As FrmGarrageRpt = Forms.FrmGarrageRpt
                 Dim Tree As TreeView = Find(Of TreeView)(Frm, "TV")
                 Tree.SelectedNode = Node(Tree.Nodes, "Stock Position")
                 Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbPartGroup").SelectedValue = 960
-                Find(Of DateTimePicker)(Frm, "DtpUpto").Value = Today.AddDays(1)
+                Find(Of DateTimePicker)(Frm, "DtpUpto").Value = Today
                 Find(Of Button)(Frm, "BtnShow").PerformClick()
                 Dim Position As DataTable = DirectCast(Forms.FrmMDI.MdiChildren.OfType(Of FrmRptView)().Last().Viewer.ReportSource, ReportDocument).DataSource.Tables(0)
                 Assert.Equal(10.0, CDbl(Position.Rows(0)("InQty")))

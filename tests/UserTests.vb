@@ -30,6 +30,7 @@ Public Class UserTests
             Assert.Contains("Invalid user name", Dlg.Last)
 
             Find(Of Button)(Frm, "BtnDelete").PerformClick()
+            Assert.Contains(Dlg.Seen, Function(Text) Text.Contains("delete - clerk?"))
             Assert.Equal(0, Rows("SELECT * FROM UserMaster WHERE UserName = 'clerk'").Rows.Count)
         End Using
     End Sub
@@ -39,6 +40,8 @@ Public Class UserTests
         Using Dlg As New Dialogs
             Mdi().MnuU_UserRights.PerformClick()
             Dim Frm As FrmUserRights = Forms.FrmUserRights
+            Assert.Equal("Super Admin", Frm.CmbRole.Text)
+            Assert.Equal(CInt(Value("SELECT COUNT(*) FROM FormMaster")), Frm.DgRights.Rows.Count)
             Frm.CmbRole.SelectedValue = 3
             Dim Rights As DataTable = DirectCast(Frm.DgRights.DataSource, DataTable)
             For Each FormName As String In New String() {"FrmPartGroup", "FrmAccountLedger"}
@@ -93,23 +96,50 @@ Public Class UserTests
             Find(Of Button)(Frm, "BtnSave").PerformClick()
             Assert.Contains("Changed Successfully", Dlg.Last)
             Assert.Equal("secret", Value("SELECT Passward FROM UserMaster WHERE UserID = 1"))
-            Exec("UPDATE UserMaster SET Passward = 'admin' WHERE UserID = 1")
+
+            ' A second change in the same run asks for the password set by the first.
+            Mdi().MnuU_ChangePassward.PerformClick()
+            Frm = Forms.FrmChangePassward
+            Find(Of ModiText)(Frm, "TxtPassward").Text = "secret"
+            Find(Of ModiText)(Frm, "TxtNewPassward1").Text = "admin"
+            Find(Of ModiText)(Frm, "TxtNewPassward2").Text = "admin"
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Contains("Changed Successfully", Dlg.Last)
+            Assert.Equal("admin", Value("SELECT Passward FROM UserMaster WHERE UserID = 1"))
         End Using
     End Sub
 
     <Fact>
     Public Sub F12ShowsAndSavesTheFirmDetails()
-        Using Dlg As New Dialogs
-            Dlg.OnShown(Of FrmFirmDetails)(Sub(Frm)
-                                                Assert.Equal("My Garage", Find(Of RichTextBox)(Frm, "txtCoName").Text)
-                                                Find(Of ModiText)(Frm, "TxtTINNo").Text = "TIN-42"
-                                                Find(Of Button)(Frm, "BtnOK").PerformClick()
-                                            End Sub)
-            Dim Menu As FrmMDI = Mdi()
-            GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Menu, New Object() {New KeyEventArgs(Keys.F12)})
-            Assert.Equal("TIN-42", Value("SELECT TINNo FROM FirmDetails"))
-            Exec("UPDATE FirmDetails SET TINNo = ''")
-        End Using
+        Dim Menu As FrmMDI = Mdi()
+        Dim F12 As Action = Sub() GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Menu, New Object() {New KeyEventArgs(Keys.F12)})
+        Try
+            Using Dlg As New Dialogs
+                Dlg.OnShown(Of FrmFirmDetails)(Sub(Frm)
+                                                    Assert.Equal("My Garage", Find(Of RichTextBox)(Frm, "txtCoName").Text)
+                                                    Find(Of RichTextBox)(Frm, "txtCoName").Text = "Fresh Motors"
+                                                    Find(Of ModiText)(Frm, "TxtTINNo").Text = "TIN-42"
+                                                    Find(Of Button)(Frm, "BtnOK").PerformClick()
+                                                End Sub)
+                F12()
+                Assert.Equal("TIN-42", Value("SELECT TINNo FROM FirmDetails"))
+                Assert.Equal("Garage Plus - Fresh Motors", Menu.Text)
+            End Using
+            ' The next F12 shows what was saved, and saving it again keeps it.
+            Using Dlg As New Dialogs
+                Dim Shown As String = ""
+                Dlg.OnShown(Of FrmFirmDetails)(Sub(Frm)
+                                                    Shown = Find(Of RichTextBox)(Frm, "txtCoName").Text
+                                                    Find(Of Button)(Frm, "BtnOK").PerformClick()
+                                                End Sub)
+                F12()
+                Assert.Equal("Fresh Motors", Shown)
+                Assert.Equal("Fresh Motors", Value("SELECT FirmName FROM FirmDetails"))
+            End Using
+        Finally
+            Exec("UPDATE FirmDetails SET FirmName = 'My Garage', TINNo = ''")
+            MainModule.LoadFirmDetails()
+        End Try
     End Sub
 
     <Fact>

@@ -44,16 +44,16 @@ Public Class FrmAccountRpt
                 " AccountVoucherDet ON AccountVoucher.VoucherID = AccountVoucherDet.VoucherID INNER JOIN " + _
                 " Ledger ON AccountVoucherDet.LedgerID = Ledger.LedgerID " + _
                 " WHERE AccountVoucher.YearID =" & YearDetails("YearID") & " AND AccountVoucherDet.LedgerID <> " & Obj.item("LedgerID") & _
-                " AND VoucherDate BETWEEN '" & SQLDate(DtpFrom.Value) & " 12:00:00' AND '" & SQLDate(DtpTo.Value) & " 23:59:59' " & _
+                " AND VoucherDate BETWEEN '" & SQLDate(DtpFrom.Value) & " 00:00:00' AND '" & SQLDate(DtpTo.Value) & " 23:59:59' " & _
                 " AND AccountVoucher.VoucherID IN(SELECT DISTINCT M.VoucherID FROM AccountVoucher AS M INNER JOIN " + _
                 " AccountVoucherDet AS D ON M.VoucherID = D.VoucherID " + _
                 " WHERE M.YearID =" & YearDetails("YearID") & " AND D.LedgerID = " & Obj.item("LedgerID") & _
-                " AND VoucherDate BETWEEN '" & SQLDate(DtpFrom.Value) & " 12:00:00' AND '" & SQLDate(DtpTo.Value) & " 23:59:59')", tnx)
+                " AND VoucherDate BETWEEN '" & SQLDate(DtpFrom.Value) & " 00:00:00' AND '" & SQLDate(DtpTo.Value) & " 23:59:59')", tnx)
             Next
             ' Adds one row tagged 0 per chosen ledger, netting its ledger opening against this
             ' year's vouchers up to the from date. For example, debits of 500 and credits of 200
             ' give Dr 300, Cr 0.
-            tmpLedGrSel = " INSERT INTO tmpAccountLedger SELECT 0 AS TAG,'" & SQLDate(DtpFrom.Value) & " 12:00:00' AS VoucherDate," & _
+            tmpLedGrSel = " INSERT INTO tmpAccountLedger SELECT 0 AS TAG,'" & SQLDate(DtpFrom.Value) & " 00:00:00' AS VoucherDate," & _
             "NULL AS VoucherNO,NULL AS ChequeNo,NULL AS VoucherType," & _
             "LedgerID AS MainLedgerID,'Opening Balance' AS LedgerName, " & _
             " CASE WHEN SUM(DrAmount)> SUM(CrAmount) THEN SUM(DrAmount)- SUM(CrAmount) ELSE 0 END AS DrAmount," & _
@@ -66,7 +66,7 @@ Public Class FrmAccountRpt
             " AccountVoucherDet.VoucherID =  AccountVoucher.VoucherID " & _
             " WHERE AccountVoucher.YearID = " & YearDetails("YearID") & _
             " AND AccountVoucherDet.LedgerID IN " & strSelIDs & _
-            " AND AccountVoucher.VoucherDate <= '" & SQLDate(DtpFrom.Value) & " 12:00:00' " & _
+            " AND AccountVoucher.VoucherDate < '" & SQLDate(DtpFrom.Value) & " 00:00:00' " & _
             " GROUP BY AccountVoucherDet.LedgerID) AS OPBAL " & _
             " GROUP BY OPBAL.LedgerID"
             Conn.ExecuteQry(tmpLedGrSel, tnx)

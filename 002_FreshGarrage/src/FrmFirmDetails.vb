@@ -10,6 +10,9 @@ Public Class FrmFirmDetails
                             & " FirmAddress = '" & Replace(TxtAddress.Text, "'", "''") & "', ContactPerson = '" _
                             & Replace(TxtContactPerson.Text, "'", "''") & "', PhoneNo = '" & Replace(TxtPhoneNo.Text, "'", "''") & "', " _
                             & "MobileNo = '" & Replace(TxtMobileNo.Text, "'", "''") & "', TINNo = '" & Replace(TxtTINNo.Text, "'", "''") & "';", ClsConnection.Connect())
+        ' The saved values are read again, so the title, the next F12 and the reports show them.
+        LoadFirmDetails()
+        FrmMDI.Text = "Garage Plus - " & FirmDetails("FirmName")
         Me.Close()
     End Sub
 

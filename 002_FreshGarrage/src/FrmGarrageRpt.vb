@@ -113,11 +113,11 @@ Public Class FrmGarrageRpt
                 ShowReport(Qry, "", rpt, "Labour Charges")
             Case "Sales Register"
                 Dim rpt As New rptSalesRegister
-                Qry = "SELECT StockTrnid,BillNo,BillDate,TrnType,CustmerName,TotalAmount,TotalTax,FinalAmount FROM SalesMaster AS Sales WHERE BillDate BETWEEN '" & SQLDate(DtpFrom.Value) & " 12:00:00' AND '" & SQLDate(DtpTo.Value) & " 23:59:59'"
+                Qry = "SELECT StockTrnid,BillNo,BillDate,TrnType,CustmerName,TotalAmount,TotalTax,FinalAmount FROM SalesMaster AS Sales WHERE BillDate BETWEEN '" & SQLDate(DtpFrom.Value) & " 00:00:00' AND '" & SQLDate(DtpTo.Value) & " 23:59:59'"
                 ShowReport(Qry, "", rpt, "Sales Register", "From " & Format(DtpFrom.Value, "dd-MM-yyyy") & " To " & Format(DtpTo.Value, "dd-MM-yyyy"))
             Case "Purchase Register"
                 Dim rpt As New rptPurchaseRegister
-                Qry = "SELECT StockTrnid,BillNo,BillDate,TrnType,SupplierName,TotalAmount,TotalTax,FinalAmount FROM PurchaseMaster WHERE BillDate BETWEEN '" & SQLDate(DtpFrom.Value) & " 12:00:00' AND '" & SQLDate(DtpTo.Value) & " 23:59:59'"
+                Qry = "SELECT StockTrnid,BillNo,BillDate,TrnType,SupplierName,TotalAmount,TotalTax,FinalAmount FROM PurchaseMaster WHERE BillDate BETWEEN '" & SQLDate(DtpFrom.Value) & " 00:00:00' AND '" & SQLDate(DtpTo.Value) & " 23:59:59'"
                 ShowReport(Qry, "", rpt, "Purchase Register", "From " & Format(DtpFrom.Value, "dd-MM-yyyy") & " To " & Format(DtpTo.Value, "dd-MM-yyyy"))
             Case "Stock Position"
 
@@ -142,7 +142,7 @@ Public Class FrmGarrageRpt
                         "UNION ALL " & _
                         "SELECT StockLedger.PartID,SUM(InwardQty) AS InQty,SUM(OutwardQty) AS OutQty  " & _
                         "FROM StockLedger  INNER JOIN PartMaster ON StockLedger.PartID=PartMaster.PartID " & _
-                        "WHERE TrDate <='" & SQLDate(DtpUpto.Value) & " 12:00:00' AND PartGroupID=" & strPartGroup & " GROUP BY StockLedger.PartID) Stock " & _
+                        "WHERE TrDate <='" & SQLDate(DtpUpto.Value) & " 23:59:59' AND PartGroupID=" & strPartGroup & " GROUP BY StockLedger.PartID) Stock " & _
                         "INNER JOIN PartMaster ON Stock.PartID =PartMaster.PartID " & _
                         "INNER JOIN PartGroup ON PartGroup.PartGroupID = PartMaster.PartGroupID " & _
                         "INNER JOIN UnitMaster ON PartMaster.UnitID = UnitMaster.UnitID " & _
@@ -176,28 +176,28 @@ Public Class FrmGarrageRpt
                 Qry = "SELECT Desp,TrDate,Stock.PartID,InQty,OutQty,FinalRate,Tag,PartName,UnitName,PartGroupName,ModelName," & _
                       "LastPurchaseRate,LastSaleRate " & _
                         "FROM( " & _
-                        "SELECT 'Opening Stock' AS Desp,'" & SQLDate(DtpFrom.Value) & " 12:00:00' AS TrDate,PartID,ISNULL(SUM(InQty),0) AS InQty,ISNULL(SUM(OutQty),0) AS OutQty,NULL AS FinalRate," & _
+                        "SELECT 'Opening Stock' AS Desp,'" & SQLDate(DtpFrom.Value) & " 00:00:00' AS TrDate,PartID,ISNULL(SUM(InQty),0) AS InQty,ISNULL(SUM(OutQty),0) AS OutQty,NULL AS FinalRate," & _
                         "0 AS Tag FROM( " & _
                         "SELECT PartID,OpQty AS InQty,0 AS OutQty " & _
                         "FROM PartMaster  AS StockLedger WHERE PartID=" & strPartID & " AND PartGroupID=" & strPartGroup & _
                         " UNION ALL " & _
                         "SELECT StockLedger.PartID,InwardQty AS InQty,OutwardQty AS OutQty  " & _
                         "FROM StockLedger  INNER JOIN PartMaster ON StockLedger.PartID=PartMaster.PartID " & _
-                        "WHERE TrDate <='" & SQLDate(DtpFrom.Value) & " 12:00:00' AND StockLedger.PartID=" & strPartID & " AND PartGroupID=" & strPartGroup & " ) AS GetOpBal GROUP BY PartID " & _
+                        "WHERE TrDate <'" & SQLDate(DtpFrom.Value) & " 00:00:00' AND StockLedger.PartID=" & strPartID & " AND PartGroupID=" & strPartGroup & " ) AS GetOpBal GROUP BY PartID " & _
                         "UNION ALL " & _
                         "SELECT PurchaseMaster.TrnType +' Purchse- '+SupplierName AS Desp,TrDate,StockLedger.PartID,InwardQty AS InQty,OutwardQty AS OutQty," & _
                         "FinalRate ,1 AS Tag FROM PurchaseMaster INNER JOIN StockLedger ON PurchaseMaster.StockTrnid=StockLedger.StockTrnid " & _
                         "INNER JOIN PartMaster ON StockLedger.PartID=PartMaster.PartID " & _
-                        "WHERE TrDate BETWEEN '" & SQLDate(DtpFrom.Value) & " 12:00:00' AND '" & SQLDate(DtpTo.Value) & " 23:59:59' " & _
+                        "WHERE TrDate BETWEEN '" & SQLDate(DtpFrom.Value) & " 00:00:00' AND '" & SQLDate(DtpTo.Value) & " 23:59:59' " & _
                         "AND StockLedger.PartID=" & strPartID & " AND PartGroupID=" & strPartGroup & " " & _
                         "UNION ALL SELECT SalesMaster.TrnType +' Sale- '+CustmerName AS Desp,TrDate,StockLedger.PartID,InwardQty AS InQty," & _
                         "OutwardQty AS OutQty,FinalRate ,1 AS Tag FROM SalesMaster INNER JOIN StockLedger ON SalesMaster.StockTrnid=StockLedger.StockTrnid " & _
-                        "INNER JOIN PartMaster ON StockLedger.PartID=PartMaster.PartID WHERE TrDate BETWEEN '" & SQLDate(DtpFrom.Value) & " 12:00:00' AND " & _
+                        "INNER JOIN PartMaster ON StockLedger.PartID=PartMaster.PartID WHERE TrDate BETWEEN '" & SQLDate(DtpFrom.Value) & " 00:00:00' AND " & _
                         "'" & SQLDate(DtpTo.Value) & " 23:59:59' AND StockLedger.PartID=" & strPartID & " AND PartGroupID=" & strPartGroup & _
                         " UNION ALL " & _
                         "SELECT 'JobCard No '+JobCardNo+ '-'+BillTo AS Desp,TrDate,StockLedger.PartID,InwardQty AS InQty,OutwardQty AS OutQty,FinalRate ," & _
                         "1 AS Tag FROM JobCardMaster INNER JOIN StockLedger ON JobCardMaster.StockTrnid=StockLedger.StockTrnid " & _
-                        "INNER JOIN PartMaster ON StockLedger.PartID=PartMaster.PartID WHERE TrDate BETWEEN '" & SQLDate(DtpFrom.Value) & " 12:00:00' AND " & _
+                        "INNER JOIN PartMaster ON StockLedger.PartID=PartMaster.PartID WHERE TrDate BETWEEN '" & SQLDate(DtpFrom.Value) & " 00:00:00' AND " & _
                         "'" & SQLDate(DtpTo.Value) & " 23:59:59' AND StockLedger.PartID=" & strPartID & " AND PartGroupID=" & strPartGroup & " )" & _
                         " AS Stock INNER JOIN PartMaster ON PartMaster.PartID= Stock.PartID INNER JOIN UnitMaster ON PartMaster.UnitID=UnitMaster.UnitID " & _
                         "INNER JOIN PartGroup ON PartGroup.PartGroupID=PartMaster.PartGroupID LEFT JOIN Model ON PartMaster.ModelID=Model.ModelID ORDER BY Stock.PartID,Tag,TrDate "

@@ -59,7 +59,7 @@ Public Class FrmUserMaster
             MsgBox("You are not selected any record", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
-        If MsgBox("Are you sure " & vbNewLine & vbNewLine & " Are you want to delete - " & TxtPassward.Text & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+        If MsgBox("Are you sure " & vbNewLine & vbNewLine & " Are you want to delete - " & TxtUserName.Text & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             Try
                 If Conn.ExecuteQry("DELETE FROM UserMaster WHERE UserID =" & CInt(TxtUserName.ValueText), ClsConnection.Connect()) > 0 Then
                     ShowList()

@@ -8,7 +8,7 @@ Imports Fresh.Windows.Controls
 Public Class FrmUserRights
     Inherits Fresh.Windows.Controls.Form
 
-    Friend WithEvents CmbRole As New Fresh.Windows.Controls.ComboBox With {.Location = New Point(60, 12), .Width = 200, .DropDownStyle = ComboBoxStyle.DropDownList}
+    Friend WithEvents CmbRole As New Fresh.Windows.Controls.ComboBox With {.Location = New Point(60, 12), .Width = 200, .DropDownStyle = ComboBoxStyle.DropDownList, .ValueMember = "RoleID", .DisplayMember = "RoleName"}
     Friend ReadOnly DgRights As New DataGridView With {.Location = New Point(12, 45), .Size = New Size(560, 330), .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right}
     Friend WithEvents BtnSave As New Button With {.Text = "&Save", .Location = New Point(410, 385), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
     Private WithEvents BtnExit As New Button With {.Text = "E&xit", .Location = New Point(495, 385), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}

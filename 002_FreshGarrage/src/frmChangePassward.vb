@@ -26,6 +26,7 @@ Public Class FrmChangePassward
             Utility.GetData(PnlPassward, cmd)
             cmd.Connection = ClsConnection.Connect
             cmd.ExecuteNonQuery()
+            UserDetails("Passward") = cmd.Parameters("@Passward").Value
             FrmMsgBox.ShowMessage("Passward Changed Successfully...", "", 1, FrmMsgBox.MsgBoxIcon.Success)
             Me.Close()
         Catch ex As Exception
