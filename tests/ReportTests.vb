@@ -93,6 +93,8 @@ Public Class ReportTests
             Try
                 Mdi().MnuR_GarrageReports.PerformClick()
                 Dim Frm As FrmGarrageRpt = Forms.FrmGarrageRpt
+                Dim Model As Fresh.Windows.Controls.ComboBox = Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbModel")
+                Assert.True(DirectCast(Model.DataSource, DataTable).Columns.Contains(Model.DisplayMember))
                 Dim Tree As TreeView = Find(Of TreeView)(Frm, "TV")
                 Tree.SelectedNode = Node(Tree.Nodes, "Stock Position")
                 Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbPartGroup").SelectedValue = 960

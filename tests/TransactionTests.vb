@@ -60,6 +60,9 @@ Public Class TransactionTests
             Dim Lines As DataTable = Rows("SELECT SUM(DrAmount) AS Dr, SUM(CrAmount) AS Cr, COUNT(*) AS N FROM AccountVoucherDet")
             Assert.Equal(3, CInt(Lines.Rows(0)("N")))
             Assert.Equal(CDbl(Lines.Rows(0)("Dr")), CDbl(Lines.Rows(0)("Cr")))
+            ' Purchase account Dr 360 and input tax Dr 18 against the cash paid, Cr 378.
+            Assert.Equal(360.0, CDbl(Value("SELECT DrAmount FROM AccountVoucherDet WHERE LedgerID = 4")))
+            Assert.Equal(378.0, CDbl(Value("SELECT CrAmount FROM AccountVoucherDet WHERE LedgerID = 1")))
 
             Dim StockTrnid As Integer = CInt(Value("SELECT StockTrnid FROM PurchaseMaster WHERE BillNo = 'P-101'"))
             Find(Of Button)(Frm, "BtnNew").PerformClick()
@@ -100,6 +103,9 @@ Public Class TransactionTests
             Dim Lines As DataTable = Rows("SELECT SUM(DrAmount) AS Dr, SUM(CrAmount) AS Cr, COUNT(*) AS N FROM AccountVoucherDet")
             Assert.Equal(3, CInt(Lines.Rows(0)("N")))
             Assert.Equal(CDbl(Lines.Rows(0)("Dr")), CDbl(Lines.Rows(0)("Cr")))
+            ' Cash Dr 210 against sales Cr 200 and output tax Cr 10.
+            Assert.Equal(210.0, CDbl(Value("SELECT DrAmount FROM AccountVoucherDet WHERE LedgerID = 1")))
+            Assert.Equal(200.0, CDbl(Value("SELECT CrAmount FROM AccountVoucherDet WHERE LedgerID = 3")))
             Assert.Equal("Receipt", Value("SELECT VoucherType FROM AccountVoucher"))
 
             Dim StockTrnid As Integer = CInt(Value("SELECT StockTrnid FROM SalesMaster WHERE BillNo = '000001'"))
@@ -142,6 +148,7 @@ Public Class TransactionTests
             Assert.Equal(2, Rows("SELECT * FROM AccountVoucherDet").Rows.Count)
 
             Find(Of Button)(Frm, "BtnNew").PerformClick()
+            Assert.Equal("", Find(Of ModiText)(Frm, "TxtNarration").Text)
             Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbVoucherType").SelectedItem = "Journal"
             Find(Of ModiText)(Frm, "TxtNarration").Text = "Transfer"
             VoucherLine(Lines, 0, "Dr", 2, 300)
@@ -163,6 +170,19 @@ Public Class TransactionTests
             Assert.Equal(0, Rows("SELECT * FROM AccountVoucher WHERE VoucherID = " & JournalID).Rows.Count)
             Assert.Equal(0, Rows("SELECT * FROM AccountVoucherDet WHERE VoucherID = " & JournalID).Rows.Count)
             Assert.Equal(1, Rows("SELECT * FROM AccountVoucher").Rows.Count)
+
+            ' A contra voucher keeps its whole type, so Browse finds it again.
+            Find(Of Button)(Frm, "BtnNew").PerformClick()
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbVoucherType").SelectedItem = "Contra/Bank"
+            Find(Of ModiText)(Frm, "TxtNarration").Text = "Deposit"
+            VoucherLine(Lines, 0, "Dr", 2, 100)
+            VoucherLine(Lines, 1, "Cr", 1, 100)
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Dim ContraID As Integer = CInt(Value("SELECT VoucherID FROM AccountVoucher WHERE VoucherType = 'Contra/Bank'"))
+            Find(Of Button)(Frm, "BtnNew").PerformClick()
+            Dlg.OnShown(Of FrmSearch)(Sub(Search) PickInSearch(Search, ContraID))
+            Find(Of Button)(Frm, "BtnBrowse").PerformClick()
+            Assert.Equal("Deposit", Find(Of ModiText)(Frm, "TxtNarration").Text)
         End Using
     End Sub
     <Fact>
@@ -170,7 +190,7 @@ Public Class TransactionTests
         Exec("INSERT INTO Ledger (LedgerID, LedgerGroupID, LedgerName, LedgerType, PartyName) VALUES (1101, 1, 'Anil Joshi', 'CUSTOMER', 'Anil Joshi')")
         Exec("INSERT INTO Make (MakeID, MakeName) VALUES (1101, 'Hyundai')")
         Exec("INSERT INTO Model (ModelID, MakeID, ModelName) VALUES (1101, 1101, 'i20')")
-        Exec("INSERT INTO VehicleRegister (VeichaleID, LedgerID, RegNo, ModelID, FuleUse, YearID) VALUES (1101, 1101, 'MH 12 JC 1', 1101, 'Petrol', 1)")
+        Exec("INSERT INTO VehicleRegister (VeichaleID, LedgerID, RegNo, ModelID, FuleUse, YearID) VALUES (1101, 1101, 'MH 12 JC 1', 1101, 'Petrol', 0)")
         Exec("INSERT INTO WorkType (WorkTypeID, WorkType) VALUES (1101, 'Service')")
         Exec("INSERT INTO WorkMaster (WorkID, WorkTypeID, WorkHeading) VALUES (1101, 1101, 'General service')")
         Exec("INSERT INTO WorkDetail (WorkDetailID, WorkID, ModelID, WorkShopCharges, CompanyCharges, YearID, TAXLedgerID, TAXRate) VALUES (1101, 1101, 1101, 500, 450, 1, 5, 5)")
@@ -182,6 +202,7 @@ Public Class TransactionTests
             Dlg.OnShown(Of FrmSearch)(Sub(Search) PickInSearch(Search, 1101))
             Find(Of ModiText)(Frm, "TxtRegNo").Controls.OfType(Of Button)().First().PerformClick()
             Assert.Equal("MH 12 JC 1", Find(Of ModiText)(Frm, "TxtRegNo").Text)
+            Assert.Equal("Hyundai-i20", Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbModel").Text)
             Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbServiceType").Text = "Paid Service"
             Find(Of Button)(Frm, "btnInsert_workDet").PerformClick()
             EditCell(Find(Of DataGridView)(Frm, "DgWorkAdvice"), "colAdvWorkDetail", 0, 1101)
@@ -199,8 +220,9 @@ Public Class TransactionTests
             Dim Labour As DataGridView = Find(Of DataGridView)(Frm, "DgLabourCharge")
             EditCell(Labour, "colWorkDetailID", 0, 1101)
             EditCell(Labour, "colWorkCharges", 0, 500)
+            EditCell(Labour, "colWorkDiscount", 0, 10)
             Find(Of Button)(Frm, "BtnSave").PerformClick()
-            Assert.Equal(525.0, CDbl(Value("SELECT WorkTotalAmount FROM JobCardLebourCharge")))
+            Assert.Equal(472.5, CDbl(Value("SELECT WorkTotalAmount FROM JobCardLebourCharge")))
 
             Tabs.SelectedTab = Frm.PnlPartUsed
             Find(Of Button)(Frm, "btnInsert_Part").PerformClick()
@@ -234,8 +256,9 @@ Public Class TransactionTests
             Find(Of Button)(Frm, "BtnCalculate").PerformClick()
             Dim TotalTax As DataTable = DirectCast(Find(Of DataGridView)(Frm, "DgTotalTax").DataSource, DataTable)
             Assert.Equal(1, TotalTax.DefaultView.Count)
-            Assert.Equal(85.0, CDbl(TotalTax.DefaultView(0)("TaxAmount")))
-            Assert.Equal("1785", Find(Of ModiText)(Frm, "TxtTotalPayble").Text)
+            Assert.Equal(82.5, CDbl(TotalTax.DefaultView(0)("TaxAmount")))
+            ' Labour after its discount 450, parts 200, out-sourcing 1000 and tax 82.5.
+            Assert.Equal("1732.5", Find(Of ModiText)(Frm, "TxtTotalPayble").Text)
             Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbTrType").SelectedItem = "Cash"
             Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "cmbJobLedger").SelectedValue = 3
             Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbTrnsLedger").SelectedValue = 1
@@ -243,8 +266,9 @@ Public Class TransactionTests
             Assert.Contains("Job Card Closed", Dlg.Last)
             Assert.Equal("CLOSED", Value("SELECT JobStatus FROM JobCardMaster"))
             Dim Lines As DataTable = Rows("SELECT SUM(DrAmount) AS Dr, SUM(CrAmount) AS Cr FROM AccountVoucherDet")
-            Assert.Equal(1785.0, CDbl(Lines.Rows(0)("Dr")))
-            Assert.Equal(1785.0, CDbl(Lines.Rows(0)("Cr")))
+            Assert.Equal(1732.5, CDbl(Lines.Rows(0)("Dr")))
+            Assert.Equal(1732.5, CDbl(Lines.Rows(0)("Cr")))
+            Assert.Equal(1650.0, CDbl(Value("SELECT CrAmount FROM AccountVoucherDet WHERE LedgerID = 3")))
 
             Tabs.SelectedTab = Frm.PnlOpenJobCard
             Assert.Equal(0, Open.Rows.Count)

@@ -29,7 +29,7 @@ Public Class AccountVoucherCO
                 SqlCmd.Parameters.Add("@VoucherID", SqlDbType.Int)
                 SqlCmd.Parameters.Add("@VoucherNo", SqlDbType.NVarChar, 10)
                 SqlCmd.Parameters.Add("@VoucherDate", SqlDbType.DateTime)
-                SqlCmd.Parameters.Add("@VoucherType", SqlDbType.NVarChar, 10)
+                SqlCmd.Parameters.Add("@VoucherType", SqlDbType.NVarChar, 20)
                 SqlCmd.Parameters.Add("@Narration", SqlDbType.NVarChar, 250)
                 ' The optional columns default to DBNull, so the insert stores NULL for any the
                 ' caller leaves unset.
@@ -53,7 +53,7 @@ Public Class AccountVoucherCO
                 ' unconditionally, so they must be set on every update.
                 SqlCmd.Parameters.Add("@VoucherID", SqlDbType.Int)
                 SqlCmd.Parameters.Add("@VoucherDate", SqlDbType.DateTime)
-                SqlCmd.Parameters.Add("@VoucherType", SqlDbType.NVarChar, 10)
+                SqlCmd.Parameters.Add("@VoucherType", SqlDbType.NVarChar, 20)
                 ' Through ISNULL, a parameter left at DBNull keeps the stored value. This command
                 ' therefore cannot clear these five columns to NULL.
                 SqlCmd.Parameters.Add("@Narration", SqlDbType.NVarChar, 250).Value = System.DBNull.Value

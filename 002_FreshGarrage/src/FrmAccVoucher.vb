@@ -273,7 +273,7 @@ Public Class FrmAccVoucher
     '-***-- This subrutine have been used to give the New record screen--***-
     Private Sub BtnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNew.Click
         ErrProvider.Clear()
-        Utility.ClearControls(Me.PnlDayBook)
+        Utility.ClearControls(Me.PnlVoucher)
         ' BtnNew clears the rows and switches to ADD before calling the type handler directly. It
         ' does this because the type may not have changed, so the event would not fire.
         TxtVoucherNo.ValueText = Conn.NextNo("AccountVoucher", "VoucherID", "")

@@ -169,7 +169,7 @@ Partial Class FrmGarrageRpt
         Me.CmbModel.ClearOnFormMode = True
         Me.CmbModel.DataField = ""
         Me.CmbModel.DisableOnFormMode = True
-        Me.CmbModel.DisplayMember = "MakeModel"
+        Me.CmbModel.DisplayMember = "ModelName"
         Me.CmbModel.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CmbModel.IsCompulsory = False
         Me.CmbModel.Location = New System.Drawing.Point(90, 8)

@@ -6,7 +6,7 @@ Partial Public Class FrmJobCard
     Private Sub BtnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCalculate.Click
 
         ' SUM over an empty grid gives DBNull, which is replaced by 0.
-        TxtTotLabCharges.Text = Math.Round(Utility.ReplaceDBNullTO(DirectCast(DgLabourCharge.DataSource, DataTable).Compute("SUM(WorkCharges)", ""), 0), 2)
+        TxtTotLabCharges.Text = Math.Round(Utility.ReplaceDBNullTO(DirectCast(DgLabourCharge.DataSource, DataTable).Compute("SUM(WorkTotalAmount) - SUM(TaxAmount)", ""), 0), 2)
         TxtTotPart.Text = Math.Round(Utility.ReplaceDBNullTO(DirectCast(DgSaleItem.DataSource, DataTable).Compute("SUM(PlaneAmount)", ""), 0), 2)
         TxtTotOutSource.Text = Math.Round(Utility.ReplaceDBNullTO(DirectCast(DgOutSource.DataSource, DataTable).Compute("SUM(OutSourRate)", ""), 0), 2)
 
@@ -239,7 +239,7 @@ ErrorHand:
                           "PartyName AS [Customer Name], MakeName+' ' + ModelName AS [Make Model] FROM JobCardMaster LEFT JOIN VehicleRegister ON JobCardMaster.VeichaleID = VehicleRegister.VeichaleID" & _
                           " LEFT JOIN Ledger ON VehicleRegister.LedgerID = Ledger.LedgerID LEFT JOIN Model ON VehicleRegister.ModelID = Model.ModelID" & _
                           " INNER JOIN Make ON Model.MakeID = Make.MakeID" & _
-                          " WHERE VehicleRegister.YearID=" & YearDetails("YearID") & " AND JobCardMaster.JobStatus IS NULL"
+                          " WHERE JobCardMaster.YearID=" & YearDetails("YearID") & " AND JobCardMaster.JobStatus IS NULL"
                 ClsConnection.ReturnTable(Query, DT, "JobCards")
 
                 DgAllJobCard.DataSource = DT

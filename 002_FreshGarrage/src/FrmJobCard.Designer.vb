@@ -565,7 +565,7 @@ Partial Class FrmJobCard
         Me.CmbModel.ClearOnFormMode = True
         Me.CmbModel.DataField = "ModelID"
         Me.CmbModel.DisableOnFormMode = True
-        Me.CmbModel.DisplayMember = "MakeModel"
+        Me.CmbModel.DisplayMember = "ModelName"
         Me.CmbModel.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbModel.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CmbModel.IsCompulsory = True

@@ -204,8 +204,8 @@ Public Class FrmPurchase
             Cmd.Parameters.Item("@VoucherDetID").Value = Rowno
             Cmd.Parameters.Item("@VoucherID").Value = Me.TxtLedgerName.ValueText
             Cmd.Parameters.Item("@LedgerID").Value = Me.cmbSalesLedger.SelectedValue
-            Cmd.Parameters.Item("@CrAmount").Value = Val(Me.TxtNetAmt.Text) + Val(Me.TxtTotalTax.Text)
-            Cmd.Parameters.Item("@DrAmount").Value = DBNull.Value
+            Cmd.Parameters.Item("@DrAmount").Value = Val(Me.TxtNetAmt.Text) - Val(Me.TxtTotalTax.Text)
+            Cmd.Parameters.Item("@CrAmount").Value = DBNull.Value
             Cmd.Connection = SqlCn
             Cmd.Transaction = Trn
             Cmd.ExecuteNonQuery()
@@ -213,8 +213,8 @@ Public Class FrmPurchase
             Cmd.Parameters.Item("@VoucherDetID").Value = Rowno
             Cmd.Parameters.Item("@VoucherID").Value = Me.TxtLedgerName.ValueText
             Cmd.Parameters.Item("@LedgerID").Value = Me.CmbLedger.SelectedValue
-            Cmd.Parameters.Item("@CrAmount").Value = DBNull.Value
-            Cmd.Parameters.Item("@DrAmount").Value = Me.TxtNetAmt.Text
+            Cmd.Parameters.Item("@DrAmount").Value = DBNull.Value
+            Cmd.Parameters.Item("@CrAmount").Value = Me.TxtNetAmt.Text
             Cmd.Connection = SqlCn
             Cmd.Transaction = Trn
             Cmd.ExecuteNonQuery()

@@ -246,11 +246,11 @@ Public Class FrmSales
             Cmd.Parameters("@VoucherDetID").Value = SrNo
             Cmd.Parameters("@VoucherID").Value = TxtLedgerName.ValueText
             Cmd.Parameters("@LedgerID").Value = CmbLedger.SelectedValue
-            ' The customer ledger is debited with net plus total tax. The credits are the sales
-            ' ledger (net) and one line per tax ledger (its VatAmount). The voucher balances only
-            ' while the tax grid sums to TxtTotalTax. Example: net 236 and tax 36 give a debit of
-            ' 272 against credits of 236 and 36.
-            Cmd.Parameters("@DrAmount").Value = Val(TxtNetAmt.Text) + Val(TxtTotalTax.Text)
+            ' The customer ledger is debited with the net amount, which already holds the tax. The
+            ' credits are the sales ledger (net less total tax) and one line per tax ledger (its
+            ' VatAmount). The voucher balances only while the tax grid sums to TxtTotalTax.
+            ' Example: net 272 with tax 36 give a debit of 272 against credits of 236 and 36.
+            Cmd.Parameters("@DrAmount").Value = Val(TxtNetAmt.Text)
             Cmd.Parameters("@CrAmount").Value = DBNull.Value
             Cmd.Connection = Cnt
             Cmd.Transaction = Trn
@@ -264,7 +264,7 @@ Public Class FrmSales
             Cmd.Parameters("@VoucherID").Value = TxtLedgerName.ValueText
             Cmd.Parameters("@LedgerID").Value = cmbSalesLedger.SelectedValue
             Cmd.Parameters("@DrAmount").Value = DBNull.Value
-            Cmd.Parameters("@CrAmount").Value = TxtNetAmt.Text
+            Cmd.Parameters("@CrAmount").Value = Val(TxtNetAmt.Text) - Val(TxtTotalTax.Text)
             Cmd.Connection = Cnt
             Cmd.Transaction = Trn
             Cmd.ExecuteNonQuery()

@@ -17,12 +17,12 @@ CREATE TABLE Ledger (LedgerID int NOT NULL PRIMARY KEY, LedgerGroupID int NOT NU
     City nvarchar(50) NULL, Phone nvarchar(50) NULL, Mobile nvarchar(50) NULL, Email nvarchar(150) NULL, FaxNo nvarchar(50) NULL,
     DrOpening float NULL, CrOpening float NULL, TaxRate float NULL);
 CREATE TABLE AccountVoucher (VoucherID int NOT NULL PRIMARY KEY, VoucherNo nvarchar(10) NULL, VoucherDate datetime NULL,
-    VoucherType nvarchar(10) NULL, Narration nvarchar(250) NULL, ChequeNo nvarchar(20) NULL, ReconciliationDate datetime NULL,
+    VoucherType nvarchar(20) NULL, Narration nvarchar(250) NULL, ChequeNo nvarchar(20) NULL, ReconciliationDate datetime NULL,
     RefranceID int NULL, SourceType nvarchar(10) NULL, YearID int NULL);
 CREATE TABLE AccountVoucherDet (VoucherDetID int NOT NULL, VoucherID int NOT NULL REFERENCES AccountVoucher (VoucherID) ON DELETE CASCADE, LedgerID int NOT NULL REFERENCES Ledger (LedgerID),
     DrAmount float NULL, CrAmount float NULL, PRIMARY KEY (VoucherID, VoucherDetID));
 CREATE TABLE tmpAccountLedger (TAG int NULL, VoucherDate datetime NULL, VoucherNO nvarchar(10) NULL, ChequeNo nvarchar(20) NULL,
-    VoucherType nvarchar(10) NULL, MainLedgerID int NULL, LedgerName nvarchar(120) NULL, DrAmount float NULL, CrAmount float NULL);
+    VoucherType nvarchar(20) NULL, MainLedgerID int NULL, LedgerName nvarchar(120) NULL, DrAmount float NULL, CrAmount float NULL);
 
 CREATE TABLE DesignationMaster (DesignationID int NOT NULL PRIMARY KEY, Designation varchar(50) NOT NULL);
 CREATE TABLE EmployeeMaster (EmployeeID int NOT NULL PRIMARY KEY, EmployeeName nvarchar(255) NOT NULL, CityName nvarchar(50) NULL,
