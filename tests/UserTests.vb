@@ -139,6 +139,7 @@ Public Class UserTests
         Finally
             Exec("UPDATE FirmDetails SET FirmName = 'My Garage', TINNo = ''")
             MainModule.LoadFirmDetails()
+            Menu.Text = "Garage Plus - My Garage"
         End Try
     End Sub
 
