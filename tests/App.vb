@@ -67,6 +67,16 @@ Friend Module Grid
         GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Grd, New Object() {New DataGridViewCellEventArgs(Column, Row)})
     End Sub
 
+    ''' <summary>Picks Text in a combo cell's list as a user does: the cell's editor opens, the item is chosen and the edit ends.</summary>
+    Public Sub Pick(ByVal Grd As DataGridView, ByVal ColumnName As String, ByVal Row As Integer, ByVal Text As String)
+        Grd.CurrentCell = Grd.Item(ColumnName, Row)
+        Grd.BeginEdit(True)
+        Dim Editor As System.Windows.Forms.ComboBox = DirectCast(Grd.EditingControl, System.Windows.Forms.ComboBox)
+        Editor.SelectedIndex = Editor.FindStringExact(Text)
+        Grd.NotifyCurrentCellDirty(True)
+        Grd.EndEdit()
+    End Sub
+
     ''' <summary>Picks the row of FrmSearch whose first column holds Key, as a double click does.</summary>
     Public Sub PickInSearch(ByVal Frm As Fresh.Garrage.FrmSearch, ByVal Key As Object)
         Dim Grd As DataGridView = Find(Of DataGridView)(Frm, "grdSearch")

@@ -21,13 +21,13 @@ Public Class TransactionTests
         Exec("DELETE FROM PartGroup WHERE PartGroupID = 1001")
     End Sub
 
-    Private Shared Sub AddItem(ByVal Frm As Control, ByVal Items As DataGridView, ByVal PartID As Integer, ByVal Rate As Double, ByVal Qty As Double, ByVal TaxLedgerID As Integer)
+    Private Shared Sub AddItem(ByVal Frm As Control, ByVal Items As DataGridView, ByVal PartName As String, ByVal Rate As Double, ByVal Qty As Double, ByVal TaxLedger As String)
         Find(Of Button)(Frm, "btnInsert").PerformClick()
         Dim Row As Integer = Items.Rows.Count - 1
-        EditCell(Items, "colPartName", Row, PartID)
+        Pick(Items, "colPartName", Row, PartName)
         EditCell(Items, "colFinalRate", Row, Rate)
         EditCell(Items, "colQty", Row, Qty)
-        EditCell(Items, "colTaxLedger", Row, TaxLedgerID)
+        Pick(Items, "colTaxLedger", Row, TaxLedger)
         ' Enter moves on to the tax rate that the ledger filled in, and confirms it.
         EditCell(Items, "colTaxRate", Row, Items.Item("colTaxRate", Row).Value)
     End Sub
@@ -46,8 +46,8 @@ Public Class TransactionTests
             Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "cmbSalesLedger").SelectedValue = 4
             Find(Of ModiText)(Frm, "TxtLedgerName").Text = "Cash"
             Dim Items As DataGridView = Find(Of DataGridView)(Frm, "DgPurchaseItem")
-            AddItem(Frm, Items, 1001, 80, 2, 6)
-            AddItem(Frm, Items, 1002, 40, 5, 6)
+            AddItem(Frm, Items, "Engine oil", 80, 2, "Input VAT 5%")
+            AddItem(Frm, Items, "Coolant", 40, 5, "Input VAT 5%")
             Assert.Equal("378", Find(Of ModiText)(Frm, "TxtNetAmt").Text)
             Assert.Equal("18", Find(Of ModiText)(Frm, "TxtTotalTax").Text)
             Dim Taxes As DataTable = DirectCast(Find(Of DataGridView)(Frm, "DgSaleTax").DataSource, DataTable)
@@ -70,6 +70,7 @@ Public Class TransactionTests
             Find(Of Button)(Frm, "BtnBrowse").PerformClick()
             Assert.Equal("P-101", Find(Of ModiText)(Frm, "TxtBillNo").Text)
             Assert.Equal(2, Items.Rows.Count)
+            Assert.Equal("Engine oil", Items.Item("colPartName", 0).FormattedValue)
             EditCell(Items, "colQty", 0, 3)
             Find(Of Button)(Frm, "BtnSave").PerformClick()
             Assert.Equal(8.0, CDbl(Value("SELECT SUM(InwardQty) FROM StockLedger")))
@@ -91,8 +92,8 @@ Public Class TransactionTests
             Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "cmbSalesLedger").SelectedValue = 3
             Find(Of ModiText)(Frm, "TxtLedgerName").Text = "Walk-in customer"
             Dim Items As DataGridView = Find(Of DataGridView)(Frm, "DgSaleItem")
-            AddItem(Frm, Items, 1001, 100, 1, 5)
-            AddItem(Frm, Items, 1002, 50, 2, 5)
+            AddItem(Frm, Items, "Engine oil", 100, 1, "Output VAT 5%")
+            AddItem(Frm, Items, "Coolant", 50, 2, "Output VAT 5%")
             Assert.Equal("210", Find(Of ModiText)(Frm, "TxtNetAmt").Text)
             Assert.Equal("10", Find(Of ModiText)(Frm, "TxtTotalTax").Text)
 

@@ -760,6 +760,7 @@ Partial Class FrmAccountLedger
         Me.DgPartList.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DgPartList.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.LedgerName, Me.LedgerGroupName, Me.City, Me.Phone, Me.Mobile})
         Me.DgPartList.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.DgPartList.ReadOnly = True
         Me.DgPartList.Location = New System.Drawing.Point(28, 135)
         Me.DgPartList.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
         Me.DgPartList.Name = "DgPartList"

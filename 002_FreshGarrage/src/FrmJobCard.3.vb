@@ -78,7 +78,7 @@ Partial Public Class FrmJobCard
         If Frm.DialogResult = System.Windows.Forms.DialogResult.OK Then
             TxtRegNo.Text = Frm.FoundRow("Registation No").ToString
             TxtRegNo.ValueText = Frm.FoundRow("VeichaleID")
-            CmbLedger.SelectedValue = Frm.FoundRow("LedgerID").ToString
+            CmbLedger.SelectedValue = Frm.FoundRow("LedgerID")
             CmbModel.SelectedValue = Frm.FoundRow("ModelID")
             ShowVeichaleDetails(Frm.FoundRow)
         End If

@@ -514,6 +514,8 @@ Partial Class FrmJobCard
         Me.colVehiclDetails.DataPropertyName = "VehicleDetails"
         Me.colVehiclDetails.HeaderText = ""
         Me.colVehiclDetails.Name = "colVehiclDetails"
+        Me.colVehiclDetails.TrueValue = "True"
+        Me.colVehiclDetails.FalseValue = "False"
         Me.colVehiclDetails.Width = 30
         '
         'colDescription

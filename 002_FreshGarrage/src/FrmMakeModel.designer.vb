@@ -139,6 +139,7 @@ Partial Class FrmMakeModel
         Me.DgMake.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DgMake.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.MakeName})
         Me.DgMake.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.DgMake.ReadOnly = True
         Me.DgMake.Location = New System.Drawing.Point(21, 96)
         Me.DgMake.Name = "DgMake"
         Me.DgMake.RowHeadersVisible = False
@@ -264,6 +265,7 @@ Partial Class FrmMakeModel
         Me.DgModel.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DgModel.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ModelName})
         Me.DgModel.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.DgModel.ReadOnly = True
         Me.DgModel.Location = New System.Drawing.Point(21, 127)
         Me.DgModel.Name = "DgModel"
         Me.DgModel.RowHeadersVisible = False

@@ -1022,6 +1022,7 @@ Partial Class FrmVeichaleRegister
         Me.DgPartList.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DgPartList.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colRegNo, Me.colModelName, Me.colLedgerName, Me.City, Me.Phone, Me.Mobile})
         Me.DgPartList.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.DgPartList.ReadOnly = True
         Me.DgPartList.Location = New System.Drawing.Point(28, 103)
         Me.DgPartList.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
         Me.DgPartList.Name = "DgPartList"

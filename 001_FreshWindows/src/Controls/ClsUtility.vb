@@ -282,9 +282,22 @@ Public Class ClsUtility
     Public Sub FillCombo(ByVal Cmb As DataGridViewComboBoxColumn, ByVal StrQry As String, Optional ByVal TblName As String = "")
         Dim dt As New DataTable
         ClsConnection.ReturnTable(StrQry, dt, TblName)
+        UseComboBoxCells(Cmb)
         Cmb.DataSource = dt
         If Cmb.ValueMember = "" Then Cmb.ValueMember = dt.Columns(0).ToString
         If Cmb.DisplayMember = "" Then Cmb.DisplayMember = dt.Columns(1).ToString
+    End Sub
+    ''' <summary>
+    ''' The column's cells, those of rows already shown too, become ComboBoxCells, which map the
+    ''' picked text to its value and back; the template's DisplayStyle is kept.
+    ''' </summary>
+    Private Sub UseComboBoxCells(ByVal Cmb As DataGridViewComboBoxColumn)
+        If TypeOf Cmb.CellTemplate Is ComboBoxCell Then Exit Sub
+        Cmb.CellTemplate = New ComboBoxCell With {.DisplayStyle = Cmb.DisplayStyle}
+        If Cmb.DataGridView Is Nothing Then Exit Sub
+        For Each Row As DataGridViewRow In Cmb.DataGridView.Rows
+            Row.Cells(Cmb.Index) = New ComboBoxCell With {.DisplayStyle = Cmb.DisplayStyle}
+        Next
     End Sub
     Public Sub FillCombo(ByVal Cmb As DataGridViewComboBoxCell, ByVal DtView As DataView)
         Cmb.DataSource = DtView
