@@ -205,6 +205,8 @@ Public Class TransactionTests
             Assert.Equal("MH 12 JC 1", Find(Of ModiText)(Frm, "TxtRegNo").Text)
             Assert.Equal("Hyundai-i20", Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbModel").Text)
             Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbServiceType").Text = "Paid Service"
+            Dim Checklist As DataGridView = Find(Of DataGridView)(Frm, "DgVeichalePosition")
+            EditCell(Checklist, "colVehiclDetails", 0, True)
             Find(Of Button)(Frm, "btnInsert_workDet").PerformClick()
             EditCell(Find(Of DataGridView)(Frm, "DgWorkAdvice"), "colAdvWorkDetail", 0, 1101)
             Find(Of Button)(Frm, "BtnInsert_Emp").PerformClick()
@@ -213,6 +215,7 @@ Public Class TransactionTests
             Assert.Contains("Job Card Saved", Dlg.Last)
             Dim JobCardID As Integer = CInt(Value("SELECT JobCardID FROM JobCardMaster WHERE RegNo = 'MH 12 JC 1'"))
             Assert.Equal(5, Rows("SELECT * FROM JobVehicleDetailsTrn").Rows.Count)
+            Assert.Equal("True", Value("SELECT VehicleDetails FROM JobVehicleDetailsTrn WHERE DetailsHeading = 'Spare Wheel'"))
             Assert.Equal(1, Rows("SELECT * FROM JobWorkAdvice WHERE WorkDetailID = 1101").Rows.Count)
             Assert.Equal(1, Rows("SELECT * FROM JobCardEmpWorked WHERE EmployeeID = 1101").Rows.Count)
 
@@ -279,6 +282,7 @@ Public Class TransactionTests
             Find(Of Button)(Frm, "BtnBrowse").PerformClick()
             Assert.Equal(1, Labour.Rows.Count)
             Assert.Equal(1, Parts.Rows.Count)
+            Assert.Equal(Of Object)(True, Checklist.Item("colVehiclDetails", 0).Value)
 
             Tabs.SelectedTab = Frm.PnlCloseJob
             Find(Of Button)(Frm, "BtnPrint").PerformClick()

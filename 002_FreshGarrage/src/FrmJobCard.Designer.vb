@@ -514,6 +514,7 @@ Partial Class FrmJobCard
         Me.colVehiclDetails.DataPropertyName = "VehicleDetails"
         Me.colVehiclDetails.HeaderText = ""
         Me.colVehiclDetails.Name = "colVehiclDetails"
+        Me.colVehiclDetails.CellTemplate = New Fresh.Windows.Controls.CheckBoxCell
         Me.colVehiclDetails.TrueValue = "True"
         Me.colVehiclDetails.FalseValue = "False"
         Me.colVehiclDetails.Width = 30

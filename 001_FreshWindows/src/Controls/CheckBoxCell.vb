@@ -1,0 +1,16 @@
+Namespace Controls
+''' <summary>
+''' A grid check-box cell that reads a stored TrueValue or FalseValue, such as the text "True" or
+''' "False", as ticked or not. Mono's DataGridViewCheckBoxCell draws and toggles only Boolean values.
+''' </summary>
+Public Class CheckBoxCell
+    Inherits DataGridViewCheckBoxCell
+
+    Protected Overrides Function GetValue(ByVal rowIndex As Integer) As Object
+        Dim Stored As Object = MyBase.GetValue(rowIndex)
+        If TrueValue IsNot Nothing AndAlso Object.Equals(Stored, TrueValue) Then Return True
+        If FalseValue IsNot Nothing AndAlso Object.Equals(Stored, FalseValue) Then Return False
+        Return Stored
+    End Function
+End Class
+End Namespace
