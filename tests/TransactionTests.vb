@@ -27,9 +27,8 @@ Public Class TransactionTests
         Pick(Items, "colPartName", Row, PartName)
         EditCell(Items, "colFinalRate", Row, Rate)
         EditCell(Items, "colQty", Row, Qty)
+        ' The tax type is picked last, so its pick alone brings the tax summary up to date.
         Pick(Items, "colTaxLedger", Row, TaxLedger)
-        ' Enter moves on to the tax rate that the ledger filled in, and confirms it.
-        EditCell(Items, "colTaxRate", Row, Items.Item("colTaxRate", Row).Value)
     End Sub
 
     <Fact>
@@ -143,8 +142,14 @@ Public Class TransactionTests
             Find(Of Button)(Frm, "BtnSave").PerformClick()
             Assert.Contains("must be equal", Dlg.Last)
             VoucherLine(Lines, 1, "Cr", 3, 500)
+            ' Another user's receipt takes the shown number 1 meanwhile, so this one is saved as 2.
+            Exec("INSERT INTO AccountVoucher (VoucherID, VoucherNo, VoucherType, YearID) VALUES (900, '1', 'Receipt', " & YearDetails("YearID") & ")")
             Find(Of Button)(Frm, "BtnSave").PerformClick()
-            Assert.Contains("Record saved", Dlg.Last)
+            Assert.Contains("Record saved with bill No. 2", Dlg.Last)
+            Assert.Equal("2", Value("SELECT VoucherNo FROM AccountVoucher WHERE Narration = 'Cash received'"))
+            ' A second Save updates the saved voucher.
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Exec("DELETE FROM AccountVoucher WHERE VoucherID = 900")
             Assert.Equal("Receipt", Value("SELECT VoucherType FROM AccountVoucher"))
             Assert.Equal(2, Rows("SELECT * FROM AccountVoucherDet").Rows.Count)
 
@@ -196,6 +201,7 @@ Public Class TransactionTests
         Exec("INSERT INTO WorkMaster (WorkID, WorkTypeID, WorkHeading) VALUES (1101, 1101, 'General service')")
         Exec("INSERT INTO WorkDetail (WorkDetailID, WorkID, ModelID, WorkShopCharges, CompanyCharges, YearID, TAXLedgerID, TAXRate) VALUES (1101, 1101, 1101, 500, 450, 1, 5, 5)")
         Exec("INSERT INTO EmployeeMaster (EmployeeID, EmployeeName) VALUES (1101, 'Ravi')")
+        Exec("INSERT INTO EmployeeMaster (EmployeeID, EmployeeName) VALUES (1102, 'Mahesh')")
         Using Dlg As New Dialogs
             Mdi().MnuT_JobCard.PerformClick()
             Dim Frm As FrmJobCard = Forms.FrmJobCard
@@ -209,8 +215,14 @@ Public Class TransactionTests
             EditCell(Checklist, "colVehiclDetails", 0, True)
             Find(Of Button)(Frm, "btnInsert_workDet").PerformClick()
             EditCell(Find(Of DataGridView)(Frm, "DgWorkAdvice"), "colAdvWorkDetail", 0, 1101)
+            Dim Employees As DataGridView = Find(Of DataGridView)(Frm, "DgEmployee")
             Find(Of Button)(Frm, "BtnInsert_Emp").PerformClick()
-            EditCell(Find(Of DataGridView)(Frm, "DgEmployee"), "colEmployeeID", 0, 1101)
+            Pick(Employees, "colEmployeeID", 0, "Ravi")
+            Find(Of Button)(Frm, "BtnInsert_Emp").PerformClick()
+            ' Ravi, on the first row, isn't offered again on the second.
+            Pick(Employees, "colEmployeeID", 1, "Ravi")
+            Assert.True(IsDBNull(Employees.Item("colEmployeeID", 1).Value))
+            Pick(Employees, "colEmployeeID", 1, "Mahesh")
             Find(Of Button)(Frm, "BtnSave").PerformClick()
             Assert.Contains("Job Card Saved", Dlg.Last)
             Dim JobCardID As Integer = CInt(Value("SELECT JobCardID FROM JobCardMaster WHERE RegNo = 'MH 12 JC 1'"))
@@ -223,7 +235,9 @@ Public Class TransactionTests
             Find(Of Button)(Frm, "BtnInsert_LebChar").PerformClick()
             Dim Labour As DataGridView = Find(Of DataGridView)(Frm, "DgLabourCharge")
             EditCell(Labour, "colWorkDetailID", 0, 1101)
-            EditCell(Labour, "colWorkCharges", 0, 500)
+            ' The work head's pick alone works out the line: its charge 500 and 5 % tax.
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Equal(525.0, CDbl(Value("SELECT WorkTotalAmount FROM JobCardLebourCharge")))
             EditCell(Labour, "colWorkDiscount", 0, 10)
             Find(Of Button)(Frm, "BtnSave").PerformClick()
             Assert.Equal(472.5, CDbl(Value("SELECT WorkTotalAmount FROM JobCardLebourCharge")))
@@ -232,11 +246,18 @@ Public Class TransactionTests
             Find(Of Button)(Frm, "btnInsert_Part").PerformClick()
             Dim Parts As DataGridView = Find(Of DataGridView)(Frm, "DgSaleItem")
             EditCell(Parts, "colPartName", 0, 1001)
-            EditCell(Parts, "colFinalRate", 0, 100)
+            ' Charged at 110, above the catalogue's 100.
+            EditCell(Parts, "colFinalRate", 0, 110)
             EditCell(Parts, "colQty", 0, 2)
             EditCell(Parts, "colTaxLedger", 0, 5)
+            ' A second line added before saving keeps the first.
+            Find(Of Button)(Frm, "btnInsert_Part").PerformClick()
+            EditCell(Parts, "colPartName", 1, 1002)
+            EditCell(Parts, "colFinalRate", 1, 50)
+            EditCell(Parts, "colQty", 1, 1)
+            EditCell(Parts, "colTaxLedger", 1, 5)
             Find(Of Button)(Frm, "BtnSave").PerformClick()
-            Assert.Equal(2.0, CDbl(Value("SELECT OutwardQty FROM StockLedger")))
+            Assert.Equal(3.0, CDbl(Value("SELECT SUM(OutwardQty) FROM StockLedger")))
             Assert.Equal(CInt(Value("SELECT StockTrnid FROM StockLedger")), CInt(Value("SELECT StockTrnid FROM JobCardMaster")))
 
             Tabs.SelectedTab = Frm.PnlOutSourcing
@@ -260,9 +281,9 @@ Public Class TransactionTests
             Find(Of Button)(Frm, "BtnCalculate").PerformClick()
             Dim TotalTax As DataTable = DirectCast(Find(Of DataGridView)(Frm, "DgTotalTax").DataSource, DataTable)
             Assert.Equal(1, TotalTax.DefaultView.Count)
-            Assert.Equal(82.5, CDbl(TotalTax.DefaultView(0)("TaxAmount")))
-            ' Labour after its discount 450, parts 200, out-sourcing 1000 and tax 82.5.
-            Assert.Equal("1732.5", Find(Of ModiText)(Frm, "TxtTotalPayble").Text)
+            Assert.Equal(86.0, CDbl(TotalTax.DefaultView(0)("TaxAmount")))
+            ' Labour after its discount 450, parts as charged 270, out-sourcing 1000 and tax 86.
+            Assert.Equal("1806", Find(Of ModiText)(Frm, "TxtTotalPayble").Text)
             Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbTrType").SelectedItem = "Cash"
             Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "cmbJobLedger").SelectedValue = 3
             Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbTrnsLedger").SelectedValue = 1
@@ -270,9 +291,9 @@ Public Class TransactionTests
             Assert.Contains("Job Card Closed", Dlg.Last)
             Assert.Equal("CLOSED", Value("SELECT JobStatus FROM JobCardMaster"))
             Dim Lines As DataTable = Rows("SELECT SUM(DrAmount) AS Dr, SUM(CrAmount) AS Cr FROM AccountVoucherDet")
-            Assert.Equal(1732.5, CDbl(Lines.Rows(0)("Dr")))
-            Assert.Equal(1732.5, CDbl(Lines.Rows(0)("Cr")))
-            Assert.Equal(1650.0, CDbl(Value("SELECT CrAmount FROM AccountVoucherDet WHERE LedgerID = 3")))
+            Assert.Equal(1806.0, CDbl(Lines.Rows(0)("Dr")))
+            Assert.Equal(1806.0, CDbl(Lines.Rows(0)("Cr")))
+            Assert.Equal(1720.0, CDbl(Value("SELECT CrAmount FROM AccountVoucherDet WHERE LedgerID = 3")))
 
             Tabs.SelectedTab = Frm.PnlOpenJobCard
             Assert.Equal(0, Open.Rows.Count)
@@ -281,7 +302,7 @@ Public Class TransactionTests
             Dlg.OnShown(Of FrmSearch)(Sub(Search) PickInSearch(Search, JobCardID))
             Find(Of Button)(Frm, "BtnBrowse").PerformClick()
             Assert.Equal(1, Labour.Rows.Count)
-            Assert.Equal(1, Parts.Rows.Count)
+            Assert.Equal(2, Parts.Rows.Count)
             Assert.Equal(Of Object)(True, Checklist.Item("colVehiclDetails", 0).Value)
 
             Tabs.SelectedTab = Frm.PnlCloseJob
@@ -291,7 +312,7 @@ Public Class TransactionTests
             Assert.Equal("MH 12 JC 1", Report.DataSource.Tables("rptJobcardMain").Rows(0)("RegNo"))
             Assert.Equal("Hyundai - i20", Report.DataSource.Tables("rptJobcardMain").Rows(0)("MakeModel"))
             Assert.Equal(1, Report.DataSource.Tables("rptJobCardLabourCharges").Rows.Count)
-            Assert.Equal(1, Report.DataSource.Tables("rptJobCardPartUsed").Rows.Count)
+            Assert.Equal(2, Report.DataSource.Tables("rptJobCardPartUsed").Rows.Count)
             Assert.Equal(1, Report.DataSource.Tables("rptJobCardOutSource").Rows.Count)
         End Using
     End Sub

@@ -216,11 +216,12 @@ Public Class FrmAccVoucher
             ' shown, the message below reports the new one.
             TxtVoucherNo.ValueText = Conn.NextNo("AccountVoucher", "VoucherID", "")
             VoucherNo = Conn.NextNo("AccountVoucher", "CONVERT(int,VoucherNo)", "YearID =" & YearDetails("YearID") & " AND VoucherType='" & CmbVoucherType.Text & "'")
-            cmd.Parameters("@VoucherNo").Value = VoucherNo
         Else
             cmd = ObjAccountVoucherCO.GetCommand("Upd_AccountVoucher")
         End If
         Utility.GetData(Me.PnlVoucher, cmd)
+        ' A new voucher takes the number fetched at save, not the one the panel supplied.
+        If LblMode.Text = "ADD" Then cmd.Parameters("@VoucherNo").Value = VoucherNo
         ' YearID is set after GetData so the current year always overrides whatever the panel
         ' supplied.
         cmd.Parameters("@YearID").Value = YearDetails("YearID")
@@ -260,6 +261,8 @@ Public Class FrmAccVoucher
             Else
                 FrmMsgBox.ShowMessage("Record saved.", "", 1, FrmMsgBox.MsgBoxIcon.Success)
             End If
+            ' A saved voucher stays on screen in EDIT mode, so a second save updates it.
+            LblMode.Text = "EDIT"
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)

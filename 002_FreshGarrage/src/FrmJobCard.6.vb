@@ -7,7 +7,7 @@ Partial Public Class FrmJobCard
 
         ' SUM over an empty grid gives DBNull, which is replaced by 0.
         TxtTotLabCharges.Text = Math.Round(Utility.ReplaceDBNullTO(DirectCast(DgLabourCharge.DataSource, DataTable).Compute("SUM(WorkTotalAmount) - SUM(TaxAmount)", ""), 0), 2)
-        TxtTotPart.Text = Math.Round(Utility.ReplaceDBNullTO(DirectCast(DgSaleItem.DataSource, DataTable).Compute("SUM(PlaneAmount)", ""), 0), 2)
+        TxtTotPart.Text = Math.Round(Utility.ReplaceDBNullTO(DirectCast(DgSaleItem.DataSource, DataTable).Compute("SUM(FinalAmount) - SUM(VatAmount)", ""), 0), 2)
         TxtTotOutSource.Text = Math.Round(Utility.ReplaceDBNullTO(DirectCast(DgOutSource.DataSource, DataTable).Compute("SUM(OutSourRate)", ""), 0), 2)
 
         ' Lists every tax ledger, not only sale ledgers, so any ledger ID in the merged taxes can
@@ -76,7 +76,7 @@ Partial Public Class FrmJobCard
 #Region "Labour Charges"
 
     Private Sub DgLabourCharge_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles DgLabourCharge.CellBeginEdit
-        If e.ColumnIndex = colWorkDetailID.Index Then RemoveDuplicate(DirectCast(colWorkDetailID.DataSource, DataTable).Copy.DefaultView, DgLabourCharge, "WorkDetailID", 0)
+        If e.ColumnIndex = colWorkDetailID.Index Then MainModule.RemoveDuplicate(DirectCast(colWorkDetailID.DataSource, DataTable).Copy.DefaultView, DgLabourCharge, "WorkDetailID", 0)
     End Sub
 
     Private Sub DgLabourCharge_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles DgLabourCharge.CellValidating
@@ -92,7 +92,8 @@ Partial Public Class FrmJobCard
     End Sub
 
     Private Sub DgLabourCharge_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DgLabourCharge.CellEndEdit
-        ' Picking a work item fills in its charge, tax ledger and rate, but only in EDIT mode.
+        ' Picking a work item fills in its charge, tax ledger and rate and works out the line,
+        ' but only in EDIT mode.
         If e.ColumnIndex = colWorkDetailID.Index And LblMode.Text = "EDIT" Then
             Dim DataView As DataView = DirectCast(colWorkDetailID.DataSource, DataTable).Copy.DefaultView
             ' Find needs the view sorted on the key column. It returns -1 when there is no match,
@@ -103,6 +104,7 @@ Partial Public Class FrmJobCard
                 DgLabourCharge(colWorkCharges.Index, e.RowIndex).Value = DataView.Item(indx)("WorkShopCharges")
                 DgLabourCharge(colTAXLedgerID.Index, e.RowIndex).Value = DataView.Item(indx)("TAXLedgerID")
                 DgLabourCharge(colWorkTAXRate.Index, e.RowIndex).Value = DataView.Item(indx)("TAXRate")
+                CalcuteLabourCharges(e.RowIndex)
             End If
             DataView.Sort = ""
         End If
@@ -257,7 +259,7 @@ ErrorHand:
 #Region "Calculate Amount"
 
     Private Sub btnInsert_Part_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInsert_Part.Click
-        displayPartDetails()
+        If DgSaleItem.DataSource Is Nothing Then displayPartDetails()
         With DgSaleItem
             Dim SaleDT As DataTable = DirectCast(.DataSource, DataTable)
             Dim Newrow As DataRow = SaleDT.NewRow

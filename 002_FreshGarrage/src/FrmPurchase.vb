@@ -418,6 +418,7 @@ Public Class FrmPurchase
                 If TaxRfind <> -1 Then
                     Me.DgPurchaseItem.Item(Me.colTaxRate.Index, e.RowIndex).Value = DtFilterPart.Item(TaxRfind).Item("TaxRate")
                     MakeCalcution(e.RowIndex)
+                    DgSaleTax.DataSource = SummerisedTable(CType(Me.DgPurchaseItem.DataSource, DataTable), CType(Me.DgPurchaseItem.DataSource, DataTable).Columns("VatAmount"), CType(Me.DgPurchaseItem.DataSource, DataTable).Columns("VatLedgerID"), SumType.Sum, "")
                 End If
                 DtFilterPart.Sort = ""
             Case Me.colFinalRate.Index, Me.colTaxRate.Index, Me.colQty.Index

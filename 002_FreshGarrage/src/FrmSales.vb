@@ -488,9 +488,10 @@ Public Class FrmSales
                 If intPtaRow3 <> -1 Then
                     DgSaleItem.Item(colTaxRate.Index, e.RowIndex).Value = sView(intPtaRow3)("TaxRate")
 
-                    ' Picking a tax ledger copies its TaxRate into the row and recalculates the
-                    ' row.
+                    ' Picking a tax ledger copies its TaxRate into the row, recalculates the row
+                    ' and the tax summary.
                     MakeCalcution(e.RowIndex)
+                    Me.DgSaleTax.DataSource = MainModule.SummerisedTable(CType(Me.DgSaleItem.DataSource, DataTable), CType(Me.DgSaleItem.DataSource, DataTable).Columns("VatAmount"), CType(Me.DgSaleItem.DataSource, DataTable).Columns("VatLedgerID"), MainModule.SumType.Sum, "")
                 End If
                 sView.Sort = ""
 

@@ -116,10 +116,10 @@ Module MainModule
     End Function
 
     ''' <summary>
-    ''' A row filter that hides the values already chosen on the grid's other rows, for example
-    ''' "PartID NOT IN (12,7,0)", or "" when no other row has one.
+    ''' Leaves the values already chosen on the grid's other rows out of the current cell's list:
+    ''' sView is filtered, for example on "EmployeeID NOT IN (12,7,0)", and becomes that list.
     ''' </summary>
-    Public Function RemoveDuplicate(ByVal sView As DataView, ByVal Grd As DataGridView, ByVal strFieldName As String, Optional ByVal intColId As Integer = 0) As String
+    Public Sub RemoveDuplicate(ByVal sView As DataView, ByVal Grd As DataGridView, ByVal strFieldName As String, Optional ByVal intColId As Integer = 0)
         If intColId = 0 Then intColId = Grd.CurrentCell.ColumnIndex
         Dim strNotInClause As String = "("
         For vRowIndex As Integer = 0 To Grd.Rows.Count - 1
@@ -127,8 +127,7 @@ Module MainModule
                 strNotInClause = strNotInClause & Grd.Item(intColId, vRowIndex).Value.ToString & ","
             End If
         Next
-        strNotInClause = strNotInClause & "0)"
-        If strNotInClause.Length > 3 Then Return strFieldName & " NOT IN " & strNotInClause
-        Return ""
-    End Function
+        sView.RowFilter = strFieldName & " NOT IN " & strNotInClause & "0)"
+        Utility.FillCombo(CType(Grd.CurrentCell, DataGridViewComboBoxCell), sView)
+    End Sub
 End Module
