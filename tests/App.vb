@@ -77,6 +77,11 @@ Friend Module Grid
         Grd.EndEdit()
     End Sub
 
+    ''' <summary>Presses Enter on the grid's current cell, outside any edit.</summary>
+    Public Sub PressEnter(ByVal Grd As DataGridView)
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Grd, New Object() {New KeyPressEventArgs(ChrW(13))})
+    End Sub
+
     ''' <summary>Picks the row of FrmSearch whose first column holds Key, as a double click does.</summary>
     Public Sub PickInSearch(ByVal Frm As Fresh.Garrage.FrmSearch, ByVal Key As Object)
         Dim Grd As DataGridView = Find(Of DataGridView)(Frm, "grdSearch")

@@ -131,8 +131,14 @@ Public Class MasterTests
             Assert.Equal(1, DirectCast(Grid.DataSource, DataTable).DefaultView.Count)
             DoubleClick(Grid, 0)
             Find(Of ModiText)(Emp, "TxtCityName").Text = "Mumbai"
+            Find(Of Fresh.Windows.Controls.CheckBox)(Emp, "ChkIsLeft").Checked = True
             Find(Of Button)(Emp, "BtnSave").PerformClick()
             Assert.Equal("Mumbai", Value("SELECT CityName FROM EmployeeMaster WHERE EmployeeName = 'Ravi Kumar'"))
+            ' New hides the leave date, and the left employee opens with it.
+            Find(Of Button)(Emp, "BtnNew").PerformClick()
+            Assert.False(Find(Of Panel)(Emp, "PnlLeftDate").Visible)
+            DoubleClick(Grid, 0)
+            Assert.True(Find(Of Panel)(Emp, "PnlLeftDate").Visible)
 
             DoubleClick(Find(Of DataGridView)(Frm, "DgDesignation"), RowOf(Find(Of DataGridView)(Frm, "DgDesignation"), "Designation = 'Mechanic'"))
             Find(Of Button)(Frm, "BtnDelete").PerformClick()
@@ -228,6 +234,16 @@ Public Class MasterTests
             Assert.Equal("Pune", Value("SELECT City FROM Ledger WHERE LedgerName = 'Auto Spares'"))
             Find(Of Button)(Frm, "BtnDelete").PerformClick()
             Assert.Equal(0, Rows("SELECT * FROM Ledger WHERE LedgerName = 'Auto Spares'").Rows.Count)
+
+            ' A new tax ledger is saved with the group that its list shows.
+            Find(Of Button)(Frm, "BtnNew").PerformClick()
+            Find(Of OptionButton)(Frm, "OptTax").Checked = True
+            Find(Of ModiText)(Frm, "TxtLedgerName").Text = "CST 2%"
+            Find(Of System.Windows.Forms.ComboBox)(Frm, "CmbDrCr").Text = "Debit"
+            Find(Of ModiText)(Frm, "TxtOpBal").Text = "0"
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.Equal(4, CInt(Value("SELECT LedgerGroupID FROM Ledger WHERE LedgerName = 'CST 2%'")))
+            Exec("DELETE FROM Ledger WHERE LedgerName = 'CST 2%'")
         End Using
     End Sub
 

@@ -86,6 +86,7 @@ Public Class ReportTests
             Dim Afternoon As String = Format(Today, "yyyy-MM-dd") & " 15:00:00"
             Exec("INSERT INTO PartGroup (PartGroupID, PartGroupName) VALUES (960, 'Tyres')")
             Exec("INSERT INTO PartMaster (PartID, PartGroupID, PartNo, PartName, UnitID, PurchaseRate, SaleRate, OpQty) VALUES (960, 960, 'T-1', 'Tyre', 1, 2000, 2500, 4)")
+            Exec("INSERT INTO PartMaster (PartID, PartGroupID, PartNo, PartName, UnitID, PurchaseRate, SaleRate, OpQty) VALUES (961, 960, 'V-1', 'Valve', 1, 20, 25, 9)")
             Exec("INSERT INTO PurchaseMaster (StockTrnid, SupplierName, BillNo, BillDate, TrnType, YearID) VALUES (960, 'Auto Spares', 'B-8', '" & Stamp & "', 'Cash', 1)")
             Exec("INSERT INTO StockLedger (StockTrnid, TrnType, PartID, TrDate, InwardQty, Rate, FinalRate, YearID) VALUES (960, 'PURCHASE', 960, '" & Stamp & "', 6, 2000, 2000, 1)")
             Exec("INSERT INTO SalesMaster (StockTrnid, CustmerName, BillNo, BillDate, TrnType, YearID) VALUES (961, 'Walk-in', '000009', '" & Afternoon & "', 'Cash', 1)")
@@ -104,6 +105,7 @@ Public Class ReportTests
                 Assert.Equal(10.0, CDbl(Position.Rows(0)("InQty")))
                 Assert.Equal(3.0, CDbl(Position.Rows(0)("OutQty")))
 
+                ' The group's first part, Tyre, is the one shown, and so the one reported.
                 Dim Ledger As ReportDocument = Show(Frm, "Stock Ledger")
                 Dim Lines As DataTable = Ledger.DataSource.Tables(0)
                 Assert.Equal(3, Lines.Rows.Count)
@@ -116,7 +118,7 @@ Public Class ReportTests
                 Exec("DELETE FROM StockLedger WHERE PartID = 960")
                 Exec("DELETE FROM PurchaseMaster WHERE StockTrnid = 960")
                 Exec("DELETE FROM SalesMaster WHERE StockTrnid = 961")
-                Exec("DELETE FROM PartMaster WHERE PartID = 960")
+                Exec("DELETE FROM PartMaster WHERE PartGroupID = 960")
                 Exec("DELETE FROM PartGroup WHERE PartGroupID = 960")
             End Try
         End Using

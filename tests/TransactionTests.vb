@@ -16,7 +16,7 @@ Public Class TransactionTests
         For Each Table As String In New String() {"AccountVoucherDet", "AccountVoucher", "StockLedger", "PurchaseMaster", "SalesMaster", "JobVehicleDetailsTrn", "JobWorkAdvice", "JobCardEmpWorked", "JobCardLebourCharge", "JobCardOutSource", "JobCardMaster", "VehicleRegister", "WorkDetail", "WorkMaster", "WorkType", "EmployeeMaster", "Model", "Make"}
             Exec("DELETE FROM " & Table)
         Next
-        Exec("DELETE FROM Ledger WHERE LedgerID = 1101")
+        Exec("DELETE FROM Ledger WHERE LedgerID IN (1101, 1102)")
         Exec("DELETE FROM PartMaster WHERE PartGroupID = 1001")
         Exec("DELETE FROM PartGroup WHERE PartGroupID = 1001")
     End Sub
@@ -79,6 +79,31 @@ Public Class TransactionTests
             Assert.Equal(0, Rows("SELECT * FROM PurchaseMaster").Rows.Count)
             Assert.Equal(0, Rows("SELECT * FROM StockLedger").Rows.Count)
             Assert.Equal(0, Rows("SELECT * FROM AccountVoucher").Rows.Count)
+        End Using
+    End Sub
+    <Fact>
+    Public Sub EnterInThePurchaseGridOpensTheCellMovesOnAndAddsALine()
+        Using Dlg As New Dialogs
+            Mdi().MnuT_Purchase.PerformClick()
+            Dim Items As DataGridView = Find(Of DataGridView)(Forms.FrmPurchase, "DgPurchaseItem")
+            Find(Of Button)(Forms.FrmPurchase, "btnInsert").PerformClick()
+            ' Enter opens a combo cell's list, and starts the edit of a text cell.
+            Items.CurrentCell = Items.Item("colPartName", 0)
+            PressEnter(Items)
+            Assert.True(DirectCast(Items.EditingControl, System.Windows.Forms.ComboBox).DroppedDown)
+            Items.CancelEdit()
+            Items.CurrentCell = Items.Item("colQty", 0)
+            PressEnter(Items)
+            Assert.True(Items.IsCurrentCellInEditMode)
+            Items.EditingControl.Text = "2"
+            Items.EndEdit()
+            ' The edit ended after Enter moves on past Unit to the rate.
+            Assert.Equal("colFinalRate", Items.CurrentCell.OwningColumn.Name)
+            ' Enter on the last line's tax rate adds a line.
+            Items.CurrentCell = Items.Item("colTaxRate", 0)
+            PressEnter(Items)
+            Items.EndEdit()
+            Assert.Equal(2, Items.Rows.Count)
         End Using
     End Sub
     <Fact>
@@ -197,6 +222,8 @@ Public Class TransactionTests
         Exec("INSERT INTO Make (MakeID, MakeName) VALUES (1101, 'Hyundai')")
         Exec("INSERT INTO Model (ModelID, MakeID, ModelName) VALUES (1101, 1101, 'i20')")
         Exec("INSERT INTO VehicleRegister (VeichaleID, LedgerID, RegNo, ModelID, FuleUse, YearID) VALUES (1101, 1101, 'MH 12 JC 1', 1101, 'Petrol', 0)")
+        Exec("INSERT INTO Ledger (LedgerID, LedgerGroupID, LedgerName, LedgerType, PartyName) VALUES (1102, 1, 'Sunil Rao', 'CUSTOMER', 'Sunil Rao')")
+        Exec("INSERT INTO VehicleRegister (VeichaleID, LedgerID, RegNo, ModelID, FuleUse, YearID) VALUES (1102, 1102, 'MH 12 JC 2', 1101, 'Petrol', 0)")
         Exec("INSERT INTO WorkType (WorkTypeID, WorkType) VALUES (1101, 'Service')")
         Exec("INSERT INTO WorkMaster (WorkID, WorkTypeID, WorkHeading) VALUES (1101, 1101, 'General service')")
         Exec("INSERT INTO WorkDetail (WorkDetailID, WorkID, ModelID, WorkShopCharges, CompanyCharges, YearID, TAXLedgerID, TAXRate) VALUES (1101, 1101, 1101, 500, 450, 1, 5, 5)")
@@ -206,9 +233,15 @@ Public Class TransactionTests
             Mdi().MnuT_JobCard.PerformClick()
             Dim Frm As FrmJobCard = Forms.FrmJobCard
             Dim Tabs As TabControl = Find(Of TabControl)(Frm, "TabJobCard")
+            ' Another customer's vehicle first; New clears it.
+            Dlg.OnShown(Of FrmSearch)(Sub(Search) PickInSearch(Search, 1102))
+            Find(Of ModiText)(Frm, "TxtRegNo").Controls.OfType(Of Button)().First().PerformClick()
+            Find(Of Button)(Frm, "BtnNew").PerformClick()
             Dlg.OnShown(Of FrmSearch)(Sub(Search) PickInSearch(Search, 1101))
             Find(Of ModiText)(Frm, "TxtRegNo").Controls.OfType(Of Button)().First().PerformClick()
             Assert.Equal("MH 12 JC 1", Find(Of ModiText)(Frm, "TxtRegNo").Text)
+            ' Anil Joshi is the first customer of the list.
+            Assert.Equal("Anil Joshi", Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbLedger").Text)
             Assert.Equal("Hyundai-i20", Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbModel").Text)
             Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbServiceType").Text = "Paid Service"
             Dim Checklist As DataGridView = Find(Of DataGridView)(Frm, "DgVeichalePosition")

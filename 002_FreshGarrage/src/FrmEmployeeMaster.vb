@@ -108,7 +108,7 @@ Public Class FrmEmployeeMaster
     Private Sub BtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExit.Click
         Me.Close()
     End Sub
-    Private Sub ChkIsLeft_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkIsLeft.CheckStateChanged
+    Private Sub ChkIsLeft_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkIsLeft.CheckStateChanged, ChkIsLeft.CheckedChanged
         PnlLeftDate.Visible = ChkIsLeft.Checked
     End Sub
     Private Sub ShowList()

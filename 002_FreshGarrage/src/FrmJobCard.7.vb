@@ -169,14 +169,14 @@ Partial Public Class FrmJobCard
 		Try
 			UserKey = e.KeyChar
 			With DgSaleItem
-				' In a DataGridView, F4 opens a combo-box cell's drop-down and F2 starts editing
-				' the current cell. The column indexes here must be kept in step with the grid
+				' Enter opens a combo-box cell's drop-down and starts editing other cells, as F4
+				' and F2 would. The column indexes here must be kept in step with the grid
 				' layout.
 				If UserKey = ControlChars.Cr Then
 					If .CurrentCell.ColumnIndex = 0 Or .CurrentCell.ColumnIndex = 1 Or .CurrentCell.ColumnIndex = 2 Or .CurrentCell.ColumnIndex = 3 Or .CurrentCell.ColumnIndex = 7 Then
-						My.Computer.Keyboard.SendKeys("{F4}", True)
+						If .BeginEdit(True) Then DirectCast(.EditingControl, System.Windows.Forms.ComboBox).DroppedDown = True
 					Else
-						My.Computer.Keyboard.SendKeys("{F2}", True)
+						.BeginEdit(True)
 					End If
 				End If
 			End With
@@ -279,9 +279,9 @@ Partial Public Class FrmJobCard
 			With DgLabourCharge
 				If UserKey = ControlChars.Cr Then
 					If .CurrentCell.ColumnIndex = 0 Or .CurrentCell.ColumnIndex = 5 Then
-						My.Computer.Keyboard.SendKeys("{F4}", True)
+						If .BeginEdit(True) Then DirectCast(.EditingControl, System.Windows.Forms.ComboBox).DroppedDown = True
 					Else
-						My.Computer.Keyboard.SendKeys("{F2}", True)
+						.BeginEdit(True)
 					End If
 				End If
 			End With
@@ -327,9 +327,9 @@ Partial Public Class FrmJobCard
 			With DgOutSource
 				If UserKey = ControlChars.Cr Then
 					If .CurrentCell.ColumnIndex = 2 Then
-						My.Computer.Keyboard.SendKeys("{F4}", True)
+						If .BeginEdit(True) Then DirectCast(.EditingControl, System.Windows.Forms.ComboBox).DroppedDown = True
 					Else
-						My.Computer.Keyboard.SendKeys("{F2}", True)
+						.BeginEdit(True)
 					End If
 				End If
 			End With

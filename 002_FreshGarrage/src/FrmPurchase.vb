@@ -679,8 +679,8 @@ L0:
 
     End Sub
     ''' <summary>
-    ''' Enter on a combo column (0 to 3 or 7) sends F4 to open the list, and on other columns sends
-    ''' F2 to start editing. The key is kept for CellEndEdit.
+    ''' Enter on a combo column (0 to 3 or 7) opens the list, as F4 would, and on other columns
+    ''' starts editing, as F2 would. The key is kept for CellEndEdit.
     ''' </summary>
     Private Sub DgPurchaseItem_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DgPurchaseItem.KeyPress
         Try
@@ -688,9 +688,9 @@ L0:
             With DgPurchaseItem
                 If UserKey = Chr(13) Then
                     If .CurrentCell.ColumnIndex = 0 Or .CurrentCell.ColumnIndex = 1 Or .CurrentCell.ColumnIndex = 2 Or .CurrentCell.ColumnIndex = 3 Or .CurrentCell.ColumnIndex = 7 Then
-                        My.Computer.Keyboard.SendKeys("{F4}", True)
+                        If .BeginEdit(True) Then DirectCast(.EditingControl, System.Windows.Forms.ComboBox).DroppedDown = True
                     Else
-                        My.Computer.Keyboard.SendKeys("{F2}", True)
+                        .BeginEdit(True)
                     End If
                 End If
             End With

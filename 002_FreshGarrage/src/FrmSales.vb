@@ -849,12 +849,12 @@ ErrLabel:
             UserKey = e.KeyChar
             With DgSaleItem
                 If UserKey = Chr(13) Then
-                    ' Columns 0 to 3 and 7 are combo columns: F4 opens the list there, and F2
-                    ' starts editing in other columns.
+                    ' Columns 0 to 3 and 7 are combo columns: Enter opens the list there, as F4
+                    ' would, and starts editing in other columns, as F2 would.
                     If .CurrentCell.ColumnIndex = 0 Or .CurrentCell.ColumnIndex = 1 Or .CurrentCell.ColumnIndex = 2 Or .CurrentCell.ColumnIndex = 3 Or .CurrentCell.ColumnIndex = 7 Then
-                        My.Computer.Keyboard.SendKeys("{F4}", True)
+                        If .BeginEdit(True) Then DirectCast(.EditingControl, System.Windows.Forms.ComboBox).DroppedDown = True
                     Else
-                        My.Computer.Keyboard.SendKeys("{F2}", True)
+                        .BeginEdit(True)
                     End If
                 End If
             End With

@@ -206,8 +206,10 @@ Public Class ClsUtility
                             ctrl.ValueText = Nothing
                         End If
                     Case "ComboBox"
-                        ctrl.SelectedIndex = -1
+                        ' The text goes first: after SelectedIndex = -1 Mono would keep a bound
+                        ' list at its first item with no text.
                         ctrl.Text = ""
+                        ctrl.SelectedIndex = -1
                     Case "CheckBox", "RedioButton"
                         ctrl.Checked = False
                     Case "CheckedListBox", "ListBox"

@@ -71,5 +71,14 @@ Public Class ComboBox
         End Set
     End Property
 
+    ''' <summary>
+    ''' When the bound list is reset, for example by a RowFilter, the box selects the list's
+    ''' current item, as .NET's ListControl does; Mono shows that item but leaves nothing selected.
+    ''' </summary>
+    Protected Overrides Sub SetItemsCore(ByVal value As IList)
+        MyBase.SetItemsCore(value)
+        If DataManager IsNot Nothing Then SelectedIndex = DataManager.Position
+    End Sub
+
 End Class
 End Namespace
