@@ -155,6 +155,15 @@ Public Class TransactionTests
         EditCell(Lines, If(CrDr = "Dr", "colDrAmount", "colCrAmount"), Row, Amount)
     End Sub
 
+    ''' <summary>Enters and saves a voucher of the type on the cleared form: Dr ledger 2, Cr ledger 1.</summary>
+    Private Shared Sub EnterVoucher(ByVal Frm As FrmAccVoucher, ByVal Lines As DataGridView, ByVal VoucherType As String, ByVal Narration As String, ByVal Amount As Double)
+        Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbVoucherType").SelectedItem = VoucherType
+        Find(Of ModiText)(Frm, "TxtNarration").Text = Narration
+        VoucherLine(Lines, 0, "Dr", 2, Amount)
+        VoucherLine(Lines, 1, "Cr", 1, Amount)
+        Find(Of Button)(Frm, "BtnSave").PerformClick()
+    End Sub
+
     <Fact>
     Public Sub ReceiptAndJournalVouchersSaveBalancedLinesThenBrowseEditDelete()
         Using Dlg As New Dialogs
@@ -180,11 +189,7 @@ Public Class TransactionTests
 
             Find(Of Button)(Frm, "BtnNew").PerformClick()
             Assert.Equal("", Find(Of ModiText)(Frm, "TxtNarration").Text)
-            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbVoucherType").SelectedItem = "Journal"
-            Find(Of ModiText)(Frm, "TxtNarration").Text = "Transfer"
-            VoucherLine(Lines, 0, "Dr", 2, 300)
-            VoucherLine(Lines, 1, "Cr", 1, 300)
-            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            EnterVoucher(Frm, Lines, "Journal", "Transfer", 300)
             Dim JournalID As Integer = CInt(Value("SELECT VoucherID FROM AccountVoucher WHERE VoucherType = 'Journal'"))
             Assert.Equal("1", Value("SELECT VoucherNo FROM AccountVoucher WHERE VoucherID = " & JournalID))
 
@@ -204,11 +209,7 @@ Public Class TransactionTests
 
             ' A contra voucher keeps its whole type, so Browse finds it again.
             Find(Of Button)(Frm, "BtnNew").PerformClick()
-            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbVoucherType").SelectedItem = "Contra/Bank"
-            Find(Of ModiText)(Frm, "TxtNarration").Text = "Deposit"
-            VoucherLine(Lines, 0, "Dr", 2, 100)
-            VoucherLine(Lines, 1, "Cr", 1, 100)
-            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            EnterVoucher(Frm, Lines, "Contra/Bank", "Deposit", 100)
             Dim ContraID As Integer = CInt(Value("SELECT VoucherID FROM AccountVoucher WHERE VoucherType = 'Contra/Bank'"))
             Find(Of Button)(Frm, "BtnNew").PerformClick()
             Dlg.OnShown(Of FrmSearch)(Sub(Search) PickInSearch(Search, ContraID))
