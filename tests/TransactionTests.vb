@@ -303,13 +303,27 @@ Public Class TransactionTests
             Find(Of Button)(Frm, "BtnSave").PerformClick()
             Assert.Equal(1050.0, CDbl(Value("SELECT OutSourAmount FROM JobCardOutSource")))
 
-            Find(Of Button)(Frm, "BtnNew").PerformClick()
+            ' A new window opens the card from its Open list before the item tabs are shown.
+            Frm.Close()
+            Mdi().MnuT_JobCard.PerformClick()
+            Frm = Forms.FrmJobCard
+            Tabs = Find(Of TabControl)(Frm, "TabJobCard")
             Tabs.SelectedTab = Frm.PnlOpenJobCard
             Dim Open As DataGridView = Find(Of DataGridView)(Frm, "DgAllJobCard")
             Assert.Equal(1, Open.Rows.Count)
             DoubleClick(Open, 0)
             Assert.Equal("MH 12 JC 1", Find(Of ModiText)(Frm, "TxtRegNo").Text)
+            Tabs.SelectedTab = Frm.PnlLabourDetails
+            Labour = Find(Of DataGridView)(Frm, "DgLabourCharge")
             Assert.Equal(1, Labour.Rows.Count)
+            Assert.Equal("General service", Labour.Item("colWorkDetailID", 0).FormattedValue)
+            Assert.Equal(Labour.ColumnCount, Labour.Rows(0).Cells.Count)
+            Tabs.SelectedTab = Frm.PnlPartUsed
+            Parts = Find(Of DataGridView)(Frm, "DgSaleItem")
+            Assert.Equal("Engine oil", Parts.Item("colPartName", 0).FormattedValue)
+            Assert.Equal("Output VAT 5%", Parts.Item("colTaxLedger", 0).FormattedValue)
+            Tabs.SelectedTab = Frm.PnlOutSourcing
+            Assert.Equal("Output VAT 5%", Find(Of DataGridView)(Frm, "DgOutSource").Item("colOutSourTaxLedgerID", 0).FormattedValue)
 
             Tabs.SelectedTab = Frm.PnlCloseJob
             Find(Of Button)(Frm, "BtnCalculate").PerformClick()
@@ -337,7 +351,7 @@ Public Class TransactionTests
             Find(Of Button)(Frm, "BtnBrowse").PerformClick()
             Assert.Equal(1, Labour.Rows.Count)
             Assert.Equal(2, Parts.Rows.Count)
-            Assert.Equal(Of Object)(True, Checklist.Item("colVehiclDetails", 0).Value)
+            Assert.Equal(Of Object)(True, Find(Of DataGridView)(Frm, "DgVeichalePosition").Item("colVehiclDetails", 0).Value)
 
             Tabs.SelectedTab = Frm.PnlCloseJob
             Find(Of Button)(Frm, "BtnPrint").PerformClick()
@@ -348,6 +362,20 @@ Public Class TransactionTests
             Assert.Equal(1, Report.DataSource.Tables("rptJobCardLabourCharges").Rows.Count)
             Assert.Equal(2, Report.DataSource.Tables("rptJobCardPartUsed").Rows.Count)
             Assert.Equal(1, Report.DataSource.Tables("rptJobCardOutSource").Rows.Count)
+
+            ' A card of another model, loaded after the first card's labour list was filled, shows
+            ' its own work head.
+            Exec("INSERT INTO Model (ModelID, MakeID, ModelName) VALUES (1102, 1101, 'Verna')")
+            Exec("UPDATE VehicleRegister SET ModelID = 1102 WHERE VeichaleID = 1102")
+            Exec("INSERT INTO WorkMaster (WorkID, WorkTypeID, WorkHeading) VALUES (1102, 1101, 'Wheel alignment')")
+            Exec("INSERT INTO WorkDetail (WorkDetailID, WorkID, ModelID, WorkShopCharges, CompanyCharges, YearID, TAXLedgerID, TAXRate) VALUES (1102, 1102, 1102, 300, 250, 1, 5, 5)")
+            Exec("INSERT INTO JobCardMaster (JobCardID, JobCardNo, VeichaleID, RegNo, ModelID, YearID) VALUES (1102, '000002', 1102, 'MH 12 JC 2', 1102, 1)")
+            Exec("INSERT INTO JobCardLebourCharge (JobCardID, WorkDetailID, WorkCharges, WorkDiscount, TAXLedgerID, TAXRate, TAXAmount, WorkTotalAmount) VALUES (1102, 1102, 300, 0, 5, 5, 15, 315)")
+            Tabs.SelectedTab = Frm.PnlJobCard
+            Dlg.OnShown(Of FrmSearch)(Sub(Search) PickInSearch(Search, 1102))
+            Find(Of Button)(Frm, "BtnBrowse").PerformClick()
+            Tabs.SelectedTab = Frm.PnlLabourDetails
+            Assert.Equal("Wheel alignment", Labour.Item("colWorkDetailID", 0).FormattedValue)
         End Using
     End Sub
 End Class

@@ -23,6 +23,15 @@ Public Class UserTests
             Find(Of Button)(Frm, "BtnSave").PerformClick()
             Assert.Contains("Record saved", Dlg.Last)
             Assert.Equal(3, CInt(Value("SELECT RoleID FROM UserMaster WHERE UserName = 'clerk'")))
+            ' A double click on the list's first row, current since the list loaded, opens that user.
+            Find(Of Button)(Frm, "BtnNew").PerformClick()
+            Find(Of TabControl)(Frm, "TabPartMaster").SelectedTab = Frm.TabSearch
+            Dim List As DataGridView = Find(Of DataGridView)(Frm, "DgPartList")
+            ClickCell(List, 0, 0)
+            ' An edit started here would take the second click.
+            Assert.False(List.IsCurrentCellInEditMode)
+            ClickCell(List, 0, 0, 2)
+            Assert.Equal("clerk", Find(Of ModiText)(Frm, "TxtUserName").Text)
 
             Find(Of Fresh.Windows.Controls.CheckBox)(Frm, "ChkIsBlocked").Checked = True
             Find(Of Button)(Frm, "BtnSave").PerformClick()
@@ -44,12 +53,19 @@ Public Class UserTests
             Assert.Equal(CInt(Value("SELECT COUNT(*) FROM FormMaster")), Frm.DgRights.Rows.Count)
             Frm.CmbRole.SelectedValue = 3
             Dim Rights As DataTable = DirectCast(Frm.DgRights.DataSource, DataTable)
+            ' A click on the box of the partly shown bottom row ticks that row.
+            Dim Bottom As Integer = Frm.DgRights.DisplayedRowCount(False)
+            ClickCell(Frm.DgRights, Frm.DgRights.Columns("ViewRight").Index, Bottom)
+            Assert.Equal(Of Object)(True, Frm.DgRights.Rows(Bottom).Cells("ViewRight").EditedFormattedValue)
+            Assert.Equal(Of Object)(False, Frm.DgRights.Rows(Bottom + 1).Cells("ViewRight").EditedFormattedValue)
             For Each FormName As String In New String() {"FrmPartGroup", "FrmAccountLedger"}
                 Rights.Select("Form = '" & FormName & "'")(0)("ViewRight") = True
             Next
             Rights.Select("Form = 'FrmPartGroup'")(0)("AddRight") = True
             Frm.BtnSave.PerformClick()
             Assert.Contains("Record saved", Dlg.Last)
+            Assert.True(CBool(Value("SELECT ViewRight FROM UserRights WHERE RoleID = 3 AND FormID = " & CStr(Rights.Rows(Bottom)("FormID")))))
+            Assert.Equal(3, Rows("SELECT * FROM UserRights WHERE RoleID = 3").Rows.Count)
             Exec("INSERT INTO UserMaster (UserID, UserName, Passward, FullName, RoleID, IsBlocked) VALUES (801, 'operator', 'op', 'Operator', 3, 0)")
             Try
                 Dim Menu As FrmMDI = Mdi("operator", "op")

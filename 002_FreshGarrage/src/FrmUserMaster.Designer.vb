@@ -399,6 +399,7 @@ Partial Class FrmUserMaster
         Me.DgPartList.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DgPartList.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colFullName, Me.colUserName, Me.colIsBlocked})
         Me.DgPartList.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.DgPartList.ReadOnly = True
         Me.DgPartList.Location = New System.Drawing.Point(24, 110)
         Me.DgPartList.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.DgPartList.Name = "DgPartList"

@@ -9,7 +9,7 @@ Public Class FrmUserRights
     Inherits Fresh.Windows.Controls.Form
 
     Friend WithEvents CmbRole As New Fresh.Windows.Controls.ComboBox With {.Location = New Point(60, 12), .Width = 200, .DropDownStyle = ComboBoxStyle.DropDownList, .ValueMember = "RoleID", .DisplayMember = "RoleName"}
-    Friend ReadOnly DgRights As New DataGridView With {.Location = New Point(12, 45), .Size = New Size(560, 330), .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right}
+    Friend WithEvents DgRights As New DataGridView With {.Location = New Point(12, 45), .Size = New Size(560, 330), .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right}
     Friend WithEvents BtnSave As New Button With {.Text = "&Save", .Location = New Point(410, 385), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
     Private WithEvents BtnExit As New Button With {.Text = "E&xit", .Location = New Point(495, 385), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
     Private ReadOnly Utility As New ClsUtility
@@ -42,6 +42,11 @@ Public Class FrmUserRights
         DgRights.DataSource = Dt
         DgRights.Columns("FormID").Visible = False
         DgRights.Columns("Form").ReadOnly = True
+    End Sub
+
+    ''' <summary>The rights' boxes are the library's CheckBoxCells, which tick the row that was clicked.</summary>
+    Private Sub DgRights_ColumnAdded(ByVal sender As Object, ByVal e As DataGridViewColumnEventArgs) Handles DgRights.ColumnAdded
+        If TypeOf e.Column Is DataGridViewCheckBoxColumn Then e.Column.CellTemplate = New CheckBoxCell
     End Sub
 
     ''' <summary>A role's rows are written anew: one row for each form that it may at least view.</summary>

@@ -12,5 +12,14 @@ Public Class CheckBoxCell
         If FalseValue IsNot Nothing AndAlso Object.Equals(Stored, FalseValue) Then Return False
         Return Stored
     End Function
+
+    ''' <summary>
+    ''' The click belongs to the box that mouse down made current. Mono scrolls a partly shown row
+    ''' into view before the button is let go, and then clicks the box that lies under the pointer.
+    ''' </summary>
+    Protected Overrides Sub OnContentClick(ByVal e As DataGridViewCellEventArgs)
+        Dim Current As CheckBoxCell = TryCast(DataGridView.CurrentCell, CheckBoxCell)
+        If Current Is Nothing OrElse Current Is Me Then MyBase.OnContentClick(e) Else Current.OnContentClick(e)
+    End Sub
 End Class
 End Namespace

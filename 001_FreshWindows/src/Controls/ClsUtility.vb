@@ -284,21 +284,27 @@ Public Class ClsUtility
     Public Sub FillCombo(ByVal Cmb As DataGridViewComboBoxColumn, ByVal StrQry As String, Optional ByVal TblName As String = "")
         Dim dt As New DataTable
         ClsConnection.ReturnTable(StrQry, dt, TblName)
-        UseComboBoxCells(Cmb)
+        If Not TypeOf Cmb.CellTemplate Is ComboBoxCell Then Cmb.CellTemplate = New ComboBoxCell With {.DisplayStyle = Cmb.DisplayStyle}
         Cmb.DataSource = dt
         If Cmb.ValueMember = "" Then Cmb.ValueMember = dt.Columns(0).ToString
         If Cmb.DisplayMember = "" Then Cmb.DisplayMember = dt.Columns(1).ToString
+        UseComboBoxCells(Cmb)
     End Sub
     ''' <summary>
-    ''' The column's cells, those of rows already shown too, become ComboBoxCells, which map the
-    ''' picked text to its value and back; the template's DisplayStyle is kept.
+    ''' The column's cells, those of rows already shown too, are ComboBoxCells, which map the
+    ''' picked text to its value and back; the template's DisplayStyle is kept. Rows already shown
+    ''' take the column's list, which Mono's column hands only to its template.
     ''' </summary>
     Private Sub UseComboBoxCells(ByVal Cmb As DataGridViewComboBoxColumn)
-        If TypeOf Cmb.CellTemplate Is ComboBoxCell Then Exit Sub
-        Cmb.CellTemplate = New ComboBoxCell With {.DisplayStyle = Cmb.DisplayStyle}
         If Cmb.DataGridView Is Nothing Then Exit Sub
         For Each Row As DataGridViewRow In Cmb.DataGridView.Rows
-            Row.Cells(Cmb.Index) = New ComboBoxCell With {.DisplayStyle = Cmb.DisplayStyle}
+            If TypeOf Row.Cells(Cmb.Index) Is ComboBoxCell Then
+                DirectCast(Row.Cells(Cmb.Index), ComboBoxCell).DataSource = Cmb.DataSource
+            Else
+                Row.Cells(Cmb.Index) = DirectCast(Cmb.CellTemplate.Clone(), DataGridViewCell)
+                ' Mono's cell indexer inserts the new cell before the old one, which is then taken out.
+                If Row.Cells.Count > Cmb.DataGridView.ColumnCount Then Row.Cells.RemoveAt(Cmb.Index + 1)
+            End If
         Next
     End Sub
     Public Sub FillCombo(ByVal Cmb As DataGridViewComboBoxCell, ByVal DtView As DataView)
