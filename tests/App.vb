@@ -79,12 +79,12 @@ Friend Module Grid
 
     ''' <summary>
     ''' Clicks the middle of a cell's shown part as the mouse does under Mono: button down, the click
-    ''' (with Clicks 2, the double click) and button up, all at that one point.
+    ''' and button up, all at that one point.
     ''' </summary>
-    Public Sub ClickCell(ByVal Grd As DataGridView, ByVal Column As Integer, ByVal Row As Integer, Optional ByVal Clicks As Integer = 1)
+    Public Sub ClickCell(ByVal Grd As DataGridView, ByVal Column As Integer, ByVal Row As Integer)
         Dim Shown As Drawing.Rectangle = Grd.GetCellDisplayRectangle(Column, Row, True)
-        Dim E As New MouseEventArgs(MouseButtons.Left, Clicks, Shown.X + Shown.Width \ 2, Shown.Y + Shown.Height \ 2, 0)
-        For Each Name As String In If(Clicks = 2, {"OnMouseDown", "OnDoubleClick", "OnMouseDoubleClick", "OnMouseUp"}, {"OnMouseDown", "OnClick", "OnMouseClick", "OnMouseUp"})
+        Dim E As New MouseEventArgs(MouseButtons.Left, 1, Shown.X + Shown.Width \ 2, Shown.Y + Shown.Height \ 2, 0)
+        For Each Name As String In {"OnMouseDown", "OnClick", "OnMouseClick", "OnMouseUp"}
             GetType(Control).GetMethod(Name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Grd, New Object() {E})
         Next
     End Sub

@@ -30,7 +30,7 @@ Public Class UserTests
             ClickCell(List, 0, 0)
             ' An edit started here would take the second click.
             Assert.False(List.IsCurrentCellInEditMode)
-            ClickCell(List, 0, 0, 2)
+            DoubleClick(List, 0)
             Assert.Equal("clerk", Find(Of ModiText)(Frm, "TxtUserName").Text)
 
             Find(Of Fresh.Windows.Controls.CheckBox)(Frm, "ChkIsBlocked").Checked = True
