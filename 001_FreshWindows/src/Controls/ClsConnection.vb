@@ -37,7 +37,7 @@ Public Class ClsConnection
     Public Sub ReturnBlankTable(ByVal strQuery As String, ByRef tblFill As DataTable, Optional ByVal strTbName As String = "")
         Try
             Dim DA As New SqlDataAdapter(strQuery, Connect)
-            tblFill = New DataTable
+            tblFill = New DataTable(strTbName)
             ' FillSchema loads columns and keys but no rows. Relaxing AllowDBNull lets new rows be
             ' added before every column is set.
             DA.FillSchema(tblFill, SchemaType.Source)
@@ -99,9 +99,9 @@ Public Class ClsConnection
 
     Public Function ReturnValue(ByVal strQuery As String, Optional ByVal blnReturnNull As Boolean = True, Optional ByVal objReturnValue As Object = -1) As Object
         Dim objValue As Object = -1
+        Dim DR As SqlDataReader = Nothing
         Try
             Dim CMD As New SqlCommand(strQuery, Connect)
-            Dim DR As SqlDataReader
             DR = CMD.ExecuteReader
             If DR.Read() Then
                 If IsDBNull(DR.Item(0)) Then
@@ -112,11 +112,12 @@ Public Class ClsConnection
             Else
                 objValue = objReturnValue
             End If
-            ' Without MARS the connection allows one open reader, so the reader must be closed
-            ' before the next command runs on it.
-            DR.Close()
         Catch ex As Exception
             Throw ex
+        Finally
+            ' Without MARS the connection allows one open reader, so the reader must be closed
+            ' before the next command runs on it, also when reading it failed.
+            If DR IsNot Nothing Then DR.Close()
         End Try
         Return objValue
     End Function
@@ -175,6 +176,7 @@ Public Class ClsConnection
         Catch ex As System.IO.FileNotFoundException
             str = "Data Source=.\SQLEXPRESS;AttachDbFilename='" & Application.StartupPath & "\Data\GarageDATA.mdf';Integrated Security=True;Connect Timeout=30;User Instance=True"
         Catch ex As Exception
+            FileClose(1)
             MsgBox(ex.Message, MsgBoxStyle.Critical, ex.Source)
         End Try
         Return str
