@@ -210,7 +210,7 @@ Public Class ClsUtility
                         ' list at its first item with no text.
                         ctrl.Text = ""
                         ctrl.SelectedIndex = -1
-                    Case "CheckBox", "RedioButton"
+                    Case "CheckBox", "OptionButton"
                         ctrl.Checked = False
                     Case "CheckedListBox", "ListBox"
                         ctrl.ClearSelected()
