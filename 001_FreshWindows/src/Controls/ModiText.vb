@@ -200,7 +200,7 @@ Public Class ModiText
                         ' is sent, then set back to its earlier Enabled value.
                         Dim blnStatus As Boolean = btnFind.Enabled
                         btnFind.Enabled = False
-                        SendKeys.Send("{TAB}")
+                        SendKeys.SendWait("{TAB}")
                         btnFind.Enabled = blnStatus
                     End If
                     Exit Sub
@@ -432,6 +432,7 @@ Public Class ModiText
             txtControl.BackColor = clrBackColor
         Catch ex As Exception
         End Try
+        MyBase.OnLeave(e)
     End Sub
 
     Private Sub btnFind_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFind.VisibleChanged
