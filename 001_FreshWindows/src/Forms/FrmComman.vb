@@ -59,6 +59,8 @@ Public Class FrmComman
         Select Case bValue
             Case TButton.New
                 btnNew_Click(btnNew, EvntArgs)
+            Case TButton.Modify
+                btnModify_Click(Nothing, EvntArgs)
             Case TButton.Delete
                 btnDelete_Click(btnDelete, EvntArgs)
             Case TButton.Save
