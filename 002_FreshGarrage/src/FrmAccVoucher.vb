@@ -114,12 +114,14 @@ Public Class FrmAccVoucher
                 ' DBNull.
                 If IsDBNull(.Item(e.ColumnIndex, e.RowIndex).Value) Then Return
                 If .Item(e.ColumnIndex, e.RowIndex).Value = "Dr" Then
-                    .Item(colDrAmount.Index, e.RowIndex).Value = "0"
-                    .Item(e.ColumnIndex, e.RowIndex).ErrorText = ""
-                ElseIf .Item(e.ColumnIndex, e.RowIndex).Value = "Cr" Then
                     .Item(colCrAmount.Index, e.RowIndex).Value = "0"
                     .Item(e.ColumnIndex, e.RowIndex).ErrorText = ""
+                ElseIf .Item(e.ColumnIndex, e.RowIndex).Value = "Cr" Then
+                    .Item(colDrAmount.Index, e.RowIndex).Value = "0"
+                    .Item(e.ColumnIndex, e.RowIndex).ErrorText = ""
                 End If
+                TxtCrTot.Text = Utility.ReplaceDBNullTO(CType(DgVoucher.DataSource, DataTable).Compute("SUM(CrAmount)", ""), "0")
+                TxtDrTot.Text = Utility.ReplaceDBNullTO(CType(DgVoucher.DataSource, DataTable).Compute("SUM(DrAmount)", ""), "0")
             End With
         ElseIf e.ColumnIndex = colCrAmount.Index Or e.ColumnIndex = colDrAmount.Index Then
             ' An empty SUM returns DBNull, which is shown as "0".
@@ -242,6 +244,7 @@ Public Class FrmAccVoucher
             ' VoucherDetID restarts at 1 for each voucher and follows grid row order.
             Dim IncID As Integer = 1
             For Each row As DataRow In CType(DgVoucher.DataSource, DataTable).Rows
+                If row.RowState = DataRowState.Deleted Then Continue For
                 cmd.Parameters("@VoucherDetID").Value = IncID
                 cmd.Parameters("@VoucherID").Value = TxtVoucherNo.ValueText
                 cmd.Parameters("@LedgerID").Value = row("LedgerID")
