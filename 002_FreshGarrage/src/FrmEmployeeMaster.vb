@@ -175,7 +175,7 @@ Public Class FrmEmployeeMaster
             Utility.FillCombo(CmbDesignation, "SELECT DesignationID,Designation FROM DesignationMaster ORDER BY Designation", "DesignationMaster")
         End If
     End Sub
-    Private Sub LblMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblMode.Click
+    Private Sub LblMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblMode.Click, LblMode.TextChanged
         BtnDelete.Enabled = IIf(LblMode.Text = "ADD", False, True)
     End Sub
 
