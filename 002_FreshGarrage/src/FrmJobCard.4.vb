@@ -18,7 +18,7 @@ Partial Public Class FrmJobCard
 		' Every row is checked before leaving, so all cell errors show at once.
 		For intRowID As Integer = 0 To DgSaleItem.Rows.Count - 1
 			If Utility.ReplaceDBNullTO(DgSaleItem(colPartName.Index, intRowID).Value, 0) = 0 Then
-				CType(DgSaleItem.Rows(intRowID).Cells(colQty.Index), DataGridViewTextBoxCell).ErrorText = "Select Part" : blnCheck = False
+				DgSaleItem.Rows(intRowID).Cells(colPartName.Index).ErrorText = "Select Part" : blnCheck = False
 			End If
 			If Utility.ReplaceDBNullTO(DgSaleItem(colQty.Index, intRowID).Value, 0) = 0 Then
 				CType(DgSaleItem.Rows(intRowID).Cells(colQty.Index), DataGridViewTextBoxCell).ErrorText = "Fill Qty" : blnCheck = False
