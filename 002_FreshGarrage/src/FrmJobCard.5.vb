@@ -203,6 +203,7 @@ Partial Public Class FrmJobCard
             LblMode.Text = "EDIT"
             Me.Cursor = Cursors.Arrow
         End If
+        FrmS.Dispose()
     End Sub
 
 #End Region
