@@ -88,8 +88,8 @@ Partial Public Class FrmJobCard
 		RptView.MdiParent = MdiParent
 		' Crystal formula fields hold formula text, so each string value is wrapped in single
 		' quotes to make it a literal. Title2 becomes an empty literal.
-		Rpt.DataDefinition.FormulaFields("Firm_Name").Text = "'" & ReplaceDBNullTO(FirmDetails.Item("FirmName"), "") & "'"
-		Rpt.DataDefinition.FormulaFields("Address").Text = "'" & ReplaceDBNullTO(FirmDetails.Item("FirmAddress"), "") & "'"
+		Rpt.DataDefinition.FormulaFields("Firm_Name").Text = "'" & Replace(CStr(ReplaceDBNullTO(FirmDetails.Item("FirmName"), "")), "'", "''") & "'"
+		Rpt.DataDefinition.FormulaFields("Address").Text = "'" & Replace(CStr(ReplaceDBNullTO(FirmDetails.Item("FirmAddress"), "")), "'", "''") & "'"
 		Rpt.DataDefinition.FormulaFields("Title1").Text = "'Job Card'"
 		Rpt.DataDefinition.FormulaFields("Title2").Text = "''"
 		RptView.Show()
@@ -138,19 +138,27 @@ Partial Public Class FrmJobCard
 	Private Sub DgWorkAdvice_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DgWorkAdvice.KeyUp
 		If e.KeyCode = Keys.F3 And FrmMDI.mnuM_laboureCharges.Enabled Then
 			FrmLabourCharges.ShowDialog(Me)
-			Utility.FillCombo(colAdvWorkDetail, "SELECT WorkDetailID,WorkHeading,WorkShopCharges,CompanyCharges,WorkDetail.WorkID,ModelID FROM WorkMaster INNER JOIN WorkDetail ON WorkMaster.WorkID = WorkDetail.WorkID WHERE ModelID= 0" & Val(TxtRegNo.ValueText), "WorkDetails")
+			Utility.FillCombo(colAdvWorkDetail, "SELECT WorkDetailID,WorkHeading,WorkShopCharges,CompanyCharges,WorkDetail.WorkID,ModelID FROM WorkMaster INNER JOIN WorkDetail ON WorkMaster.WorkID = WorkDetail.WorkID WHERE ModelID=" & ReplaceNothingTO(CmbModel.SelectedValue, 0), "WorkDetails")
 		End If
 	End Sub
 
 	Private Sub CmbModel_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbModel.SelectedValueChanged
 	End Sub
 
+	Private ModelOnEnter As String = ""
+
+	Private Sub CmbModel_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbModel.Enter
+		ModelOnEnter = Convert.ToString(CmbModel.SelectedValue)
+	End Sub
+
 	Private Sub CmbModel_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbModel.Validated
 		' With no model selected, the filter is ModelID 0.
 		FillCombo(colAdvWorkDetail, "SELECT WorkDetailID,WorkHeading,WorkShopCharges,CompanyCharges,WorkDetail.WorkID,ModelID FROM WorkMaster INNER JOIN WorkDetail ON WorkMaster.WorkID = WorkDetail.WorkID WHERE ModelID=" & ReplaceNothingTO(CmbModel.SelectedValue, 0), "WorkDetails")
 		' Advised lines chosen for the previous model no longer match the refreshed work list, so
-		' they are cleared.
-		DirectCast(DgWorkAdvice.DataSource, DataTable).Clear()
+		' they are cleared when the model has changed since the combo took focus.
+		If Convert.ToString(CmbModel.SelectedValue) <> ModelOnEnter Then
+			DirectCast(DgWorkAdvice.DataSource, DataTable).Clear()
+		End If
 	End Sub
 
 	''' <summary>
