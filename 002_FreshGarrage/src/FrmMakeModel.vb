@@ -99,7 +99,7 @@ Public Class FrmMakeModel
             CmbMake_SelectedIndexChanged(Nothing, Nothing)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
-            SqlTran.Rollback()
+            If SqlTran.Connection IsNot Nothing Then SqlTran.Rollback()
             SqlConn.Close()
         End Try
     End Sub
@@ -281,12 +281,20 @@ Public Class FrmMakeModel
 
     Private Sub LblMakeMode_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblMakeMode.TextChanged
         ' The Delete button is shared by both tabs. Whichever mode label changed last decides
-        ' whether it is enabled, whatever tab is showing.
+        ' whether it is enabled, until the selected tab changes.
         BtnDelete.Enabled = IIf(LblMakeMode.Text = "ADD", False, True)
     End Sub
 
     Private Sub LblModelMode_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblModelMode.TextChanged
         BtnDelete.Enabled = IIf(LblModelMode.Text = "ADD", False, True)
+    End Sub
+
+    Private Sub TabMakeModel_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabMakeModel.SelectedIndexChanged
+        If TabMakeModel.SelectedTab.Text = "Make" Then
+            BtnDelete.Enabled = IIf(LblMakeMode.Text = "ADD", False, True)
+        Else
+            BtnDelete.Enabled = IIf(LblModelMode.Text = "ADD", False, True)
+        End If
     End Sub
 
     Private Sub LblModelMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblModelMode.Click
