@@ -66,7 +66,7 @@ Public Class FrmPartMaster
 
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical) ' Show an error massage if it will occur during save 
-                Tran.Rollback() ' if error return then  RollBack the Transaction 
+                If Tran.Connection IsNot Nothing Then Tran.Rollback() ' if error return then  RollBack the Transaction 
                 Cn.Close() ' Closed connection 
             End Try
         End If
