@@ -71,7 +71,7 @@ Public Class FrmSearch
                 ' Matches values that start with the search text or contain a word starting with
                 ' it, so "ab" finds both "abc" and "x abc". Single quotes are doubled to keep the
                 ' filter literal valid.
-                DtSearch.DefaultView.RowFilter = "[" & cmbSearchCriteria.Text & "] Like '" & txtSearchKey.Text.Trim.Replace("'", "''") & "%' OR [" & cmbSearchCriteria.Text & "] Like '% " & txtSearchKey.Text.Trim.Replace("'", "''") & "%'"
+                DtSearch.DefaultView.RowFilter = "[" & cmbSearchCriteria.Text & "] Like '" & EscapeLike(txtSearchKey.Text.Trim).Replace("'", "''") & "%' OR [" & cmbSearchCriteria.Text & "] Like '% " & EscapeLike(txtSearchKey.Text.Trim).Replace("'", "''") & "%'"
                 lblRecodCout.Text = "Total Record Found :-" & grdSearch.Rows.Count
             End If
         Catch ex As Exception

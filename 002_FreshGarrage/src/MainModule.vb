@@ -130,4 +130,20 @@ Module MainModule
         sView.RowFilter = strFieldName & " NOT IN " & strNotInClause & "0)"
         Utility.FillCombo(CType(Grd.CurrentCell, DataGridViewComboBoxCell), sView)
     End Sub
+
+    ''' <summary>
+    ''' Puts the Like wildcards *, % and the brackets in brackets, so that a search text that
+    ''' holds them is matched as typed.
+    ''' </summary>
+    Public Function EscapeLike(ByVal Value As String) As String
+        Dim Sb As New System.Text.StringBuilder
+        For Each Ch As Char In Value
+            If Ch = "*"c OrElse Ch = "%"c OrElse Ch = "["c OrElse Ch = "]"c Then
+                Sb.Append("[").Append(Ch).Append("]")
+            Else
+                Sb.Append(Ch)
+            End If
+        Next
+        Return Sb.ToString()
+    End Function
 End Module
