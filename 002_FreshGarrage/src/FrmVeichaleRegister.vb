@@ -93,7 +93,7 @@ Public Class FrmVeichaleRegister
             ShowList()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
-            Tran.Rollback()
+            If Tran.Connection IsNot Nothing Then Tran.Rollback()
             con.Close()
         End Try
     End Sub
@@ -134,8 +134,8 @@ Public Class FrmVeichaleRegister
                 Utility.DisplayData(GroupBox1, .Row)
                 TabPartMaster.SelectedTab = TabEntry
             End With
+            LblMode.Text = "EDIT"
         End If
-        LblMode.Text = "EDIT"
     End Sub
 
     Private Sub TxtSearch_txtKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs, ByRef blnSetValue As Boolean) Handles TxtSearch.txtKeyPress
@@ -176,7 +176,7 @@ Public Class FrmVeichaleRegister
         ' aliases [Owner Name] and [Make Model] must match the CmbSearch items and the grid's
         ' DataPropertyName values.
         Dim strSql As String = "SELECT VeichaleID, VehicleRegister.LedgerID, RegNo, RegistationDate,MfgDate, EngineNo, " & _
-                " ChassisNo, PudchaseDate, FitnessCertNo, PucVailedFrom, VehicleRegister.ModelID, BodyType, Class, FuleUse, TaxUpto, InsuranceNo, " & _
+                " ChassisNo, PudchaseDate, FitnessCertNo, PucVailedFrom, PucVailedTo, VehicleRegister.ModelID, BodyType, Class, FuleUse, TaxUpto, InsuranceNo, " & _
                 "InsuranceCompany, CoAddress, InsuranceFrom, InsuranceTo, Remark, YearID, Ledger.PartyName AS [Owner Name], Ledger.City, Ledger.Phone, Ledger.Mobile," & _
                 " MakeName +'- ' + ModelName AS [Make Model] FROM Make INNER JOIN Model ON Make.MakeID = Model.MakeID RIGHT OUTER JOIN VehicleRegister ON Model.ModelID = VehicleRegister.ModelID " & _
                 " LEFT OUTER JOIN Ledger ON VehicleRegister.LedgerID = Ledger.LedgerID"
