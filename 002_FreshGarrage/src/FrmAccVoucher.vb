@@ -470,10 +470,10 @@ Public Class FrmAccVoucher
                 MsgBox("You Cann't delete this record" & vbCrLf & vbCrLf _
                 & "This recdord is used in another record " & vbCrLf _
                 & "If you want to delete this record frist delete all depanded records", MsgBoxStyle.Information)
-                Trans.Rollback()
+                If Trans.Connection IsNot Nothing Then Trans.Rollback()
 
             Catch ex As Exception
-                Trans.Rollback()
+                If Trans.Connection IsNot Nothing Then Trans.Rollback()
                 MsgBox(ex.Message)
             End Try
 

@@ -102,7 +102,7 @@ Public Class FrmAccountLedger
             ShowList()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
-            trans.Rollback()
+            If trans.Connection IsNot Nothing Then trans.Rollback()
             cnn.Close()
         End Try
 

@@ -56,7 +56,7 @@ Public Class FrmDesignation
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             ' A failed save is rolled back, so nothing is left half written.
-            Tran.Rollback()
+            If Tran.Connection IsNot Nothing Then Tran.Rollback()
             ConnSave.Close()
         End Try
     End Sub

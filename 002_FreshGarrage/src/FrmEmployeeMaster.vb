@@ -56,7 +56,7 @@ Public Class FrmEmployeeMaster
             Call ShowList()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
-            Trans.Rollback()
+            If Trans.Connection IsNot Nothing Then Trans.Rollback()
             Con.Close()
         End Try
     End Sub

@@ -259,7 +259,7 @@ Partial Public Class FrmJobCard
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             ' The connection is closed on both the success and the failure path.
-            Tran.Rollback()
+            If Tran.Connection IsNot Nothing Then Tran.Rollback()
             Cn.Close()
         End Try
     End Sub

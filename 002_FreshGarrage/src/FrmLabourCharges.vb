@@ -121,10 +121,10 @@ Public Class FrmLabourCharges
                 ShowList()
             Catch ex As SqlClient.SqlException
                 MsgBox("You Cann't delete this record" & vbCrLf & vbCrLf & "This recdord is used in another record " & vbCrLf & "If you want to delete this record frist delete all depanded records", MsgBoxStyle.Information)
-                Trn.Rollback()
+                If Trn.Connection IsNot Nothing Then Trn.Rollback()
             Catch ex As Exception
                 MsgBox(ex.Message)
-                Trn.Rollback()
+                If Trn.Connection IsNot Nothing Then Trn.Rollback()
             End Try
 
         End If

@@ -61,7 +61,7 @@ Public Class FrmPartGroup
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
-            Trans.Rollback()
+            If Trans.Connection IsNot Nothing Then Trans.Rollback()
             Cn.Close()
         End Try
     End Sub

@@ -289,9 +289,9 @@ Public Class FrmPurchase
         Catch SqlEx As SqlException
             ' Any SQL error is reported as the record being in use elsewhere.
             MsgBox("You Cann't delete this record" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "This recdord is used in another record " & Chr(13) & Chr(10) & "If you want to delete this record frist delete all depanded records", MsgBoxStyle.Information)
-            Trn.Rollback()
+            If Trn.Connection IsNot Nothing Then Trn.Rollback()
         Catch ex As Exception
-            Trn.Rollback()
+            If Trn.Connection IsNot Nothing Then Trn.Rollback()
             MsgBox(ex.Message)
         End Try
 

@@ -344,9 +344,9 @@ Public Class FrmSales
                 Catch Ex As SqlException
                     ' Any SqlException is reported as the bill being referenced elsewhere.
                     MsgBox("You Cann't delete this record" & vbNewLine & vbNewLine & "This recdord is used in another record " & vbNewLine & "If you want to delete this record frist delete all depanded records", MsgBoxStyle.Information)
-                    Trn.Rollback()
+                    If Trn.Connection IsNot Nothing Then Trn.Rollback()
                 Catch Ex As Exception
-                    Trn.Rollback()
+                    If Trn.Connection IsNot Nothing Then Trn.Rollback()
                     MsgBox(Ex.Message)
                 End Try
             End If

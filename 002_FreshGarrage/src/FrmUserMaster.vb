@@ -49,7 +49,7 @@ Public Class FrmUserMaster
             ShowList()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
-            Tran.Rollback()
+            If Tran.Connection IsNot Nothing Then Tran.Rollback()
             Conn.Close()
         End Try
     End Sub

@@ -59,7 +59,7 @@ Public Class FrmWorkType
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
-            Trans.Rollback()
+            If Trans.Connection IsNot Nothing Then Trans.Rollback()
             SqlConn.Close()
         End Try
     End Sub
