@@ -149,9 +149,9 @@ Public Class FrmAccountLedger
             CmbDrCr.Text = IIf(rw.Item("DrOpening") > 0, "Debit", "Credit")
             TxtOpBal.Text = IIf(rw.Item("DrOpening") > 0, rw.Item("DrOpening"), rw.Item("CrOpening"))
             TabPartMaster.SelectedTab = TabEntry
+            LblMode.Text = "EDIT"
         End If
         DvShowList = Nothing
-        LblMode.Text = "EDIT"
     End Sub
 
 #Region "Search Functions"

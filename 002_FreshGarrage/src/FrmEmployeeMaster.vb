@@ -90,9 +90,9 @@ Public Class FrmEmployeeMaster
             Dim DRV As DataRowView = DV.Item(Me.DgPartList.CurrentRow.Index)
             Utility.DisplayData(PnlEmployee, DRV.Row)
             TabPartMaster.SelectedTab = TabEntry
+            LblMode.Text = "EDIT"
         End If
         DV = Nothing
-        LblMode.Text = "EDIT"
     End Sub
     Private Sub TxtSearch_txtKeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs, ByRef blnSetValue As Boolean) Handles TxtSearch.txtKeyPress
         Try

@@ -80,9 +80,9 @@ Public Class FrmUserMaster
                 RowView = .Item(DgPartList.CurrentRow.Index)
                 Utility.DisplayData(PnlPart, RowView.Row)
                 TabPartMaster.SelectedTab = TabEntry
+                LblMode.Text = "EDIT"
             End If
         End With
-        LblMode.Text = "EDIT"
     End Sub
 
     Private Sub TxtSearch_txtKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs, ByRef blnSetValue As Boolean) Handles TxtSearch.txtKeyPress
