@@ -166,7 +166,7 @@ Public Class FrmAccountLedger
                     ' CmbSearch holds column names, and each one must exist in the ShowList query
                     ' for the filter to parse.
                     .RowFilter = CmbSearch.Text & " Like '" & _
-                                    Me.TxtSearch.Text.Trim.Replace("'", "''") & "%' OR " & CmbSearch.Text & " Like '% " & Me.TxtSearch.Text.Trim.Replace("'", "''") & _
+                                    EscapeLike(Me.TxtSearch.Text.Trim).Replace("'", "''") & "%' OR " & CmbSearch.Text & " Like '% " & EscapeLike(Me.TxtSearch.Text.Trim).Replace("'", "''") & _
                                     "%'"
                 End With
             End If

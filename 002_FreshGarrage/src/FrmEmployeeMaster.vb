@@ -99,7 +99,7 @@ Public Class FrmEmployeeMaster
             If Asc(e.KeyChar) = 13 Then
                 ' The search runs only on Enter (13). Quotes are doubled so a name like O'Neil
                 ' becomes O''Neil and the RowFilter expression still parses.
-                CType(DgPartList.DataSource, DataTable).DefaultView.RowFilter = CmbSearch.Text & " Like '%" & Me.TxtSearch.Text.Trim.Replace("'", "''") & "%'"
+                CType(DgPartList.DataSource, DataTable).DefaultView.RowFilter = CmbSearch.Text & " Like '%" & EscapeLike(Me.TxtSearch.Text.Trim).Replace("'", "''") & "%'"
             End If
         Catch ex As Exception
             MsgBox(ex.Message)

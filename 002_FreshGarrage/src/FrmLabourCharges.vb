@@ -168,7 +168,7 @@ Public Class FrmLabourCharges
                 ' Enter applies a prefix filter on the chosen column, such as WorkHeading Like
                 ' 'Oil%'. Quotes are doubled so a ' in the key cannot end the string. If no column
                 ' is chosen, the filter expression is invalid and its error message is shown.
-                CType(DgPartList.DataSource, DataTable).DefaultView.RowFilter = CmbSearch.Text & " Like '" & TxtSearch.Text.Trim.Replace("'", "''") & "%'"
+                CType(DgPartList.DataSource, DataTable).DefaultView.RowFilter = CmbSearch.Text & " Like '" & EscapeLike(TxtSearch.Text.Trim).Replace("'", "''") & "%'"
             End If
         Catch ex As Exception
             MsgBox(ex.Message)

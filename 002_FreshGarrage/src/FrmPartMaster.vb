@@ -110,7 +110,7 @@ Public Class FrmPartMaster
         Try
             If Asc(e.KeyChar) = 13 Then
                 Dim Dv As DataView = CType(DgPartList.DataSource, DataTable).DefaultView
-                Dim SearchKey As String = TxtSearch.Text.Trim.Replace("'", "''")
+                Dim SearchKey As String = EscapeLike(TxtSearch.Text.Trim).Replace("'", "''")
                 ' Matches values that start with the key, or that have a word starting with it
                 ' after a space. For example, "oil" finds "Oil Filter" and "Engine Oil" but not
                 ' "Boiler". Quotes are doubled so the key stays inside the filter literal.

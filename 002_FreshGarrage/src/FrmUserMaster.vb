@@ -88,7 +88,7 @@ Public Class FrmUserMaster
     Private Sub TxtSearch_txtKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs, ByRef blnSetValue As Boolean) Handles TxtSearch.txtKeyPress
         Try
             If Asc(e.KeyChar) = 13 Then
-                Dim SearchText As String = TxtSearch.Text.Trim.Replace("'", "''")
+                Dim SearchText As String = EscapeLike(TxtSearch.Text.Trim).Replace("'", "''")
                 CType(DgPartList.DataSource, DataTable).DefaultView.RowFilter = CmbSearch.Text & " Like '" & SearchText & "%' OR " & CmbSearch.Text & " Like '% " & SearchText & "%'"
             End If
         Catch ex As Exception

@@ -148,7 +148,7 @@ Public Class FrmVeichaleRegister
                 ' matches every non-null value.
                 dv.RowFilter = String.Format("[{0}] Like '{1}" & _
                                     "%' OR [{0}] Like '% {1}" & _
-                                    "%'", CmbSearch.Text, TxtSearch.Text.Trim.Replace("'", "''"))
+                                    "%'", CmbSearch.Text, EscapeLike(TxtSearch.Text.Trim).Replace("'", "''"))
             End If
         Catch Ex As Exception
             MsgBox(Ex.Message)
