@@ -306,6 +306,7 @@ Public Class FrmAccVoucher
             ' Delete.
             LblMode.Text = "EDIT"
         End If
+        FGeneral.Dispose()
     End Sub
 
     Private Sub BtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExit.Click

@@ -82,6 +82,7 @@ Partial Public Class FrmJobCard
             CmbModel.SelectedValue = Frm.FoundRow("ModelID")
             ShowVeichaleDetails(Frm.FoundRow)
         End If
+        Frm.Dispose()
     End Sub
     Private Sub ShowVeichaleDetails(ByVal DtRow As DataRow)
         Dim DtDetail As New DataTable

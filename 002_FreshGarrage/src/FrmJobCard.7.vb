@@ -390,6 +390,7 @@ Partial Public Class FrmJobCard
 			DgSaleItem.Item(colUnit.Index, Rowno).Value = fs.FoundRow("ShortName")
 			DgSaleItem.Item(colRate.Index, Rowno).Value = fs.FoundRow("LastSaleRate")
 		End If
+		fs.Dispose()
 	End Sub
 
 	''' <summary>

@@ -264,6 +264,7 @@ Public Class FrmPurchase
             DisplayRecord()
             Me.LblMode.Text = "EDIT"
         End If
+        FrmSrch.Dispose()
 
     End Sub
 
@@ -758,6 +759,7 @@ L0:
             Me.DgPurchaseItem.Item(Me.colUnit.Index, Rowno).Value = FrmSrch.FoundRow("ShortName")
             Me.DgPurchaseItem.Item(Me.colRate.Index, Rowno).Value = FrmSrch.FoundRow("LastSaleRate")
         End If
+        FrmSrch.Dispose()
     End Sub
 
 

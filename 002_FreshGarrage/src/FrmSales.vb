@@ -321,6 +321,7 @@ Public Class FrmSales
             DisplayRecord()
             LblMode.Text = "EDIT"
         End If
+        SFrm.Dispose()
     End Sub
 
     Private Sub BtnDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnDelete.Click
@@ -903,6 +904,7 @@ ErrLabel:
             DgSaleItem.Item(colUnit.Index, Rowno).Value = SFrm.FoundRow("ShortName")
             DgSaleItem.Item(colRate.Index, Rowno).Value = SFrm.FoundRow("LastSaleRate")
         End If
+        SFrm.Dispose()
 
     End Sub
 

@@ -152,6 +152,7 @@ Public Class FrmUserMaster
         If Search.DialogResult = DialogResult.OK Then
             TxtFullName.Text = Search.FoundRow("EmployeeName").ToString
         End If
+        Search.Dispose()
     End Sub
 
     Private Sub DgPartList_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DgPartList.KeyPress
