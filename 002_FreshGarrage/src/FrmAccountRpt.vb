@@ -17,8 +17,8 @@ Public Class FrmAccountRpt
         Try
             ' Each value is wrapped in single quotes to form a Crystal string literal. Any error
             ' here is swallowed, leaving the report's own formula text.
-            ReportObj.DataDefinition.FormulaFields("Firm_Name").Text = "'" & Utility.ReplaceDBNullTO(FirmDetails("FirmName"), "") & "'"
-            ReportObj.DataDefinition.FormulaFields("Address").Text = "'" & Utility.ReplaceDBNullTO(FirmDetails("FirmAddress"), "") & "'"
+            ReportObj.DataDefinition.FormulaFields("Firm_Name").Text = "'" & Replace(CStr(Utility.ReplaceDBNullTO(FirmDetails("FirmName"), "")), "'", "''") & "'"
+            ReportObj.DataDefinition.FormulaFields("Address").Text = "'" & Replace(CStr(Utility.ReplaceDBNullTO(FirmDetails("FirmAddress"), "")), "'", "''") & "'"
             ReportObj.DataDefinition.FormulaFields("Title1").Text = "'" & Utility.ReplaceDBNullTO(strTitle1, "") & "'"
             ReportObj.DataDefinition.FormulaFields("Title2").Text = "'" & Utility.ReplaceDBNullTO(strTitle2, "") & "'"
         Catch

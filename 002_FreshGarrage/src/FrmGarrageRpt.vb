@@ -43,8 +43,8 @@ Public Class FrmGarrageRpt
     ''' </summary>
     Private Sub SetHeading(ByRef ReportObj As Object, ByVal strTitle1 As String, Optional ByVal strTitle2 As String = "")
         Try
-            ReportObj.DataDefinition.FormulaFields("Firm_Name").Text = "'" & Utility.ReplaceDBNullTO(FirmDetails("FirmName"), "") & "'"
-            ReportObj.DataDefinition.FormulaFields("Address").Text = "'" & Utility.ReplaceDBNullTO(FirmDetails("FirmAddress"), "") & "'"
+            ReportObj.DataDefinition.FormulaFields("Firm_Name").Text = "'" & Replace(CStr(Utility.ReplaceDBNullTO(FirmDetails("FirmName"), "")), "'", "''") & "'"
+            ReportObj.DataDefinition.FormulaFields("Address").Text = "'" & Replace(CStr(Utility.ReplaceDBNullTO(FirmDetails("FirmAddress"), "")), "'", "''") & "'"
             ReportObj.DataDefinition.FormulaFields("Title1").Text = "'" & Utility.ReplaceDBNullTO(strTitle1, "") & "'"
             ReportObj.DataDefinition.FormulaFields("Title2").Text = "'" & Utility.ReplaceDBNullTO(strTitle2, "") & "'"
         Catch
