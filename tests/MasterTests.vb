@@ -259,6 +259,9 @@ Public Class MasterTests
             Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbModel").SelectedValue = 701
             Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbFuleUse").Text = "Petrol"
             Find(Of ModiText)(Frm, "TxtRegNo").Text = "MH 11 AB 1234"
+            Dim PucTo As Fresh.Windows.Controls.DateTimePicker = Find(Of Fresh.Windows.Controls.DateTimePicker)(Frm, "dtpPucVailedTo")
+            PucTo.Checked = True
+            PucTo.Value = New Date(2027, 6, 30)
             Find(Of Button)(Frm, "BtnSave").PerformClick()
             Assert.Contains("Record saved", Dlg.Last)
             Assert.Equal("Petrol", Value("SELECT FuleUse FROM VehicleRegister WHERE RegNo = 'MH 11 AB 1234'"))
@@ -272,6 +275,7 @@ Public Class MasterTests
             Find(Of ModiText)(Frm, "TxtEngineNo").Text = "E123"
             Find(Of Button)(Frm, "BtnSave").PerformClick()
             Assert.Equal("E123", Value("SELECT EngineNo FROM VehicleRegister WHERE RegNo = 'MH 11 AB 1234'"))
+            Assert.Equal(New Date(2027, 6, 30), CDate(Value("SELECT PucVailedTo FROM VehicleRegister WHERE RegNo = 'MH 11 AB 1234'")).Date)
             Find(Of Button)(Frm, "BtnDelete").PerformClick()
             Assert.Equal(0, Rows("SELECT * FROM VehicleRegister").Rows.Count)
             Exec("DELETE FROM Model WHERE ModelID = 701")

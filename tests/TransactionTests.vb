@@ -198,9 +198,13 @@ Public Class TransactionTests
             Find(Of Button)(Frm, "BtnBrowse").PerformClick()
             Assert.Equal("Transfer", Find(Of ModiText)(Frm, "TxtNarration").Text)
             VoucherLine(Lines, 0, "Dr", 2, 350)
-            VoucherLine(Lines, 1, "Cr", 1, 350)
+            ' The loaded Cr line is removed and a new one takes its place.
+            Lines.CurrentCell = Lines(0, 1)
+            Find(Of Button)(Frm, "BtnRemove").PerformClick()
+            VoucherLine(Lines, 1, "Cr", 3, 350)
             Find(Of Button)(Frm, "BtnSave").PerformClick()
             Assert.Equal(350.0, CDbl(Value("SELECT SUM(DrAmount) FROM AccountVoucherDet WHERE VoucherID = " & JournalID)))
+            Assert.Equal(3, CInt(Value("SELECT LedgerID FROM AccountVoucherDet WHERE CrAmount > 0 AND VoucherID = " & JournalID)))
 
             Find(Of Button)(Frm, "BtnDelete").PerformClick()
             Assert.Equal(0, Rows("SELECT * FROM AccountVoucher WHERE VoucherID = " & JournalID).Rows.Count)
@@ -352,6 +356,10 @@ Public Class TransactionTests
             Assert.Equal(1, Labour.Rows.Count)
             Assert.Equal(2, Parts.Rows.Count)
             Assert.Equal(Of Object)(True, Find(Of DataGridView)(Frm, "DgVeichalePosition").Item("colVehiclDetails", 0).Value)
+            ' Passing through the model box without a change keeps the advised work.
+            Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbModel").Focus()
+            Find(Of ModiText)(Frm, "TxtRegNo").Focus()
+            Assert.Equal(1, Find(Of DataGridView)(Frm, "DgWorkAdvice").Rows.Count)
 
             Tabs.SelectedTab = Frm.PnlCloseJob
             Find(Of Button)(Frm, "BtnPrint").PerformClick()
