@@ -96,7 +96,7 @@ Public Class FrmEmployeeMaster
     End Sub
     Private Sub TxtSearch_txtKeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs, ByRef blnSetValue As Boolean) Handles TxtSearch.txtKeyPress
         Try
-            If Asc(e.KeyChar) = 13 Then
+            If Asc(e.KeyChar) = Keys.Enter Then
                 ' The search runs only on Enter (13). Quotes are doubled so a name like O'Neil
                 ' becomes O''Neil and the RowFilter expression still parses.
                 CType(DgPartList.DataSource, DataTable).DefaultView.RowFilter = CmbSearch.Text & " Like '%" & EscapeLike(Me.TxtSearch.Text.Trim).Replace("'", "''") & "%'"

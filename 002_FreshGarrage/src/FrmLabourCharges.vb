@@ -164,7 +164,7 @@ Public Class FrmLabourCharges
     End Sub
     Private Sub TxtSearch_txtKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs, ByRef blnSetValue As Boolean) Handles TxtSearch.txtKeyPress
         Try
-            If Asc(e.KeyChar) = 13 Then
+            If Asc(e.KeyChar) = Keys.Enter Then
                 ' Enter applies a prefix filter on the chosen column, such as WorkHeading Like
                 ' 'Oil%'. Quotes are doubled so a ' in the key cannot end the string. If no column
                 ' is chosen, the filter expression is invalid and its error message is shown.

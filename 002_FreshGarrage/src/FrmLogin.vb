@@ -74,12 +74,12 @@ Public Class FrmLogin
     End Sub
 
     Private Sub txtUserNm_txtKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs, ByRef blnSetValue As Boolean) Handles txtUserNm.txtKeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             txtPassword.Focus()
         End If
     End Sub
     Private Sub txtPassword_txtKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs, ByRef blnSetValue As Boolean) Handles txtPassword.txtKeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             OK.PerformClick()
         End If
     End Sub

@@ -108,7 +108,7 @@ Public Class FrmPartMaster
 
     Private Sub TxtSearch_txtKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs, ByRef blnSetValue As Boolean) Handles TxtSearch.txtKeyPress
         Try
-            If Asc(e.KeyChar) = 13 Then
+            If Asc(e.KeyChar) = Keys.Enter Then
                 Dim Dv As DataView = CType(DgPartList.DataSource, DataTable).DefaultView
                 Dim SearchKey As String = EscapeLike(TxtSearch.Text.Trim).Replace("'", "''")
                 ' Matches values that start with the key, or that have a word starting with it

@@ -87,7 +87,7 @@ Public Class FrmUserMaster
 
     Private Sub TxtSearch_txtKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs, ByRef blnSetValue As Boolean) Handles TxtSearch.txtKeyPress
         Try
-            If Asc(e.KeyChar) = 13 Then
+            If Asc(e.KeyChar) = Keys.Enter Then
                 Dim SearchText As String = EscapeLike(TxtSearch.Text.Trim).Replace("'", "''")
                 CType(DgPartList.DataSource, DataTable).DefaultView.RowFilter = CmbSearch.Text & " Like '" & SearchText & "%' OR " & CmbSearch.Text & " Like '% " & SearchText & "%'"
             End If
@@ -156,7 +156,7 @@ Public Class FrmUserMaster
     End Sub
 
     Private Sub DgPartList_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DgPartList.KeyPress
-        If Asc(e.KeyChar) = 13 Then DgPartList_DoubleClick(sender, e)
+        If Asc(e.KeyChar) = Keys.Enter Then DgPartList_DoubleClick(sender, e)
     End Sub
 
     Private Sub BtnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBrowse.Click
