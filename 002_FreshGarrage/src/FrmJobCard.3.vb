@@ -163,7 +163,7 @@ Partial Public Class FrmJobCard
 
         ' This keeps the number on screen. In ADD mode it is overwritten with the newly issued
         ' number, so comparing it after commit tells a new card from an edited one.
-        Dim BlnMsg As String = TxtJobCardNo.Text
+        Dim JobCardNo As String = TxtJobCardNo.Text
         If LblMode.Text = "ADD" Then
             Cmd = GetCommand("INS_JobCardMaster")
             ' The ID set here is the key that every child delete and insert below uses. It must be
@@ -171,7 +171,7 @@ Partial Public Class FrmJobCard
             TxtJobCardNo.ValueText = Conn.NextNo("JobCardMaster", "JobCardID", "")
             ' The job card number is counted within the current YearID and zero-padded to six
             ' digits, so 42 becomes "000042".
-            BlnMsg = Format(Conn.NextNo("JobCardMaster", "CONVERT(int,JobCardNo)", "YearID =" & YearDetails("YearID")), "000000")
+            JobCardNo = Format(Conn.NextNo("JobCardMaster", "CONVERT(int,JobCardNo)", "YearID =" & YearDetails("YearID")), "000000")
         Else
             Cmd = GetCommand("Upd_JobCardMaster")
         End If
@@ -245,9 +245,9 @@ Partial Public Class FrmJobCard
             Cn.Close()
             ' The two values differ only when a new number was issued in ADD mode. That number is
             ' then shown to the user and written back to the text box.
-            If BlnMsg <> TxtJobCardNo.Text Then
-                FrmMsgBox.ShowMessage("Record saved with JobCard No. " & BlnMsg, "", 1, FrmMsgBox.MsgBoxIcon.Success)
-                TxtJobCardNo.Text = BlnMsg
+            If JobCardNo <> TxtJobCardNo.Text Then
+                FrmMsgBox.ShowMessage("Record saved with JobCard No. " & JobCardNo, "", 1, FrmMsgBox.MsgBoxIcon.Success)
+                TxtJobCardNo.Text = JobCardNo
             Else
                 FrmMsgBox.ShowMessage("Job Card Saved Successfully...", "", 1, FrmMsgBox.MsgBoxIcon.Success)
             End If

@@ -884,16 +884,16 @@ ErrLabel:
     End Sub
 
     Private Sub ShowSearchPartList(ByVal Rowno As Integer)
-        Dim Grptotal, intModelid As Long
+        Dim PartGroupID, intModelid As Long
         Dim Dt As New DataTable
         ' Columns 1 and 0 are Part Group and Model; both are placed into the search query.
-        Grptotal = DgSaleItem.Item(1, Rowno).Value
+        PartGroupID = DgSaleItem.Item(1, Rowno).Value
         intModelid = DgSaleItem.Item(0, Rowno).Value
 
         Dim strQuery As String = " SELECT PartMaster.PartID, PartMaster.PartGroupID, PartMaster.ModelID,   PartMaster.UnitID, UnitMaster.ShortName, " & _
                  " PartMaster.LastSaleRate, PartMaster.PartNo, PartMaster.PartName FROM PartMaster INNER JOIN " & _
                  " UnitMaster ON PartMaster.UnitID = UnitMaster.UnitID " & _
-                 " WHERE (PartMaster.PartGroupID = " & Grptotal & ") AND (PartMaster.ModelID = " & intModelid & ") "
+                 " WHERE (PartMaster.PartGroupID = " & PartGroupID & ") AND (PartMaster.ModelID = " & intModelid & ") "
         ClsConnection.ReturnTable(strQuery, Dt, "")
         Dim SFrm As New FrmSearch(Dt, "0,1,2,3,4,5")
         SFrm.ShowDialog()
