@@ -138,11 +138,19 @@ Partial Public Class FrmJobCard
 	Private Sub DgWorkAdvice_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DgWorkAdvice.KeyUp
 		If e.KeyCode = Keys.F3 And FrmMDI.mnuM_laboureCharges.Enabled Then
 			FrmLabourCharges.ShowDialog(Me)
-			Utility.FillCombo(colAdvWorkDetail, "SELECT WorkDetailID,WorkHeading,WorkShopCharges,CompanyCharges,WorkDetail.WorkID,ModelID FROM WorkMaster INNER JOIN WorkDetail ON WorkMaster.WorkID = WorkDetail.WorkID WHERE ModelID=" & ReplaceNothingTO(CmbModel.SelectedValue, 0), "WorkDetails")
+			FillAdvisedWorkList()
 		End If
 	End Sub
 
 	Private Sub CmbModel_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbModel.SelectedValueChanged
+	End Sub
+
+	''' <summary>
+	''' Advised work choices are limited to the model selected in CmbModel, or ModelID 0 when none
+	''' is selected.
+	''' </summary>
+	Private Sub FillAdvisedWorkList()
+		Utility.FillCombo(colAdvWorkDetail, "SELECT WorkDetailID,WorkHeading,WorkShopCharges,CompanyCharges,WorkDetail.WorkID,ModelID FROM WorkMaster INNER JOIN WorkDetail ON WorkMaster.WorkID = WorkDetail.WorkID WHERE ModelID=" & ReplaceNothingTO(CmbModel.SelectedValue, 0), "WorkDetails")
 	End Sub
 
 	Private ModelOnEnter As String = ""
@@ -152,8 +160,7 @@ Partial Public Class FrmJobCard
 	End Sub
 
 	Private Sub CmbModel_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbModel.Validated
-		' With no model selected, the filter is ModelID 0.
-		FillCombo(colAdvWorkDetail, "SELECT WorkDetailID,WorkHeading,WorkShopCharges,CompanyCharges,WorkDetail.WorkID,ModelID FROM WorkMaster INNER JOIN WorkDetail ON WorkMaster.WorkID = WorkDetail.WorkID WHERE ModelID=" & ReplaceNothingTO(CmbModel.SelectedValue, 0), "WorkDetails")
+		FillAdvisedWorkList()
 		' Advised lines chosen for the previous model no longer match the refreshed work list, so
 		' they are cleared when the model has changed since the combo took focus.
 		If Convert.ToString(CmbModel.SelectedValue) <> ModelOnEnter Then

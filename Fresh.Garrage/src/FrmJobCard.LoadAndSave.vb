@@ -15,7 +15,7 @@ Partial Public Class FrmJobCard
                     Utility.FillCombo(CmbLedger, "SELECT LedgerID, LedgerName,[Type] FROM Ledger INNER JOIN LedgerGroup ON Ledger.LedgerGroupID = LedgerGroup.LedgerGroupID WHERE UPPER(LedgerGroup.[Type]) IN ('SUNDRY DEBTORS')", "Ledger")
                     Utility.FillCombo(colEmployeeID, "SELECT EmployeeID,EmployeeName FROM EmployeeMaster", "EmployeeMaster")
                     Utility.FillCombo(CmbModel, "SELECT ModelID, MakeName+'-'+ModelName AS ModelName FROM Make INNER JOIN Model ON Make.MakeID = Model.MakeID", "Model")
-                    Utility.FillCombo(colAdvWorkDetail, "SELECT WorkDetailID,WorkHeading,WorkShopCharges,CompanyCharges,WorkDetail.WorkID,ModelID FROM WorkMaster INNER JOIN WorkDetail ON WorkMaster.WorkID = WorkDetail.WorkID WHERE ModelID=" & Utility.ReplaceNothingTO(CmbModel.SelectedValue, 0), "WorkDetails")
+                    FillAdvisedWorkList()
                 Case PnlLabourDetails.Text.ToUpper
                     Utility.FillCombo(colWorkDetailID, "SELECT WorkDetailID,WorkHeading,WorkShopCharges,CompanyCharges,WorkDetail.WorkID,ModelID,TAXLedgerID,TAXRate FROM WorkMaster INNER JOIN WorkDetail ON WorkMaster.WorkID = WorkDetail.WorkID WHERE ModelID=" & Utility.ReplaceNothingTO(LblModel.Tag, 0), "Ledger")
                     Utility.FillCombo(colTAXLedgerID, "SELECT LedgerID,LedgerName,TaxRate FROM Ledger  INNER JOIN LedgerGroup ON Ledger.LedgerGroupID=LedgerGroup.LedgerGroupID WHERE UPPER(Ledger.LedgerType)='TAX' AND UPPER(LedgerGroup.Type)='SALE'", "")
@@ -98,9 +98,7 @@ Partial Public Class FrmJobCard
         ' The Tag keeps the ModelID. The Labour tab reads it to filter work details and falls back
         ' to 0 when it is empty.
         LblModel.Tag = Utility.ReplaceDBNullTO(DtRow("ModelID"), Nothing)
-        ' Advised work choices are limited to the model selected in CmbModel, or ModelID 0 when
-        ' none is selected.
-        Utility.FillCombo(colAdvWorkDetail, "SELECT WorkDetailID,WorkHeading,WorkShopCharges,CompanyCharges,WorkDetail.WorkID,ModelID FROM WorkMaster INNER JOIN WorkDetail ON WorkMaster.WorkID = WorkDetail.WorkID WHERE ModelID=" & Utility.ReplaceNothingTO(CmbModel.SelectedValue, 0), "WorkDetails")
+        FillAdvisedWorkList()
         ' The first four columns of the chosen row are not listed. Each later column becomes one
         ' row, with its caption as Title and its value as Detail.
         For i As Integer = 4 To DtRow.Table.Columns.Count - 1
