@@ -120,13 +120,10 @@ Public Class FrmAccVoucher
                     .Item(colDrAmount.Index, e.RowIndex).Value = "0"
                     .Item(e.ColumnIndex, e.RowIndex).ErrorText = ""
                 End If
-                TxtCrTot.Text = Utility.ReplaceDBNullTO(CType(DgVoucher.DataSource, DataTable).Compute("SUM(CrAmount)", ""), "0")
-                TxtDrTot.Text = Utility.ReplaceDBNullTO(CType(DgVoucher.DataSource, DataTable).Compute("SUM(DrAmount)", ""), "0")
+                ShowTotals()
             End With
         ElseIf e.ColumnIndex = colCrAmount.Index Or e.ColumnIndex = colDrAmount.Index Then
-            ' An empty SUM returns DBNull, which is shown as "0".
-            TxtCrTot.Text = Utility.ReplaceDBNullTO(CType(DgVoucher.DataSource, DataTable).Compute("SUM(CrAmount)", ""), "0")
-            TxtDrTot.Text = Utility.ReplaceDBNullTO(CType(DgVoucher.DataSource, DataTable).Compute("SUM(DrAmount)", ""), "0")
+            ShowTotals()
         ElseIf e.ColumnIndex = colLedger.Index Then
             Dim dv As DataView = CType(colLedger.DataSource, DataTable).Copy.DefaultView
             ' Find needs the view sorted on LedgerID. It returns -1 when the ledger is not in the
@@ -168,6 +165,14 @@ Public Class FrmAccVoucher
         End If
         dt.Rows.Add(NewRow)
         TxtVoucherNo.Text = Conn.NextNo("AccountVoucher", "CONVERT(int,VoucherNo)", "YearID =" & YearDetails("YearID") & " AND VoucherType='" & CmbVoucherType.Text & "'")
+    End Sub
+
+    ''' <summary>
+    ''' An empty SUM returns DBNull, which is shown as "0".
+    ''' </summary>
+    Private Sub ShowTotals()
+        TxtCrTot.Text = Utility.ReplaceDBNullTO(CType(DgVoucher.DataSource, DataTable).Compute("SUM(CrAmount)", ""), "0")
+        TxtDrTot.Text = Utility.ReplaceDBNullTO(CType(DgVoucher.DataSource, DataTable).Compute("SUM(DrAmount)", ""), "0")
     End Sub
 
     Private Sub DgVoucher_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DgVoucher.DataError
@@ -429,9 +434,8 @@ Public Class FrmAccVoucher
             ' MissingSchemaAction.Ignore drops VoucherDetID and VoucherID, which the grid table
             ' lacks. AvbBal stays empty on loaded rows until a ledger cell is edited.
             .Merge(DS.Tables(1), True, MissingSchemaAction.Ignore)
-            TxtCrTot.Text = Utility.ReplaceDBNullTO(.Compute("SUM(CrAmount)", ""), "0")
-            TxtDrTot.Text = Utility.ReplaceDBNullTO(.Compute("SUM(DrAmount)", ""), "0")
         End With
+        ShowTotals()
 
         ' The balances are reloaded without this voucher's own lines.
         FeelLedgerCombo(CLng(TxtVoucherNo.ValueText))
