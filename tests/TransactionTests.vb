@@ -31,6 +31,25 @@ Public Class TransactionTests
         Pick(Items, "colTaxLedger", Row, TaxLedger)
     End Sub
 
+    ''' <summary>Releases F3 on the item grid; how many parts the part list that opens offers, or -1 when none opens.</summary>
+    Private Shared Function PartsOfferedOnF3(ByVal Dlg As Dialogs, ByVal Items As DataGridView) As Integer
+        Dim Offered As Integer = -1
+        Dlg.OnShown(Of FrmSearch)(Sub(Search)
+                                      Offered = Find(Of DataGridView)(Search, "grdSearch").Rows.Count
+                                      Search.Close()
+                                  End Sub)
+        ReleaseKey(Items, Keys.F3)
+        Return Offered
+    End Function
+
+    ''' <summary>F3 on the empty item grid opens nothing; on a line with no model or part group yet, an empty part list.</summary>
+    Private Shared Sub F3BeforeAPartIsChosen(ByVal Dlg As Dialogs, ByVal Frm As Control, ByVal Items As DataGridView)
+        Assert.Equal(-1, PartsOfferedOnF3(Dlg, Items))
+        Find(Of Button)(Frm, "btnInsert").PerformClick()
+        Assert.Equal(0, PartsOfferedOnF3(Dlg, Items))
+        Find(Of Button)(Frm, "BtnRemove").PerformClick()
+    End Sub
+
     <Fact>
     Public Sub PurchaseBillWithTwoItemsAndTaxSavesStockAndVoucherThenBrowseEditDelete()
         Using Dlg As New Dialogs
@@ -45,6 +64,7 @@ Public Class TransactionTests
             Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "cmbSalesLedger").SelectedValue = 4
             Find(Of ModiText)(Frm, "TxtLedgerName").Text = "Cash"
             Dim Items As DataGridView = Find(Of DataGridView)(Frm, "DgPurchaseItem")
+            F3BeforeAPartIsChosen(Dlg, Frm, Items)
             AddItem(Frm, Items, "Engine oil", 80, 2, "Input VAT 5%")
             AddItem(Frm, Items, "Coolant", 40, 5, "Input VAT 5%")
             Assert.Equal("378", Find(Of ModiText)(Frm, "TxtNetAmt").Text)
@@ -116,6 +136,7 @@ Public Class TransactionTests
             Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "cmbSalesLedger").SelectedValue = 3
             Find(Of ModiText)(Frm, "TxtLedgerName").Text = "Walk-in customer"
             Dim Items As DataGridView = Find(Of DataGridView)(Frm, "DgSaleItem")
+            F3BeforeAPartIsChosen(Dlg, Frm, Items)
             AddItem(Frm, Items, "Engine oil", 100, 1, "Output VAT 5%")
             AddItem(Frm, Items, "Coolant", 50, 2, "Output VAT 5%")
             Assert.Equal("210", Find(Of ModiText)(Frm, "TxtNetAmt").Text)
@@ -281,8 +302,13 @@ Public Class TransactionTests
             Assert.Equal(472.5, CDbl(Value("SELECT WorkTotalAmount FROM JobCardLebourCharge")))
 
             Tabs.SelectedTab = Frm.PnlPartUsed
-            Find(Of Button)(Frm, "btnInsert_Part").PerformClick()
             Dim Parts As DataGridView = Find(Of DataGridView)(Frm, "DgSaleItem")
+            ' F3 on the empty part grid opens nothing; on a part name with no part group yet, an
+            ' empty part list.
+            Assert.Equal(-1, PartsOfferedOnF3(Dlg, Parts))
+            Find(Of Button)(Frm, "btnInsert_Part").PerformClick()
+            Parts.CurrentCell = Parts.Item("colPartName", 0)
+            Assert.Equal(0, PartsOfferedOnF3(Dlg, Parts))
             EditCell(Parts, "colPartName", 0, 1001)
             ' Charged at 110, above the catalogue's 100.
             EditCell(Parts, "colFinalRate", 0, 110)

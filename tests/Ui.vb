@@ -14,6 +14,10 @@ Public Module Ui
         Return Not E.Handled
     End Function
 
+    Public Sub ReleaseKey(ByVal Ctl As Control, ByVal Key As Keys)
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Ctl, New Object() {New KeyEventArgs(Key)})
+    End Sub
+
     Public Function Typed(ByVal Box As ModiText, ByVal Text As String) As String
         For Each Ch As Char In Text
             Press(Box, Ch)

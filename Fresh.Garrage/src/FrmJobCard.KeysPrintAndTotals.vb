@@ -237,8 +237,8 @@ Partial Public Class FrmJobCard
 	End Sub
 
 	Private Sub DgSaleItem_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DgSaleItem.KeyUp
-		' AndAlso means CurrentCell is read only when F3 was pressed.
-		If e.KeyCode = Keys.F3 AndAlso DgSaleItem.CurrentCell.ColumnIndex = 3 Then
+		' AndAlso means CurrentCell is read only when F3 was pressed and the grid has one.
+		If e.KeyCode = Keys.F3 AndAlso DgSaleItem.CurrentCell IsNot Nothing AndAlso DgSaleItem.CurrentCell.ColumnIndex = 3 Then
 			ShowPartList(DgSaleItem.CurrentCell.RowIndex)
 		End If
 	End Sub
@@ -375,9 +375,9 @@ Partial Public Class FrmJobCard
 		Dim dt As New DataTable
 		Dim strQuery As String
 
-		' Column 1 must hold a part group before F3 is pressed, because an empty cell cannot
-		' convert to Long. With no model selected, ModelID becomes 0.
-		PartGrpID = DgSaleItem.Item(1, Rowno).Value
+		' An empty part group in column 1 counts as 0, so the list offers no part until one is
+		' chosen. With no model selected, ModelID becomes 0.
+		PartGrpID = ReplaceDBNullTO(DgSaleItem.Item(1, Rowno).Value, 0)
 		ModelID = CmbModel.SelectedValue
 
 		strQuery = " SELECT PartMaster.PartID, PartMaster.PartGroupID, PartMaster.ModelID,  " & _

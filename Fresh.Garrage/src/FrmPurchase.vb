@@ -379,7 +379,7 @@ Public Class FrmPurchase
             DgSaleTax.DataSource = SummerisedTable(CType(Me.DgPurchaseItem.DataSource, DataTable), CType(Me.DgPurchaseItem.DataSource, DataTable).Columns("VatAmount"), CType(Me.DgPurchaseItem.DataSource, DataTable).Columns("VatLedgerID"), SumType.Sum, "")
         End If
         ' F3 opens a part picker limited to the row's model and part group.
-        If e.KeyCode = Keys.F3 Then ShowPartList(Me.DgPurchaseItem.CurrentCell.RowIndex)
+        If e.KeyCode = Keys.F3 AndAlso Me.DgPurchaseItem.CurrentCell IsNot Nothing Then ShowPartList(Me.DgPurchaseItem.CurrentCell.RowIndex)
     End Sub
     Private Sub DgSaleItem_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DgPurchaseItem.CellEndEdit
         Dim DtFilterPart As DataView
@@ -740,8 +740,8 @@ L0:
     Private Sub ShowPartList(ByVal Rowno As Integer)
         Dim ModelId, PartGroupID As Long
         Dim DtAllParts As New DataTable
-        PartGroupID = Me.DgPurchaseItem.Item(1, Rowno).Value
-        ModelId = Me.DgPurchaseItem.Item(0, Rowno).Value
+        PartGroupID = Utility.ReplaceDBNullTO(Me.DgPurchaseItem.Item(1, Rowno).Value, 0)
+        ModelId = Utility.ReplaceDBNullTO(Me.DgPurchaseItem.Item(0, Rowno).Value, 0)
         Dim Qry As String
         Qry = " SELECT PartMaster.PartID, PartMaster.PartGroupID, PartMaster.ModelID,   " & _
         "PartMaster.UnitID, UnitMaster.ShortName,  " & _

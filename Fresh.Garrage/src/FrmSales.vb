@@ -418,6 +418,7 @@ Public Class FrmSales
     End Sub
 
     Private Sub DgSaleItem_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DgSaleItem.KeyUp
+        If DgSaleItem.CurrentCell Is Nothing Then Exit Sub
 
         ' Delete clears the model to DBNull. The tax ledger is reset to 0 instead, with rate and
         ' amount, because 0 is the "no tax" value the tax grid and posting rely on.
@@ -886,9 +887,10 @@ ErrLabel:
     Private Sub ShowSearchPartList(ByVal Rowno As Integer)
         Dim PartGroupID, intModelid As Long
         Dim Dt As New DataTable
-        ' Columns 1 and 0 are Part Group and Model; both are placed into the search query.
-        PartGroupID = DgSaleItem.Item(1, Rowno).Value
-        intModelid = DgSaleItem.Item(0, Rowno).Value
+        ' Columns 1 and 0 are Part Group and Model; both are placed into the search query. An empty
+        ' one counts as 0, so the list offers no part until both are chosen.
+        PartGroupID = Utility.ReplaceDBNullTO(DgSaleItem.Item(1, Rowno).Value, 0)
+        intModelid = Utility.ReplaceDBNullTO(DgSaleItem.Item(0, Rowno).Value, 0)
 
         Dim strQuery As String = " SELECT PartMaster.PartID, PartMaster.PartGroupID, PartMaster.ModelID,   PartMaster.UnitID, UnitMaster.ShortName, " & _
                  " PartMaster.LastSaleRate, PartMaster.PartNo, PartMaster.PartName FROM PartMaster INNER JOIN " & _
