@@ -262,6 +262,9 @@ Public Class MasterTests
             Dim PucTo As Fresh.Windows.Controls.DateTimePicker = Find(Of Fresh.Windows.Controls.DateTimePicker)(Frm, "dtpPucVailedTo")
             PucTo.Checked = True
             PucTo.Value = New Date(2027, 6, 30)
+            Dim Fitness As Fresh.Windows.Controls.DateTimePicker = Find(Of Fresh.Windows.Controls.DateTimePicker)(Frm, "DtpFitnessVdate")
+            Fitness.Checked = True
+            Fitness.Value = New Date(2040, 3, 10)
             Find(Of Button)(Frm, "BtnSave").PerformClick()
             Assert.Contains("Record saved", Dlg.Last)
             Assert.Equal("Petrol", Value("SELECT FuleUse FROM VehicleRegister WHERE RegNo = 'MH 11 AB 1234'"))
@@ -272,10 +275,13 @@ Public Class MasterTests
             Assert.Equal(1, DirectCast(Grid.DataSource, DataTable).DefaultView.Count)
             DoubleClick(Grid, 0)
             Assert.Equal("MH 11 AB 1234", Find(Of ModiText)(Frm, "TxtRegNo").Text)
+            Assert.True(Fitness.Checked)
+            Assert.Equal(New Date(2040, 3, 10), Fitness.Value.Date)
             Find(Of ModiText)(Frm, "TxtEngineNo").Text = "E123"
             Find(Of Button)(Frm, "BtnSave").PerformClick()
             Assert.Equal("E123", Value("SELECT EngineNo FROM VehicleRegister WHERE RegNo = 'MH 11 AB 1234'"))
             Assert.Equal(New Date(2027, 6, 30), CDate(Value("SELECT PucVailedTo FROM VehicleRegister WHERE RegNo = 'MH 11 AB 1234'")).Date)
+            Assert.Equal(New Date(2040, 3, 10), CDate(Value("SELECT FitnessVdate FROM VehicleRegister WHERE RegNo = 'MH 11 AB 1234'")).Date)
             Find(Of Button)(Frm, "BtnDelete").PerformClick()
             Assert.Equal(0, Rows("SELECT * FROM VehicleRegister").Rows.Count)
             Exec("DELETE FROM Model WHERE ModelID = 701")

@@ -437,7 +437,7 @@ Partial Class FrmVeichaleRegister
         Me.DtpFitnessVdate.Checked = False
         Me.DtpFitnessVdate.ClearOnFormMode = True
         Me.DtpFitnessVdate.CustomFormat = "dd-MM-yyy"
-        Me.DtpFitnessVdate.DataField = "JoinDate"
+        Me.DtpFitnessVdate.DataField = "FitnessVdate"
         Me.DtpFitnessVdate.DisableOnFormMode = True
         Me.DtpFitnessVdate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DtpFitnessVdate.IsCompulsory = False

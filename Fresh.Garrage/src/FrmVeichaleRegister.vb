@@ -176,7 +176,7 @@ Public Class FrmVeichaleRegister
         ' aliases [Owner Name] and [Make Model] must match the CmbSearch items and the grid's
         ' DataPropertyName values.
         Dim strSql As String = "SELECT VeichaleID, VehicleRegister.LedgerID, RegNo, RegistationDate,MfgDate, EngineNo, " & _
-                " ChassisNo, PudchaseDate, FitnessCertNo, PucVailedFrom, PucVailedTo, VehicleRegister.ModelID, BodyType, Class, FuleUse, TaxUpto, InsuranceNo, " & _
+                " ChassisNo, PudchaseDate, FitnessCertNo, FitnessVdate, PucVailedFrom, PucVailedTo, VehicleRegister.ModelID, BodyType, Class, FuleUse, TaxUpto, InsuranceNo, " & _
                 "InsuranceCompany, CoAddress, InsuranceFrom, InsuranceTo, Remark, YearID, Ledger.PartyName AS [Owner Name], Ledger.City, Ledger.Phone, Ledger.Mobile," & _
                 " MakeName +'- ' + ModelName AS [Make Model] FROM Make INNER JOIN Model ON Make.MakeID = Model.MakeID RIGHT OUTER JOIN VehicleRegister ON Model.ModelID = VehicleRegister.ModelID " & _
                 " LEFT OUTER JOIN Ledger ON VehicleRegister.LedgerID = Ledger.LedgerID"
@@ -200,10 +200,10 @@ Public Class FrmVeichaleRegister
         If UC_Command = UCase("INS_VehicleRegister") Then
             cmd.CommandType = CommandType.Text
             cmd.CommandText = "INSERT INTO VehicleRegister (VeichaleID, LedgerID, RegNo, RegistationDate,MfgDate, EngineNo, ChassisNo, " & _
-                            "PudchaseDate, FitnessCertNo, PucVailedFrom, PucVailedTo, ModelID, BodyType, Class, FuleUse, TaxUpto, InsuranceNo, " & _
+                            "PudchaseDate, FitnessCertNo, FitnessVdate, PucVailedFrom, PucVailedTo, ModelID, BodyType, Class, FuleUse, TaxUpto, InsuranceNo, " & _
                             "InsuranceCompany, CoAddress, InsuranceFrom, InsuranceTo, Remark, YearID) " & _
                             "VALUES (@VeichaleID,@LedgerID,@RegNo,@RegistationDate,@MfgDate,@EngineNo,@ChassisNo,@PudchaseDate," & _
-                            "@FitnessCertNo,@PucVailedFrom,@PucVailedTo,@ModelID, " & _
+                            "@FitnessCertNo,@FitnessVdate,@PucVailedFrom,@PucVailedTo,@ModelID, " & _
                             "@BodyType,@Class,@FuleUse,@TaxUpto,@InsuranceNo,@InsuranceCompany,@CoAddress,@InsuranceFrom,@InsuranceTo,@Remark,@YearID)"
 
             cmd.Parameters.Add("@VeichaleID", SqlDbType.Int)
@@ -215,6 +215,7 @@ Public Class FrmVeichaleRegister
             cmd.Parameters.Add("@PudchaseDate", SqlDbType.DateTime)
             cmd.Parameters.Add("@MfgDate", SqlDbType.DateTime)
             cmd.Parameters.Add("@FitnessCertNo", SqlDbType.NVarChar, 50)
+            cmd.Parameters.Add("@FitnessVdate", SqlDbType.DateTime)
             cmd.Parameters.Add("@PucVailedFrom", SqlDbType.DateTime)
             cmd.Parameters.Add("@PucVailedTo", SqlDbType.DateTime)
             cmd.Parameters.Add("@ModelID", SqlDbType.Int)
@@ -234,7 +235,7 @@ Public Class FrmVeichaleRegister
         ElseIf UC_Command = UCase("UPD_VehicleRegister") Then
             cmd.CommandType = CommandType.Text
             cmd.CommandText = "UPDATE VehicleRegister SET LedgerID = @LedgerID, RegNo = @RegNo, RegistationDate = @RegistationDate, MfgDate = @MfgDate," & _
-                             "EngineNo = @EngineNo, ChassisNo = @ChassisNo, PudchaseDate = @PudchaseDate, FitnessCertNo = @FitnessCertNo, " & _
+                             "EngineNo = @EngineNo, ChassisNo = @ChassisNo, PudchaseDate = @PudchaseDate, FitnessCertNo = @FitnessCertNo, FitnessVdate = @FitnessVdate, " & _
                              "PucVailedFrom = @PucVailedFrom, PucVailedTo = @PucVailedTo, ModelID = @ModelID, " & _
                              "BodyType = @BodyType, Class = @Class, FuleUse = @FuleUse, TaxUpto = @TaxUpto, " & _
                              "InsuranceNo = @InsuranceNo, InsuranceCompany = @InsuranceCompany, CoAddress = @CoAddress, " & _
@@ -250,6 +251,7 @@ Public Class FrmVeichaleRegister
             cmd.Parameters.Add("@ChassisNo", SqlDbType.NVarChar, 50)
             cmd.Parameters.Add("@PudchaseDate", SqlDbType.DateTime)
             cmd.Parameters.Add("@FitnessCertNo", SqlDbType.NVarChar, 50)
+            cmd.Parameters.Add("@FitnessVdate", SqlDbType.DateTime)
             cmd.Parameters.Add("@PucVailedFrom", SqlDbType.DateTime)
             cmd.Parameters.Add("@PucVailedTo", SqlDbType.DateTime)
             cmd.Parameters.Add("@ModelID", SqlDbType.Int)

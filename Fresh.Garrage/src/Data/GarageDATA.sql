@@ -52,7 +52,7 @@ CREATE TABLE SalesMaster (StockTrnid int NOT NULL PRIMARY KEY, CustmerLadgerID i
 
 CREATE TABLE VehicleRegister (VeichaleID int NOT NULL PRIMARY KEY, LedgerID int NULL REFERENCES Ledger (LedgerID), RegNo nvarchar(50) NULL,
     RegistationDate datetime NULL, MfgDate datetime NULL, EngineNo nvarchar(50) NULL, ChassisNo nvarchar(50) NULL, PudchaseDate datetime NULL,
-    FitnessCertNo nvarchar(50) NULL, PucVailedFrom datetime NULL, PucVailedTo datetime NULL, ModelID int NULL REFERENCES Model (ModelID),
+    FitnessCertNo nvarchar(50) NULL, FitnessVdate datetime NULL, PucVailedFrom datetime NULL, PucVailedTo datetime NULL, ModelID int NULL REFERENCES Model (ModelID),
     BodyType nvarchar(50) NULL, Class nvarchar(50) NULL, FuleUse nvarchar(50) NULL, TaxUpto datetime NULL, InsuranceNo nvarchar(50) NULL,
     InsuranceCompany nvarchar(250) NULL, CoAddress nvarchar(255) NULL, InsuranceFrom datetime NULL, InsuranceTo datetime NULL,
     Remark nvarchar(255) NULL, YearID int NULL);
