@@ -174,12 +174,21 @@ Public Class MasterTests
             Exec("INSERT INTO WorkType (WorkTypeID, WorkType) VALUES (601, 'Service')")
             Exec("INSERT INTO Make (MakeID, MakeName) VALUES (601, 'Maruti')")
             Exec("INSERT INTO Model (ModelID, MakeID, ModelName) VALUES (601, 601, 'Swift')")
+            Exec("INSERT INTO Model (ModelID, MakeID, ModelName) VALUES (602, 601, 'Alto')")
             Mdi().mnuM_laboureCharges.PerformClick()
             Dim Frm As FrmLabourCharges = Forms.FrmLabourCharges
             Find(Of Fresh.Windows.Controls.ComboBox)(Frm, "CmbWorkType").SelectedValue = 601
             Find(Of ModiText)(Frm, "TxtWorkHeading").Text = "Oil change"
             Dim Charges As DataTable = DirectCast(Find(Of DataGridView)(Frm, "DgCharges").DataSource, DataTable)
             Charges.Select("ModelID = 601")(0)("WorkShopCharges") = 300
+            ' A model deleted after the list was shown fails the save, which is undone whole; the
+            ' next save writes the other model's charge.
+            Exec("DELETE FROM Model WHERE ModelID = 602")
+            Charges.Select("ModelID = 602")(0)("WorkShopCharges") = 200
+            Find(Of Button)(Frm, "BtnSave").PerformClick()
+            Assert.DoesNotContain("Record saved", Dlg.Last)
+            Assert.Equal(0, Rows("SELECT * FROM WorkMaster").Rows.Count)
+            Charges.Select("ModelID = 602")(0)("WorkShopCharges") = 0
             Find(Of Button)(Frm, "BtnSave").PerformClick()
             Assert.Contains("Record saved", Dlg.Last)
             Dim WorkID As Integer = CInt(Value("SELECT WorkID FROM WorkMaster WHERE WorkHeading = 'Oil change'"))

@@ -49,55 +49,65 @@ Public Class FrmLabourCharges
         Utility.GetData(PnlWork, cmd)
         'end of work master
         Trn = cn.BeginTransaction(IsolationLevel.ReadCommitted)
-        cmd.Connection = cn
-        cmd.Transaction = Trn
-        cmd.ExecuteNonQuery()
+        Try
+            cmd.Connection = cn
+            cmd.Transaction = Trn
+            cmd.ExecuteNonQuery()
 
-        'added To WorkDetail Table
-        For Each Dr In CType(DgCharges.DataSource, DataTable).Rows
-            ' A row is written only when one of its charges is above 0 after ReplaceDBNullTO. A
-            ' row with both charges null or zero is skipped, whether or not it already has a
-            ' stored detail.
-            If Utility.ReplaceDBNullTO(Dr.Item("WorkShopCharges"), 0) > 0 Or Utility.ReplaceDBNullTO(Dr.Item("CompanyCharges"), 0) > 0 Then
-                ' Only modified rows are written. A row without a WorkDetailID has no detail yet
-                ' for this model and year, so it is inserted. A row with an ID is updated in
-                ' place.
-                If Dr.RowState = DataRowState.Modified And IsDBNull(Dr.Item("WorkDetailID")) Then
-                    cmd = GetCommand("INS_WorkDetail")
-                    cmd.Parameters("WorkDetailID").Value = intWorkDetID
-                    cmd.Parameters("WorkID").Value = TxtWorkHeading.ValueText
-                    cmd.Parameters("ModelID").Value = Dr.Item("ModelID")
-                    cmd.Parameters("WorkShopCharges").Value = Dr.Item("WorkShopCharges")
-                    cmd.Parameters("CompanyCharges").Value = Dr.Item("CompanyCharges")
-                    cmd.Parameters("YearID").Value = YearDetails("YearID")
-                    cmd.Connection = cn
-                    cmd.Transaction = Trn
-                    cmd.ExecuteNonQuery()
-                    Dr.Item("WorkDetailID") = intWorkDetID
-                    intWorkDetID += 1
+            'added To WorkDetail Table
+            For Each Dr In CType(DgCharges.DataSource, DataTable).Rows
+                ' A row is written only when one of its charges is above 0 after ReplaceDBNullTO. A
+                ' row with both charges null or zero is skipped, whether or not it already has a
+                ' stored detail.
+                If Utility.ReplaceDBNullTO(Dr.Item("WorkShopCharges"), 0) > 0 Or Utility.ReplaceDBNullTO(Dr.Item("CompanyCharges"), 0) > 0 Then
+                    ' Only modified rows are written. A row without a WorkDetailID has no detail yet
+                    ' for this model and year, so it is inserted. A row with an ID is updated in
+                    ' place.
+                    If Dr.RowState = DataRowState.Modified And IsDBNull(Dr.Item("WorkDetailID")) Then
+                        cmd = GetCommand("INS_WorkDetail")
+                        cmd.Parameters("WorkDetailID").Value = intWorkDetID
+                        cmd.Parameters("WorkID").Value = TxtWorkHeading.ValueText
+                        cmd.Parameters("ModelID").Value = Dr.Item("ModelID")
+                        cmd.Parameters("WorkShopCharges").Value = Dr.Item("WorkShopCharges")
+                        cmd.Parameters("CompanyCharges").Value = Dr.Item("CompanyCharges")
+                        cmd.Parameters("YearID").Value = YearDetails("YearID")
+                        cmd.Connection = cn
+                        cmd.Transaction = Trn
+                        cmd.ExecuteNonQuery()
+                        Dr.Item("WorkDetailID") = intWorkDetID
+                        intWorkDetID += 1
 
-                ElseIf Dr.RowState = DataRowState.Modified And Not IsDBNull(Dr.Item("WorkDetailID")) Then
-                    cmd = GetCommand("UPD_WorkDetail")
-                    cmd.Parameters("WorkDetailID").Value = Dr.Item("WorkDetailID")
-                    cmd.Parameters("WorkShopCharges").Value = Dr.Item("WorkShopCharges")
-                    cmd.Parameters("CompanyCharges").Value = Dr.Item("CompanyCharges")
-                    cmd.Connection = cn
-                    cmd.Transaction = Trn
-                    cmd.ExecuteNonQuery()
+                    ElseIf Dr.RowState = DataRowState.Modified And Not IsDBNull(Dr.Item("WorkDetailID")) Then
+                        cmd = GetCommand("UPD_WorkDetail")
+                        cmd.Parameters("WorkDetailID").Value = Dr.Item("WorkDetailID")
+                        cmd.Parameters("WorkShopCharges").Value = Dr.Item("WorkShopCharges")
+                        cmd.Parameters("CompanyCharges").Value = Dr.Item("CompanyCharges")
+                        cmd.Connection = cn
+                        cmd.Transaction = Trn
+                        cmd.ExecuteNonQuery()
+                    End If
                 End If
-            End If
-        Next
-        Trn.Commit()
-        ' The saved rows now carry their IDs and count as unchanged, so a second save inserts
-        ' nothing again.
-        CType(DgCharges.DataSource, DataTable).AcceptChanges()
-        cn.Close()
-        FrmMsgBox.ShowMessage("Record saved Successfully...", "", 1, FrmMsgBox.MsgBoxIcon.Success)
-        ' After saving, the mode becomes EDIT, so saving again updates the same WorkID instead of
-        ' inserting a new one.
-        LblMode.Text = "EDIT"
-        Beep()
-        ShowList()
+            Next
+            Trn.Commit()
+            ' The saved rows now carry their IDs and count as unchanged, so a second save inserts
+            ' nothing again.
+            CType(DgCharges.DataSource, DataTable).AcceptChanges()
+            cn.Close()
+            FrmMsgBox.ShowMessage("Record saved Successfully...", "", 1, FrmMsgBox.MsgBoxIcon.Success)
+            ' After saving, the mode becomes EDIT, so saving again updates the same WorkID instead of
+            ' inserting a new one.
+            LblMode.Text = "EDIT"
+            Beep()
+            ShowList()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            If Trn.Connection IsNot Nothing Then Trn.Rollback()
+            cn.Close()
+            ' The rolled-back details lose the IDs given above, so the next save inserts them again.
+            For Each Dr In CType(DgCharges.DataSource, DataTable).Rows
+                If Dr.RowState = DataRowState.Modified AndAlso IsDBNull(Dr.Item("WorkDetailID", DataRowVersion.Original)) Then Dr.Item("WorkDetailID") = DBNull.Value
+            Next
+        End Try
     End Sub
     Private Sub BtnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDelete.Click
         Dim cn As SqlClient.SqlConnection = ClsConnection.Connect
