@@ -116,7 +116,7 @@ Partial Public Class FrmJobCard
 
 	Private Sub CmbLedger_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CmbLedger.KeyUp
 		If e.KeyCode = Keys.F3 And FrmMDI.mnuM_LedgerMaster.Enabled Then
-			FrmMakeModel.ShowDialog(Me)
+			FrmAccountLedger.ShowDialog(Me)
 			' Only ledgers in the Sundry Debtors group are offered as customers. F5 reloads this
 			' list without opening a master screen.
 			FillCombo(CmbLedger, "SELECT LedgerID, LedgerName,[Type] FROM Ledger INNER JOIN LedgerGroup ON Ledger.LedgerGroupID = LedgerGroup.LedgerGroupID WHERE UPPER(LedgerGroup.[Type]) IN ('SUNDRY DEBTORS')", "Ledger")
